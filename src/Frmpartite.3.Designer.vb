@@ -1,0 +1,53 @@
+Partial Class Frmpartite
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Oliodepositatototale As System.Windows.Forms.TextBox
+    Friend WithEvents btn_stampaddtolio As System.Windows.Forms.Button
+    Friend WithEvents ddtnumolio As System.Windows.Forms.TextBox
+    Friend WithEvents olioriti As Oleificio.TestoG
+    Friend WithEvents datariti As Oleificio.TestoG
+    Friend WithEvents sansaprodotta As System.Windows.Forms.TextBox
+    Friend WithEvents acquaprodotta As System.Windows.Forms.TextBox
+    Friend WithEvents duefasi As System.Windows.Forms.CheckBox
+    Friend WithEvents RESA As System.Windows.Forms.TextBox
+    Friend WithEvents Oliokg As Oleificio.TestoG
+    Friend WithEvents datalavo As Oleificio.TestoG
+    Friend WithEvents btn_stampaBolla As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents optolio As System.Windows.Forms.RadioButton
+    Friend WithEvents OptLavorazione As System.Windows.Forms.RadioButton
+    Friend WithEvents btn_stampa_fattura As System.Windows.Forms.Button
+    Friend WithEvents NonInviare As System.Windows.Forms.CheckBox
+    Friend WithEvents oliocmolenda As Oleificio.TestoG
+    Friend WithEvents Percoliocmolenda As Oleificio.TestoG
+    Friend WithEvents ProvinciaProduzione As Oleificio.TestoG
+    Friend WithEvents Sconto As Oleificio.TestoG
+    Friend WithEvents prezzomolitura As Oleificio.TestoG
+    Friend WithEvents aliquota As Oleificio.TestoG
+    Friend WithEvents Iva As Oleificio.TestoG
+    Friend WithEvents Imponibile As Oleificio.TestoG
+    Friend WithEvents Importo As Oleificio.TestoG
+    Friend WithEvents CarNumFattura As System.Windows.Forms.TextBox
+    Friend WithEvents Nonemetterefattura As System.Windows.Forms.CheckBox
+    Friend WithEvents DataAutofatturaSansa As Oleificio.TestoG
+    Friend WithEvents griglia As System.Windows.Forms.DataGridView
+    Friend WithEvents tiporitirosansa As System.Windows.Forms.ComboBox
+    Friend WithEvents Descrizioneaggiuntivafattura As Oleificio.TestoG
+    Friend WithEvents Note As Oleificio.TestoG
+    Friend WithEvents chkforzasalvataggio As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAggiornaRegistroOli As System.Windows.Forms.CheckBox
+    Friend WithEvents Autoaggiorna As System.Windows.Forms.CheckBox
+    Friend WithEvents kgsansapro As System.Windows.Forms.TextBox
+    Friend WithEvents btn_auto As System.Windows.Forms.Button
+    Friend WithEvents btn_stampaautofatturaolive As System.Windows.Forms.Button
+    Friend WithEvents PrintDocumentDichiarazione As System.Drawing.Printing.PrintDocument
+    Friend WithEvents btn_stamparicevuta As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents idnum As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents PrintDocumentricevuta As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents estrattoafreddo As System.Windows.Forms.CheckBox
+    Friend WithEvents Categoriaolio As Oleificio.TestoG
+    Friend WithEvents PrintRicevutaOlive As System.Drawing.Printing.PrintDocument
+End Class

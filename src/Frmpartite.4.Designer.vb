@@ -1,0 +1,56 @@
+Partial Class Frmpartite
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents prezzoolive As Oleificio.TestoG
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents prezzoolio As Oleificio.TestoG
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents PrintRicevutaOlio As System.Drawing.Printing.PrintDocument
+    Friend WithEvents NumAutofattOliocollegata As System.Windows.Forms.TextBox
+    Friend WithEvents NumFattOliocollegata As Oleificio.TestoG
+    Friend WithEvents idproduttorecollegata As System.Windows.Forms.TextBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents btnbtn_stampaautofatturasansa As System.Windows.Forms.Button
+    Friend WithEvents categoriaoliodepositato As Oleificio.TestoG
+    Friend WithEvents testNumerofattura As Oleificio.TestoG
+    Friend WithEvents lbl_testnumerofattura As Oleificio.TestoG
+    Friend WithEvents Descrizionerestituzioneolio As Oleificio.TestoG
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents btn_ripristinadescddt As System.Windows.Forms.Button
+    Friend WithEvents produttività As Oleificio.TestoG
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents flagbiologico As System.Windows.Forms.RadioButton
+    Friend WithEvents FlagConvenzionale As System.Windows.Forms.RadioButton
+    Friend WithEvents Tot_ac_olio_sa_mol As Oleificio.TestoG
+    Friend WithEvents totalesansamolenda As Oleificio.TestoG
+    Friend WithEvents cmbstampanti As System.Windows.Forms.ComboBox
+    Friend WithEvents olioprodottocomplessivo As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents descrizioneacquistoolivebiologiche As Oleificio.TestoG
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents descrizione2riga As System.Windows.Forms.TextBox
+    Friend WithEvents Contrada As System.Windows.Forms.TextBox
+    Friend WithEvents Origineolive As Oleificio.TestoG
+    Friend WithEvents temperatura As Oleificio.TestoG
+    Friend WithEvents btn_aggiornanoteintestata As System.Windows.Forms.Button
+    Friend WithEvents noteintestata As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents chk_Variazionenoteintestata As System.Windows.Forms.CheckBox
+    Friend WithEvents grigliabilancioolio As System.Windows.Forms.DataGridView
+    Friend WithEvents d_origineolive As System.Windows.Forms.Label
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents numeroentrataolive As Oleificio.TestoG
+    Friend WithEvents ncopie As Oleificio.TestoG
+    Friend WithEvents numdocbollaproduttore As Oleificio.TestoG
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents totaleacquistoolive As Oleificio.TestoG
+    Friend WithEvents residuosilosmolenda As System.Windows.Forms.TextBox
+    Friend WithEvents tiposilos As System.Windows.Forms.TextBox
+    Friend WithEvents causale As System.Windows.Forms.ComboBox
+    Friend WithEvents residuosilos As System.Windows.Forms.TextBox
+    Friend WithEvents contenitore As Oleificio.TestoG
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmRegistroOlio
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmmenu
+    Inherits System.Windows.Forms.Form
+
+End Class
