@@ -106,7 +106,7 @@ Partial Public Class frmfattura
         Dim x As Integer
         ' In the discount total, a value ending in % is a percentage of Totale, and any other
         ' value is taken as an amount.
-        If Right(Sconto.Text, 1) = "%" Then
+        If Strings.Right(Sconto.Text, 1) = "%" Then
             totalesconto.Text = CStr(Format(Arrot(CDbl(Totale) * CdblX(Replace(Sconto.Text, "%", "")) / 100, NDec, -1) + CDbl(totalens - Totale), SFormato))
         Else
             totalesconto.Text = CStr(Format(CdblX(Sconto.Text) + CDbl(totalens - Totale), SFormato))
@@ -118,7 +118,7 @@ Partial Public Class frmfattura
         sommaimposta = 0
         indicemax = 0
         For i = 1 To NIva
-            If Right(Sconto.Text, 1) = "%" Then
+            If Strings.Right(Sconto.Text, 1) = "%" Then
                 scontoMerce = (Arrot(ImpIva(i) * (1 - CdblX(Replace(Sconto.Text, "%", "")) / 100), NDec))
             Else
                 scontoMerce = (Arrot(ImpIva(i) * (1 - CdblX(Sconto.Text) / 100), NDec))
@@ -281,7 +281,7 @@ primavolta:
         Next
         Totale = totalens - diffe
         totalemerce.Text = Format(totalens + diffe, SFormato)
-        If Right(Sconto.Text, 1) = "%" Then
+        If Strings.Right(Sconto.Text, 1) = "%" Then
             totalesconto.Text = CStr(Format(Arrot(CDbl(Totale) * CdblX(Sconto.Text) / 100, NDec, -1) + CDbl(totalens - Totale), SFormato))
         Else
             totalesconto.Text = CStr(Format(CdblX(Sconto.Text) + CDbl(totalens - Totale), SFormato))

@@ -208,7 +208,7 @@ Partial Public Class frmRegistroOlio
                             CT = ctrl
                             ' DAO booleans are written as the text 1 or 0. ADO booleans set
                             ' Checked. Every other type becomes right-trimmed text.
-                            If Fld.Type = DAO.DataTypeEnum.dbBoolean Then
+                            If Fld.Type = CInt(DAO.DataTypeEnum.dbBoolean) Then
                                 CT.Text = IIf(NullotoVuoto(Fld.Value), 1, 0)
                             Else
                                 If Fld.Type = ADODB.DataTypeEnum.adBoolean Then
@@ -231,7 +231,7 @@ Partial Public Class frmRegistroOlio
                                     Campo = UCase(c.Name)
                                     If ctrlname = Campo Then
                                         CT = c
-                                        If Fld.Type = DAO.DataTypeEnum.dbBoolean Then
+                                        If Fld.Type = CInt(DAO.DataTypeEnum.dbBoolean) Then
                                             CT.Text = IIf(NullotoVuoto(Fld.Value), 1, 0)
                                         Else
                                             If Fld.Type = ADODB.DataTypeEnum.adBoolean Then

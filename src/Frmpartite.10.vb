@@ -251,7 +251,7 @@ Partial Public Class Frmpartite
 
 
     Private Sub oliodepositatocopia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles oliodepositato.TextChanged
-        contenitore_TextChanged(contenitore, e)
+        contenitore_TextChanged_1(contenitore, e)
         Oliodepositatototale.Text = CdblX(oliodepositato.Text) + CdblX(oliodepositato1.Text)
     End Sub
 

@@ -13,7 +13,7 @@ Public Class frmlogin
 
     End Sub
 
-    Private Sub BackgroundWorker1_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub BackgroundWorker1_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         If Not HaveInternetConnection() Then Exit Sub
 
         Dim contents As String

@@ -355,6 +355,13 @@ Public Class frmRegistroOlioelenco
         puliscicampi(Me)
     End Sub
 
+    Sub puliscicampi(ByVal Container As Control)
+        For Each c As Control In Container.Controls
+            If TypeOf c Is TextBox Then c.Text = ""
+            If c.HasChildren Then puliscicampi(c)
+        Next
+    End Sub
+
     ''' <summary>
     ''' The window is opened modally and disposed afterwards, because a form shown with ShowDialog
     ''' is not disposed when it closes.

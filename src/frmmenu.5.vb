@@ -313,12 +313,13 @@ Partial Public Class frmmenu
 
         ' The check keeps a second run from appending a relation with the same name. It links
         ' partite.idnum to fatture.idpartita.
-        If Not EsisteMembro(Conn.Relations, "partitafattura") Then
+        Dim dbr As DAO.Database = New DAO.DBEngine().OpenDatabase(PercorsoArchivio & "\" & NomeFileArchivio, False, False, ";pwd=123")
+        If Not EsisteMembro(dbr.Relations, "partitafattura") Then
 
-            myr = Conn.CreateRelation("partitafattura", "partite", "fatture", 4096)
+            myr = dbr.CreateRelation("partitafattura", "partite", "fatture", 4096)
             myr.Fields.Append(myr.CreateField("idnum"))
             myr.Fields("idnum.ForeignName").Value = "idpartita"
-            Conn.Relations.Append(myr)
+            dbr.Relations.Append(myr)
 
         End If
 

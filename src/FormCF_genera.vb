@@ -1,0 +1,3 @@
+Public Class FormCF_genera
+
+End Class

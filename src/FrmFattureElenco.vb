@@ -1,0 +1,3 @@
+Public Class FrmFattureElenco
+
+End Class

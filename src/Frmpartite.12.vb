@@ -1,0 +1,36 @@
+Partial Public Class Frmpartite
+
+    Function memorizza() As Boolean
+        Return False
+    End Function
+
+    Sub Registroolio()
+    End Sub
+
+    Sub CalcoloImporti()
+    End Sub
+
+    Sub calcoloproduzionesansaacqua()
+    End Sub
+
+    Sub StampaSchermo()
+    End Sub
+
+    Sub ddtacqua()
+    End Sub
+
+    Sub EmissioneAutofatturasansa()
+    End Sub
+
+    Sub EmissioneFatturaMolenda()
+    End Sub
+
+    Sub fatturaaccompagnatoria()
+    End Sub
+
+    Sub EmissioneFatturaMolituradenaro()
+    End Sub
+
+    Public Sub btn_stampaddtolio_click(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Public Class frmAvanzateGriglia
+    Public mytabella As String
+
+End Class

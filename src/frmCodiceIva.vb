@@ -1,0 +1,3 @@
+Public Class frmCodiceIva
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMagazzinoAnagrafica
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMagazzinoScarico
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMagazzinoStorico
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRegistroOlioExport
+
+End Class

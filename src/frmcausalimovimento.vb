@@ -1,0 +1,3 @@
+Public Class frmcausalimovimento
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmchiamate2
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmcontabilitaRic
+
+End Class

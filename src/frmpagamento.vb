@@ -1,0 +1,3 @@
+Public Class frmpagamento
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmparametriModuli
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmregistroolioTotali
+
+End Class
