@@ -15,22 +15,4 @@ Partial Public Class Frmpartite
 
     Sub StampaSchermo()
     End Sub
-
-    Sub ddtacqua()
-    End Sub
-
-    Sub EmissioneAutofatturasansa()
-    End Sub
-
-    Sub EmissioneFatturaMolenda()
-    End Sub
-
-    Sub fatturaaccompagnatoria()
-    End Sub
-
-    Sub EmissioneFatturaMolituradenaro()
-    End Sub
-
-    Public Sub btn_stampaddtolio_click(ByVal sender As Object, ByVal e As EventArgs)
-    End Sub
 End Class

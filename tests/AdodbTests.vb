@@ -9,7 +9,7 @@ insert into configurazione (campagna, conteggiogiornaliero) values ('2010', -1);
 create table progressivi (id INTEGER PRIMARY KEY AUTOINCREMENT, campagna TEXT(20) COLLATE NOCASE, partita INTEGER, bollasansa INTEGER);
 insert into progressivi (campagna, partita, bollasansa) values ('2010', 7, 41);
 create table produttori (idnum INTEGER PRIMARY KEY AUTOINCREMENT, cognome TEXT(255) COLLATE NOCASE, nome TEXT(255) COLLATE NOCASE, città TEXT(255) COLLATE NOCASE,
-  socio BIT, flagconvenzionale BIT, datanascita DATETIME, fido CURRENCY, codicesoggettosian SMALLINT, note LONGTEXT COLLATE NOCASE);
+  socio BIT, flagconvenzionale BIT, datanascita DATETIME, fido CURRENCY, codicesoggettosian SMALLINT, note LONGTEXT COLLATE NOCASE DEFAULT '');
 insert into produttori (cognome, nome, città, socio) values ('Rossi', 'Mario', 'Cefalù', -1), ('Bianchi', null, 'Palermo', 0);
 create table partite (idnum INTEGER PRIMARY KEY AUTOINCREMENT, idproduttore INTEGER, campagna TEXT(20) COLLATE NOCASE, databoll DATETIME, olivekg DOUBLE,
   importo CURRENCY, note TEXT(255) COLLATE NOCASE, tipopartita SMALLINT, progressivo INTEGER);
@@ -201,7 +201,7 @@ create table fatturedett (id INTEGER PRIMARY KEY AUTOINCREMENT, descrizione TEXT
         rs.Fields("codicesoggettosian").Value = ""
         rs.Fields("socio").Value = True
         rs.Update()
-        Check.Equal(3, rs!idnum.Value, "autonumber")
+        Check.IsTrue(rs!idnum.Value = 3 AndAlso rs!note.Value = "", "autonumber and default")
         rs.Close()
         rs.Open("select * from produttori where cognome='d''amico'", Conn, 3, 3)
         Check.Equal(#12/31/1960#, rs!datanascita.Value)

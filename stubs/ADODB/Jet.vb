@@ -22,7 +22,7 @@ Namespace ADODB
         End Function
 
         Private Function IsName(t As String) As Boolean
-            Return t.StartsWith("[") OrElse Char.IsLetter(t(0)) OrElse t(0) = "_"c
+            Return t <> "" AndAlso (t(0) = "["c OrElse t(0) = "_"c OrElse Char.IsLetter(t(0)))
         End Function
 
         Private Function At(t As List(Of String), i As Integer) As String

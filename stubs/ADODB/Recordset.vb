@@ -56,7 +56,7 @@ Namespace ADODB
                 End While
             End Using
             For i = 0 To Cols.Length - 1
-                If Cols(i).Type = 0 Then Cols(i).Type = Jet.AdoType(ExprType(l.Select(Function(x) x(i)).FirstOrDefault(Function(v) Not TypeOf v Is DBNull)))
+                If Cols(i).Type = 0 Then Cols(i).Type = ExprType(l.Select(Function(x) x(i)).FirstOrDefault(Function(v) Not TypeOf v Is DBNull))
             Next
             Rows = l
             Pos = 0
@@ -64,11 +64,11 @@ Namespace ADODB
             FieldList = New Fields(Me)
         End Sub
 
-        Private Shared Function ExprType(v As Object) As String
-            If TypeOf v Is Date Then Return "DATETIME"
-            If TypeOf v Is Integer OrElse TypeOf v Is Long Then Return "INTEGER"
-            If TypeOf v Is Double Then Return "DOUBLE"
-            Return "TEXT"
+        ' The type of a computed column, from its first value.
+        Private Shared Function ExprType(v As Object) As Integer
+            If TypeOf v Is Date Then Return 135
+            If TypeOf v Is Integer OrElse TypeOf v Is Long Then Return 3
+            Return If(TypeOf v Is Double, 5, 202)
         End Function
 
         ' A value that SQLite's declared type cannot give (text in a date column) comes as stored.
@@ -193,16 +193,18 @@ Namespace ADODB
                 Dim table = Cols.Select(Function(c) c.Table).FirstOrDefault(Function(t) t <> "")
                 set_ = set_.Where(Function(i) Cols(i).Table = table).GroupBy(Function(i) Cols(i).Base).Select(Function(g) g.First()).ToList()
                 Dim sql = "insert into [" & table & "] " & If(set_.Count = 0, "default values", "(" & String.Join(",", set_.Select(Function(i) "[" & Cols(i).Base & "]")) & ") values (" & String.Join(",", set_.Select(Function(i) "?")) & ")")
-                Dim id As Long
+                ' The row is read back: the autonumber and the defaults come with it.
                 Using c = Conn.Command(sql, set_.Select(Function(i) Edit(i)).ToList())
                     c.ExecuteNonQuery()
-                    c.CommandText = "select last_insert_rowid()"
+                    c.CommandText = "select * from [" & table & "] where rowid=last_insert_rowid()"
                     c.Parameters.Clear()
-                    id = c.ExecuteScalar()
+                    Using r = c.ExecuteReader()
+                        r.Read()
+                        For i = 0 To Cols.Length - 1
+                            If Cols(i).Table = table Then Edit(i) = Jet.Read(Raw(r, r.GetOrdinal(Cols(i).Base)), Cols(i).Type)
+                        Next
+                    End Using
                 End Using
-                For i = 0 To Cols.Length - 1
-                    If Cols(i).Table = table AndAlso (Cols(i).Attributes = 16 OrElse Cols(i).Key AndAlso TypeOf Edit(i) Is DBNull) Then Edit(i) = CInt(id)
-                Next
                 Rows.Add(Edit)
                 Pos = Rows.Count - 1
             Else
@@ -212,7 +214,7 @@ Namespace ADODB
                     Dim sets = g.GroupBy(Function(i) Cols(i).Base).Select(Function(x) x.Last()).ToList()
                     Dim sql = "update [" & g.Key & "] set " & String.Join(",", sets.Select(Function(i) "[" & Cols(i).Base & "]=?")) & " where " & String.Join(" and ", where.Select(Function(i) "[" & Cols(i).Base & "] is ?"))
                     Using c = Conn.Command(sql, sets.Select(Function(i) Edit(i)).Concat(where.Select(Function(i) Rows(Pos)(i))).ToList())
-                        c.ExecuteNonQuery()
+                        If c.ExecuteNonQuery() = 0 Then Throw New InvalidOperationException("Row cannot be located for updating.")
                     End Using
                 Next
                 Rows(Pos) = Edit

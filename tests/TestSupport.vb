@@ -1,0 +1,96 @@
+' Test support: a fresh archive laid down from src/oleifici.sql and opened the way Module1.Main
+' opens it; answers to the program's message boxes and modal forms while a test runs.
+Imports System.Reflection
+Imports Oleificio
+
+Public Module Archivio
+    Private modello As String
+
+    ''' <summary>A new archive in a folder of its own, opened into Conn, Parametri, progressiv.</summary>
+    Public Function Nuovo() As String
+        Dim exe = My.Application.Info.DirectoryPath
+        If modello Is Nothing Then
+            modello = IO.Path.Combine(IO.Path.GetTempPath(), "oleificio_modello_" & Process.GetCurrentProcess().Id & ".mmd")
+            Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & modello & """ "".read '" & exe & "/oleifici.sql'""") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End If
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "oleificio_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        IO.File.Copy(modello, dir & "/oleifici.mmd")
+        If Module1.Conn IsNot Nothing AndAlso Module1.Conn.State <> 0 Then Module1.Conn.Close()
+        Module1.PercorsoArchivio = dir
+        Module1.NomeFileArchivio = "oleifici.mmd"
+        Module1.Connessionestringa = "DRIVER={Microsoft Access Driver (*.mdb)};PWD=123;DBQ=" & dir & "\oleifici.mmd"
+        Module1.Conn = New ADODB.Connection
+        Module1.Conn.Open(Module1.Connessionestringa)
+        Module1.Parametri = New ADODB.Recordset
+        Module1.Parametri.Open("select * from configurazione", Module1.Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Module1.progressiv = New ADODB.Recordset
+        Module1.progressiv.Open("select * from progressivi where campagna='" & Module1.Parametri.Fields("Campagna").Value & "'", Module1.Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Return dir
+    End Function
+
+    ''' <summary>The first column of the first row of a query on the open archive, or Nothing.</summary>
+    Public Function Valore(sql As String) As Object
+        Dim rs As New ADODB.Recordset
+        rs.Open(sql, Module1.Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        If rs.EOF Then Return Nothing
+        Return rs.Fields(0).Value
+    End Function
+End Module
+
+''' <summary>
+''' While alive, answers the message boxes the program shows (in order from Risposte, else Yes/OK)
+''' and records their texts; runs the actions given with Su on modal forms when they open.
+''' </summary>
+Public Class Dialoghi
+    Implements IDisposable
+    Public ReadOnly Messaggi As New List(Of String)
+    Public ReadOnly Risposte As New Queue(Of MsgBoxResult)
+    Private ReadOnly azioni As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly visti As New HashSet(Of Form)
+    Private WithEvents orologio As New Timer With {.Interval = 50}
+    Private Shared ReadOnly tipoMsg As Type = GetType(Form).Assembly.GetTypes().First(Function(t) t.Name = "MessageBoxForm")
+
+    Public Sub New(ParamArray risposte() As MsgBoxResult)
+        For Each r In risposte
+            Me.Risposte.Enqueue(r)
+        Next
+        orologio.Start()
+    End Sub
+
+    ''' <summary>Runs a once when a form whose type is named nomeTipo opens.</summary>
+    Public Sub Su(nomeTipo As String, a As Action(Of Form))
+        azioni.Add(New KeyValuePair(Of String, Action(Of Form))(nomeTipo, a))
+    End Sub
+
+    Private Sub orologio_Tick(sender As Object, e As EventArgs) Handles orologio.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If visti.Contains(f) OrElse Not f.Visible Then Continue For
+            If f.GetType() Is tipoMsg Then
+                visti.Add(f)
+                Messaggi.Add(CStr(tipoMsg.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                Dim bottoni = CType(tipoMsg.GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), MessageBoxButtons)
+                Dim r As MsgBoxResult
+                If Risposte.Count > 0 Then
+                    r = Risposte.Dequeue()
+                ElseIf bottoni = MessageBoxButtons.YesNo OrElse bottoni = MessageBoxButtons.YesNoCancel Then
+                    r = MsgBoxResult.Yes
+                Else
+                    r = MsgBoxResult.Ok
+                End If
+                f.DialogResult = CType(r, DialogResult)
+            Else
+                For Each a In azioni.Where(Function(x) f.GetType().Name = x.Key).ToList()
+                    visti.Add(f)
+                    a.Value.Invoke(f)
+                Next
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        orologio.Stop()
+        orologio.Dispose()
+    End Sub
+End Class
