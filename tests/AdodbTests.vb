@@ -68,6 +68,7 @@ create table chiamatehome (id INTEGER PRIMARY KEY AUTOINCREMENT, idcliente INTEG
         Check.Equal(0, Conn.State)
         Check.Throws(Sub() Conn.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=123;DBQ=/tmp/nessuno.mmd"), "missing archive")
     End Sub
+
     ' & with Null as "", like, #date#, datevalue, date()-5 and first, right of a date, isdate and ?.
     <Test>
     Public Sub SqlTestiEDate()
@@ -131,6 +132,7 @@ create table fatturedett (id INTEGER PRIMARY KEY AUTOINCREMENT, descrizione TEXT
         Check.Equal("16 3 135 202 11", String.Join(" ", rs.Fields("id").Attributes, CInt(rs.Fields("identificativopc").Type), CInt(rs!datachiamata.Type), CInt(rs!motivo.Type), CInt(rs!estena.Type)))
         rs.Close()
         Conn.Execute("alter table partite add column [oliodepositato] single")
+        Conn.Execute("alter table partite add column origineolive integer")
         Check.Throws(Sub() Conn.Execute("alter table partite add column [oliodepositato] single"), "column exists")
         Conn.Execute("alter table fatturedett alter column [descrizione] memo")
         Conn.Execute("alter table partite drop CONSTRAINT progressivo1")
@@ -142,7 +144,7 @@ create table fatturedett (id INTEGER PRIMARY KEY AUTOINCREMENT, descrizione TEXT
         Check.Equal(203, CInt(rs!descrizione.Type), "memo")
         rs.Close()
         rs.Open("select * from partite", Conn, 3, 3)
-        Check.IsTrue(rs!oliodepositato.Type = 4 AndAlso rs.RecordCount = 2, "rows kept")
+        Check.IsTrue(rs!oliodepositato.Type = 4 AndAlso rs!origineolive.Type = 3 AndAlso rs.RecordCount = 2, "Jet's integer is a Long; rows kept")
         rs.Close()
         Dim altro = NuovoArchivio()
         Conn.Execute("select * into produttori from [;database=" & altro.Replace("/", "\") & ";pwd=123].produttori")

@@ -1,7 +1,7 @@
 ' Tests of the archive's schema and seed (src/oleifici.sql) through the ADODB stand-in: the start's
 ' reads, the columns the code names, and frmmenu.5's "Adegua tabelle" on a fresh archive.
 Imports System.Text.RegularExpressions
-Imports Mono.Data.Sqlite
+Imports Oleificio
 
 Public Class SchemaTests
     ' Columns the code's SQL and field names use, a few for each table.
@@ -24,18 +24,6 @@ Public Class SchemaTests
         "pagamento codice nrate tiposcadenza1 scadenzagg decorrenza frequenzagg contanti", "codiceiva codice aliquota descrizione tipo",
         "contabilità id data conto clifor entrata uscita", "chiamatehome id identificativopc dataappuntamento orainizio colore idcliente",
         "larghezzacolonne codice descrizione", "comandisql descrizione", "clienti id nominativo città contrada"}
-
-    Private Shared Function Archivio() As ADODB.Connection
-        Dim f = IO.Path.Combine(IO.Path.GetTempPath(), "schema" & Guid.NewGuid().ToString("N") & ".mmd")
-        Using c As New SqliteConnection("Data Source=" & f), cmd = c.CreateCommand()
-            c.Open()
-            cmd.CommandText = IO.File.ReadAllText(IO.Path.Combine(AppContext.BaseDirectory, "oleifici.sql"))
-            cmd.ExecuteNonQuery()
-        End Using
-        Dim conn As New ADODB.Connection
-        conn.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=123;DBQ=" & f)
-        Return conn
-    End Function
 
     Private Shared Function Apri(conn As ADODB.Connection, sql As String) As ADODB.Recordset
         Dim rs As New ADODB.Recordset
@@ -61,22 +49,21 @@ Public Class SchemaTests
     ' Module1.Main, frmlogin and frmmenu's Load on the seed; the SIAN codes the code asks for.
     <Test>
     Public Sub AvvioSuArchivioNuovo()
-        Dim Conn = Archivio()
+        Archivio.Nuovo()
+        Dim Conn = Module1.Conn, Parametri = Module1.Parametri, progressiv = Module1.progressiv
         ColonneUsate(Conn)
-        Dim Parametri = Apri(Conn, "select * from configurazione")
         Check.Equal(CStr(Today.Year), Parametri.Fields("campagna").Value, "campagna")
         Check.Equal("", Parametri.Fields("passwordentrata").Value, "empty password")
         Check.IsTrue(IsDBNull(Parametri.Fields("Keycodeb").Value), "no key")
         Check.IsTrue(Parametri!Ragione <> "" AndAlso Parametri!PartitaIva <> "" AndAlso Parametri!NCopieDoc = 1, "company")
         Check.IsFalse(Parametri!aggiornamentoistantaneo, "yes/no read bare")
-        Dim progressiv = Apri(Conn, "select * from progressivi where campagna='" & Parametri!Campagna & "'")
         Check.IsFalse(progressiv.BOF, "campaign counters")
         For i = 0 To 5
             Check.Equal(3, progressiv.Fields(i).Type, "progressivi field " & i)
         Next
         Check.Equal("C0", Apri(Conn, "select * from registroolicodici where id=17").Fields("codice").Value, "id 17")
-        Dim kg = Apri(Conn, "select * from RegistroOliCodici where codice='S1' and campiobbligatori like '%13%'")!id
-        Check.IsFalse(kg = Apri(Conn, "select * from RegistroOliCodici where codice='S1' and campiobbligatori like '%25%'")!id, "two S1")
+        Dim kg = Apri(Conn, "select * from RegistroOliCodici where codice='S1' and campiobbligatori like '%13%'").Fields("id").Value
+        Check.IsFalse(kg = Apri(Conn, "select * from RegistroOliCodici where codice='S1' and campiobbligatori like '%25%'").Fields("id").Value, "two S1")
         Dim rsx = Apri(Conn, "select * from registroolio where id=0"), campi = Apri(Conn, "select * from registroolicampi")
         While Not campi.EOF
             Check.IsTrue(rsx.Fields.Any(Function(f) String.Equals(f.Name, campi!nomecampo, StringComparison.OrdinalIgnoreCase)), "nomecampo " & campi!nomecampo)
@@ -94,7 +81,8 @@ Public Class SchemaTests
         While Not IO.File.Exists(IO.Path.Combine(dir.FullName, "src", "frmmenu.5.vb"))
             dir = dir.Parent
         End While
-        Dim Conn = Archivio()
+        Archivio.Nuovo()
+        Dim Conn = Module1.Conn
         For Each m As Match In Regex.Matches(IO.File.ReadAllText(IO.Path.Combine(dir.FullName, "src", "frmmenu.5.vb")), "^\s*Conn\.Execute\(""((?:[^""]|"""")*)""\)", RegexOptions.Multiline)
             Try
                 Conn.Execute(m.Groups(1).Value.Replace("""""", """"))

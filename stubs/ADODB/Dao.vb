@@ -1,6 +1,5 @@
 ' Stands in for the DAO members the program uses: DBEngine.OpenDatabase, Database.TableDefs (the
 ' table names), the Relation built by frmmenu.5 and DataTypeEnum.dbBoolean, over the SQLite file.
-Imports Mono.Data.Sqlite
 
 Namespace DAO
     Public Enum DataTypeEnum

@@ -1,7 +1,6 @@
 ' Stands in for ADODB.Field: Value, Name, Type and Attributes of one column of a Recordset's
 ' current row. Like the COM field read through its default value, it converts to its value and
 ' takes part in the operators the program applies to rs!x.
-Imports System.Globalization
 
 Namespace ADODB
     Public Class Field
@@ -48,6 +47,7 @@ Namespace ADODB
         Private Shared Function V(o As Object) As Object
             Return If(TypeOf o Is Field, DirectCast(o, Field).Value, o)
         End Function
+
         Public Shared Operator +(a As Field, b As Object) As Object
             Return a.Value + V(b)
         End Operator

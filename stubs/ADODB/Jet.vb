@@ -190,19 +190,17 @@ Namespace ADODB
                 rest.RemoveRange(0, 3)
             End If
             Select Case type
-                Case "autoincrement", "counter"
+                Case "autoincrement"
                     type = "INTEGER"
                     Dim k = rest.FindIndex(Function(x) Eq(x, "key"))
                     If k >= 0 Then rest.Insert(k + 1, "AUTOINCREMENT")
-                Case "long" : type = "INTEGER"
-                Case "integer", "short" : type = "SMALLINT"
+                Case "long", "integer" : type = "INT" ' Jet's Integer in DDL is the 4-byte Long
                 Case "single" : type = "SINGLE"
-                Case "double", "float" : type = "DOUBLE"
-                Case "currency", "money" : type = "CURRENCY"
-                Case "datetime", "date" : type = "DATETIME"
-                Case "bit", "yesno", "logical" : type = "BIT"
-                Case "memo", "longtext" : type = "LONGTEXT COLLATE NOCASE"
-                Case "text", "varchar", "char" : type = "TEXT" & size & " COLLATE NOCASE"
+                Case "currency" : type = "CURRENCY"
+                Case "datetime" : type = "DATETIME"
+                Case "bit" : type = "BIT"
+                Case "memo" : type = "LONGTEXT COLLATE NOCASE"
+                Case "text" : type = "TEXT" & size & " COLLATE NOCASE"
                 Case Else : type = t(1) & size
             End Select
             Return t(0) & " " & type & If(rest.Count > 0, " " & String.Join(" ", rest), "")
@@ -286,14 +284,14 @@ Namespace ADODB
         Friend Function AdoType(decl As String) As Integer
             Select Case Regex.Match(If(decl, ""), "^\w*").Value.ToUpperInvariant()
                 Case "" : Return 0
-                Case "DATETIME", "DATE", "TIME", "TIMESTAMP", "SMALLDATE" : Return 135
-                Case "BIT", "BOOLEAN", "BOOL", "YESNO", "LOGICAL" : Return 11
-                Case "CURRENCY", "MONEY", "DECIMAL", "NUMERIC" : Return 6
+                Case "DATETIME", "DATE" : Return 135
+                Case "BIT", "BOOLEAN" : Return 11
+                Case "CURRENCY", "DECIMAL", "NUMERIC" : Return 6
                 Case "DOUBLE", "FLOAT", "REAL" : Return 5
                 Case "SINGLE" : Return 4
-                Case "SMALLINT", "SHORT" : Return 2
-                Case "INTEGER", "INT", "LONG", "BIGINT", "COUNTER", "AUTOINCREMENT" : Return 3
-                Case "MEMO", "LONGTEXT", "NOTE" : Return 203
+                Case "SMALLINT" : Return 2
+                Case "INTEGER", "INT", "LONG" : Return 3
+                Case "LONGTEXT" : Return 203
                 Case Else : Return 202
             End Select
         End Function
