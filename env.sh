@@ -9,11 +9,19 @@ if command -v cupsd >/dev/null; then
 fi
 # Drive-letter paths resolve under the working folder. Mono maps "c:\x\y" to c:/x/y when it opens
 # a file but not in File/Directory.Exists, which look for the literal name: a link under that
-# name lets both see the same file.
+# name (once the file exists) lets both see the same file.
 prepara_cartella() {
+  # The "Sian web" items start the exe again by its path: Mono finds the stand-ins beside it.
+  export MONO_PATH="$(cd "$1" && pwd)"
   mkdir -p "$1/c:/windows" "$1/c:/copiaole"
-  [ -L "$1/c:\\windows\\83432121.dll" ] || ln -s "c:/windows/83432121.dll" "$1/c:\\windows\\83432121.dll"
+  [ -L "$1/c:\\windows\\83432121.dll" ] || [ ! -e "$1/c:/windows/83432121.dll" ] || ln -s "c:/windows/83432121.dll" "$1/c:\\windows\\83432121.dll"
   [ -L "$1/c:\\copiaole" ] || ln -s "c:/copiaole" "$1/c:\\copiaole"
 }
+# The hosts the program calls (FTP, update, IP and SIAN sites) point at this machine.
+if [ -w /etc/hosts ]; then
+  for h in ftp.oilmill-site.example ftp.softwarehouse.example www.aggiornamenti.example www.softwarehouse.example www.sian.it; do
+    grep -qw "$h" /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts
+  done
+fi
 # Without a display, run under Xvfb.
 xrun() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a -s "-screen 0 1600x1000x24" "$@"; fi; }

@@ -1,7 +1,7 @@
 Partial Public Class frmfattura
     Inherits System.Windows.Forms.Form
 
-    Private Sub btn_stampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_stampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_stampa.Click
         Dim rs, rs1, daticliente As New ADODB.Recordset
         Dim str1 As String
         Dim nf As Object
@@ -92,7 +92,7 @@ Partial Public Class frmfattura
         End If
     End Sub
 
-    Private Sub Sconto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Sconto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sconto.TextChanged
         calcoli()
     End Sub
     Private Sub calcoli()
@@ -161,12 +161,12 @@ Partial Public Class frmfattura
         nettodapagare.Text = raff
         Arrotondamento.Text = Format(raff - (sommaimponibile + sommaimposta), SFormato)
         For i = 1 To NIva
-            grigliaiva.Item("Imponibile", i - 1).Value = Format(imponibili(i), SFormato)
+            grigliaiva.Item("imponibile", i - 1).Value = Format(imponibili(i), SFormato)
             grigliaiva.Item("imposta", i - 1).Value = Format(imposta(i), SFormato)
         Next
         ' Errors while writing the totals row are ignored, for example when that row is absent.
         Try
-            grigliaiva.Item("Imponibile", NIva).Value = Format(sommaimponibile, SFormato)
+            grigliaiva.Item("imponibile", NIva).Value = Format(sommaimponibile, SFormato)
             grigliaiva.Item("imposta", NIva).Value = Format(sommaimposta, SFormato)
         Catch ex As Exception
 

@@ -577,6 +577,8 @@ L0:
         Dim Intlineheight As Int16
         Dim lineleft As Integer = 10
         Dim linetop As Integer = 10
+        ' Mono's printer places text in points whatever the page unit: points scaled to 1/100 inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
 
         fnt = New Font(Me.Font.FontFamily, 12, FontStyle.Regular)
         Intlineheight = fnt.Height + 3
@@ -706,10 +708,10 @@ L0:
         Dim rs As New ADODB.Recordset
         Dim Sql As String = ""
         If Not partitaiva.Text = "" Then
-            Sql = "select * from " & MyTabella & " where id<>" & CdblX(idnum.Text) & " and partitaiva='" & Rp(partitaiva.Text) & "'"
+            Sql = "select * from " & MyTabella & " where idnum<>" & CdblX(idnum.Text) & " and partitaiva='" & Rp(partitaiva.Text) & "'"
             rs.Open(Sql, Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF = False Then
-                MsgBox("Partita iva già utilizzata nel cliente: " & rs.Fields("nominativo").Value, MsgBoxStyle.Exclamation)
+                MsgBox("Partita iva già utilizzata nel cliente: " & rs.Fields("cognome").Value & " " & rs.Fields("nome").Value, MsgBoxStyle.Exclamation)
             Else
                 rs.Close()
             End If
@@ -730,7 +732,7 @@ L0:
             Sql = "select * from " & MyTabella & " where idnum<>" & CdblX(idnum.Text) & " and codicefiscale='" & Rp(codicefiscale.Text) & "'"
             rs.Open(Sql, Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF = False Then
-                MsgBox("Codice fiscale già utilizzata nel cliente: " & rs.Fields("nominativo").Value, MsgBoxStyle.Exclamation)
+                MsgBox("Codice fiscale già utilizzata nel cliente: " & rs.Fields("cognome").Value & " " & rs.Fields("nome").Value, MsgBoxStyle.Exclamation)
             Else
                 rs.Close()
             End If
@@ -879,12 +881,12 @@ L0:
             .RowCount = 0
             .ColumnCount = 0
 
-            .Columns.Add("Soggetto", "Soggetto")
+            .Columns.Add("soggetto", "Soggetto")
             .Columns.Add("codice", "Codice operazione")
-            .Columns.Add("Data", "Data")
+            .Columns.Add("data", "Data")
             .Columns.Add("Silos", "Silos")
-            .Columns.Add("Carico", "Carico")
-            .Columns.Add("Scarico", "Scarico")
+            .Columns.Add("carico", "Carico")
+            .Columns.Add("scarico", "Scarico")
             .Columns("carico").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("scarico").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
@@ -954,14 +956,14 @@ L0:
             .RowCount = 0
             .ColumnCount = 0
 
-            .Columns.Add("Soggetto", "Soggetto")
+            .Columns.Add("soggetto", "Soggetto")
             .Columns.Add("codice", "Codice operazione")
-            .Columns.Add("Data", "Data")
-            .Columns.Add("Olivecarico", "Olive carico")
-            .Columns.Add("Olivescarico", "Olive scarico")
+            .Columns.Add("data", "Data")
+            .Columns.Add("olivecarico", "Olive carico")
+            .Columns.Add("olivescarico", "Olive scarico")
             .Columns.Add("Silos", "Silos")
-            .Columns.Add("Carico", "Olio Carico")
-            .Columns.Add("Scarico", "Olio Scarico")
+            .Columns.Add("carico", "Olio Carico")
+            .Columns.Add("scarico", "Olio Scarico")
             .Columns("olivecarico").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("olivescarico").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("carico").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -257,9 +257,9 @@ Public Class FrmConfezionamento
             While Not rs.EOF
                 i += 1
                 f.Lista.Rows.Add()
-                f.Lista.Item("descrizione", i).Value = rs.Fields("lotto").Value.ToString
+                f.Lista.Item("Descrizione", i).Value = rs.Fields("lotto").Value.ToString
                 ' Zero or null stock leaves the cell empty.
-                If Not Nulloto0(rs.Fields("t").Value) = 0 Then f.Lista.Item("giacenza", i).Value = rs.Fields("t").Value.ToString
+                If Not Nulloto0(rs.Fields("t").Value) = 0 Then f.Lista.Item("Giacenza", i).Value = rs.Fields("t").Value.ToString
                 If rs.Fields("Spremituraafreddo").Value Then f.Lista.Item("Spremituraafreddo", i).Value = "SI"
                 If rs.Fields("Estrattoafreddo").Value Then f.Lista.Item("Estrattoafreddo", i).Value = "SI"
                 If rs.Fields("biologico").Value Then f.Lista.Item("biologico", i).Value = "SI"

@@ -172,7 +172,8 @@ Public Class FrmContabilita
         Dim MySql As String
 
         'Controlli dei campi obbligatori su pagina
-        Me.data.Text = pdata(Me.data.Text)
+        ' Per Value: il DateTimePicker di Mono accetta come Text solo il suo formato dd/MM/yy.
+        Me.data.Value = CDate(pdata(Me.data.Text))
         ' The date is the only required field. A save without a valid date is refused and focus
         ' returns to the picker.
         If Not IsDate(Me.data.Text) Then
@@ -409,7 +410,7 @@ Public Class FrmContabilita
             SqlSel = SqlSel & "and " & t & " like '" & Rp(ActControl.Text) & "%' "
 
             If Trim(clifor.Text) <> "" Then ' se sottoconto è pieno, aggiungo alla query
-                SqlSel = SqlSel & " and sottoconto='" & Rp(clifor.Text) & "'"
+                SqlSel = SqlSel & " and clifor='" & Rp(clifor.Text) & "'"
             End If
 
             SqlSel = SqlSel & "order by " & t

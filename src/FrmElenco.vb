@@ -12,6 +12,7 @@ Public Class FrmElenco
     ''' until the page is full.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PaginaInPunti(sender, e)
         ' Both counters are Static so they keep their values from one page to the next. They are
         ' reset to their start values only when the last row is printed or when the grid has no
         ' rows.

@@ -2,6 +2,7 @@
 Partial Class FrmFattureElenco
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -13,22 +14,130 @@ Partial Class FrmFattureElenco
         End Try
     End Sub
 
+    'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Dim Label1 As System.Windows.Forms.Label
+        Dim Label2 As System.Windows.Forms.Label
+        Me.dalladata = New Oleificio.TestoG()
+        Me.alladata = New Oleificio.TestoG()
+        Me.ok = New System.Windows.Forms.Button()
+        Me.btn_stampa = New System.Windows.Forms.Button()
+        Me.btn_chiudi = New System.Windows.Forms.Button()
+        Me.griglia = New System.Windows.Forms.DataGridView()
+        Label1 = New System.Windows.Forms.Label()
+        Label2 = New System.Windows.Forms.Label()
+        CType(Me.griglia, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Label1.Location = New System.Drawing.Point(6, 10)
+        Label1.Name = "Label1"
+        Label1.Size = New System.Drawing.Size(100, 20)
+        Label1.Text = "Dalla data"
+        '
+        'dalladata
+        '
+        Me.dalladata.Location = New System.Drawing.Point(112, 10)
+        Me.dalladata.Name = "dalladata"
+        Me.dalladata.Size = New System.Drawing.Size(100, 20)
+        Me.dalladata.TabIndex = 0
+        Me.dalladata.Tipo = Oleificio.TestoG.TipoCampo.Data
+        '
+        'Label2
+        '
+        Label2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Label2.Location = New System.Drawing.Point(6, 35)
+        Label2.Name = "Label2"
+        Label2.Size = New System.Drawing.Size(100, 20)
+        Label2.Text = "Alla data"
+        '
+        'alladata
+        '
+        Me.alladata.Location = New System.Drawing.Point(112, 35)
+        Me.alladata.Name = "alladata"
+        Me.alladata.Size = New System.Drawing.Size(100, 20)
+        Me.alladata.TabIndex = 1
+        Me.alladata.Tipo = Oleificio.TestoG.TipoCampo.Data
+        '
+        'ok
+        '
+        Me.ok.Location = New System.Drawing.Point(540, 10)
+        Me.ok.Name = "ok"
+        Me.ok.Size = New System.Drawing.Size(100, 36)
+        Me.ok.TabIndex = 2
+        Me.ok.Text = "Aggiorna"
+        Me.ok.UseVisualStyleBackColor = True
+        '
+        'btn_stampa
+        '
+        Me.btn_stampa.Location = New System.Drawing.Point(650, 10)
+        Me.btn_stampa.Name = "btn_stampa"
+        Me.btn_stampa.Size = New System.Drawing.Size(100, 36)
+        Me.btn_stampa.TabIndex = 3
+        Me.btn_stampa.Text = "Stampa"
+        Me.btn_stampa.UseVisualStyleBackColor = True
+        '
+        'btn_chiudi
+        '
+        Me.btn_chiudi.Location = New System.Drawing.Point(760, 10)
+        Me.btn_chiudi.Name = "btn_chiudi"
+        Me.btn_chiudi.Size = New System.Drawing.Size(100, 36)
+        Me.btn_chiudi.TabIndex = 4
+        Me.btn_chiudi.Text = "Chiudi"
+        Me.btn_chiudi.UseVisualStyleBackColor = True
+        '
+        'griglia
+        '
+        Me.griglia.AllowUserToAddRows = False
+        Me.griglia.AllowUserToDeleteRows = False
+        Me.griglia.AllowUserToResizeRows = False
+        Me.griglia.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.griglia.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.griglia.Location = New System.Drawing.Point(6, 70)
+        Me.griglia.Name = "griglia"
+        Me.griglia.RowHeadersVisible = False
+        Me.griglia.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.griglia.Size = New System.Drawing.Size(860, 470)
+        Me.griglia.TabIndex = 5
         '
         'FrmFattureElenco
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(600, 200)
+        Me.BackColor = System.Drawing.Color.LightGray
+        Me.ClientSize = New System.Drawing.Size(872, 546)
+        Me.Controls.Add(Me.griglia)
+        Me.Controls.Add(Me.btn_chiudi)
+        Me.Controls.Add(Me.btn_stampa)
+        Me.Controls.Add(Me.ok)
+        Me.Controls.Add(Me.dalladata)
+        Me.Controls.Add(Label1)
+        Me.Controls.Add(Me.alladata)
+        Me.Controls.Add(Label2)
+        Me.KeyPreview = True
+        Me.MinimizeBox = False
         Me.Name = "FrmFattureElenco"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "FrmFattureElenco"
+        Me.Text = "Registro documenti emessi"
+        CType(Me.griglia, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents dalladata As Oleificio.TestoG
+    Friend WithEvents alladata As Oleificio.TestoG
+    Friend WithEvents ok As System.Windows.Forms.Button
+    Friend WithEvents btn_stampa As System.Windows.Forms.Button
+    Friend WithEvents btn_chiudi As System.Windows.Forms.Button
+    Friend WithEvents griglia As System.Windows.Forms.DataGridView
 End Class

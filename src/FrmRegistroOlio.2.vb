@@ -251,6 +251,11 @@ Partial Public Class frmRegistroOlio
                     Next
                 Next
             End If
+        ElseIf NonPulire Then
+            ' Duplicata come nuova: i campi restano, con un nuovo numero e non inviata.
+            NonPulire = False
+            Inviata.Checked = False
+            PrimoDisponibile()
         Else
             puliscicampi(Me)
         End If

@@ -541,6 +541,11 @@ Public Class FrmRegistroolioSilos
 
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' Ogni stampa, dell'anteprima e poi della stampante, riparte dal primo silos.
+        Id_stampa = 0
+    End Sub
+
     ''' <summary>
     ''' Prints one label per silo row whose id is above Id_stampa, six lines each: code, capacity,
     ''' category, oil type and two blank lines that act as a gap. Printer coordinates are in

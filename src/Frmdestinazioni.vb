@@ -223,8 +223,9 @@ Public Class Frmdestinazioni
     End Sub
 
     Private Sub Frmdestinazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The designer starts codicetemp at 100, so this change fires ValueChanged while codice is
-        ' still empty: nothing is saved and entry 1 is loaded.
+        ' The designer starts codicetemp at 100, so this change fires ValueChanged; codice is
+        ' emptied first, so nothing is saved and entry 1 is loaded.
+        codice.Text = ""
         codicetemp.Value = 1
     End Sub
 End Class

@@ -53,12 +53,12 @@ Partial Public Class Frmpartite
         ' columns exist, so they apply to these columns.
         grigliasilos.Rows.Clear()
         grigliasilos.ColumnCount = 0
-        grigliasilos.Columns.Add("Tipo", "Tipo")
+        grigliasilos.Columns.Add("tipo", "Tipo")
         grigliasilos.Columns.Add("codice", "Codice")
-        grigliasilos.Columns.Add("Quantità", "Quantità")
-        grigliasilos.Columns.Add("Residuo", "Residuo")
+        grigliasilos.Columns.Add("quantità", "Quantità")
+        grigliasilos.Columns.Add("residuo", "Residuo")
         grigliasilos.Columns("quantità").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        grigliasilos.Columns("Residuo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        grigliasilos.Columns("residuo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         LeggilarghezzaColonne(grigliasilos)
         TotGiacenzaSilos = 0
@@ -251,7 +251,7 @@ Partial Public Class Frmpartite
 
 
     Private Sub oliodepositatocopia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles oliodepositato.TextChanged
-        contenitore_TextChanged_1(contenitore, e)
+        contenitore_TextChanged(contenitore, e)
         Oliodepositatototale.Text = CdblX(oliodepositato.Text) + CdblX(oliodepositato1.Text)
     End Sub
 

@@ -239,12 +239,12 @@ Partial Public Class Frmpartite
         With apprefresh.griglia
             .RowCount = 0
             .ColumnCount = 0
-            .Columns.Add("Soggetto", "Soggetto")
+            .Columns.Add("soggetto", "Soggetto")
             .Columns.Add("codice", "Codice operazione")
-            .Columns.Add("Data", "Data")
+            .Columns.Add("data", "Data")
             .Columns.Add("Silos", "Silos")
-            .Columns.Add("Carico", "Olio Carico")
-            .Columns.Add("Scarico", "Olio Scarico")
+            .Columns.Add("carico", "Olio Carico")
+            .Columns.Add("scarico", "Olio Scarico")
 
 
             .Columns.Item("carico").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -90,7 +90,7 @@ Partial Public Class Frmpartite
     ''' <summary>
     ''' Runs on every activation, so focus returns to olivekg each time the form is brought back.
     ''' </summary>
-    Private Sub Frmpartite_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frmpartite_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         olivekg.Focus()
 
     End Sub
@@ -103,7 +103,7 @@ Partial Public Class Frmpartite
     ''' Prompts only when FlagChange is set. Yes saves through memorizza and keeps the form open if
     ''' that returns False. No closes without saving. Cancel keeps the form open.
     ''' </summary>
-    Private Sub Frmpartite_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frmpartite_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim risposta As MsgBoxResult
         If FlagChange = True Then
             risposta = MsgBox("Salvare le modifiche?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
@@ -127,19 +127,19 @@ Partial Public Class Frmpartite
         End If
     End Sub
 
-    Private Sub FrmClienti_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmClienti_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
         ' F9 runs the same path as the save button.
         If e.KeyCode = Keys.F9 Then Btn_Salva_Click(sender, e)
 
     End Sub
 
-    Private Sub Frmpartite_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Frmpartite_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Any typed character marks the form as changed. Nothing here resets the flag.
         FlagChange = True
     End Sub
 
-    Private Sub FrmClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim rs As New Recordset
         RiempiFile1()
         riempisilos()

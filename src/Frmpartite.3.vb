@@ -129,7 +129,7 @@ esci:
         f.Flag = 20
         With f.griglia
             .ColumnCount = 0
-            .Columns.Add("Id", "Id")
+            .Columns.Add("id", "Id")
             .Columns.Add("data", "data")
             .Columns.Add("N. partita", "N. partita")
             .Columns.Add("Kg. olive lavorazione", "Kg. olive lavorazione")
@@ -138,9 +138,9 @@ esci:
 
             .Columns.Add("Importo molenda", "Importo molenda")
             .Columns.Add("Importo acq. olio", "Importo acq. olio/olive")
-            .Columns.Add("Pagamento olio", "Pagamento olio/olive")
-            .Columns.Add("Causale", "Causale")
-            .Columns.Add("Note", "Note")
+            .Columns.Add("pagamento olio", "Pagamento olio/olive")
+            .Columns.Add("causale", "Causale")
+            .Columns.Add("note", "Note")
             .Columns("id").Visible = False
             .Columns("Kg. olive lavorazione").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("Kg. olive acquisto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -230,7 +230,7 @@ esci:
             f.griglia(3, y).Value = t
             f.griglia(4, y).Value = r
             f.griglia(5, y).Value = m
-            f.griglia("importo molenda", y).Value = Format(tol1, SFormato)
+            f.griglia("Importo molenda", y).Value = Format(tol1, SFormato)
             f.griglia("Importo acq. olio", y).Value = Format(tos1, SFormato)
             f.griglia("pagamento olio", y).Value = Format(tom, SFormato)
             y = y + 1
@@ -341,8 +341,9 @@ esci:
         Dim Name, source, destination As String
         If mylibreria.CdblX(idnum.Text) = 0 Then
             MsgBox("Scheda non salvata. Impossibile continuare", vbCritical)
+            Exit Sub
         End If
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         source = OpenFileDialog1.FileName
         Name = OpenFileDialog1.SafeFileName
         If source = "" Then Exit Sub

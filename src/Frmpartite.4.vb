@@ -53,7 +53,7 @@ Partial Public Class Frmpartite
 
         Dim Ritirato As New ADODB.Recordset
         'Imposta le colonne della datagrid e scarica gli oli dai prossimi
-        comboBoxColumnII.Name = "Codice"
+        comboBoxColumnII.Name = "codice"
         comboBoxColumnII.HeaderText = "Codice"
         comboBoxColumnII.MaxDropDownItems = 4
         comboBoxColumnII.Items.Clear()
@@ -85,8 +85,8 @@ Partial Public Class Frmpartite
         grigliabilancioolio.Columns.Add("id", "id")
         grigliabilancioolio.Columns.Add(comboBoxColumnII)
         grigliabilancioolio.Columns.Add("Descrizione", "Descrizione")
-        grigliabilancioolio.Columns.Add("Carico", "Carico")
-        grigliabilancioolio.Columns.Add("Scarico", "Scarico")
+        grigliabilancioolio.Columns.Add("carico", "Carico")
+        grigliabilancioolio.Columns.Add("scarico", "Scarico")
         grigliabilancioolio.Columns.Add(comboBoxColumn)
         grigliabilancioolio.Columns.Add("Tipo contenitore", "Tipo contenitore")
         grigliabilancioolio.Columns("codice").ReadOnly = False
@@ -125,7 +125,7 @@ Partial Public Class Frmpartite
                 .Rows.Add()
                 .Item("codice", Riga).Value = "T4"
                 .Item("scarico", Riga).Value = Oliodepositatototale.Text
-                .Item("CONTENITORE", Riga).Value = "1"
+                .Item("Contenitore", Riga).Value = "1"
             End If
 
         End With

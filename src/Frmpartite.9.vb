@@ -80,6 +80,8 @@ Partial Public Class Frmpartite
             imposta = Arrot(TotOlio * rs_progressivicollegata.Fields("AliquotaIvaSansa").Value / 100, NDec, 0)
             .Imposta1.Text = Format(imposta, SFormato)
             .totalefattura.Text = Format(TotOlio + imposta, SFormato)
+            .Totaleimposta.Text = .Imposta1.Text
+            RigaDocumento(RPT, .descrizione1.Text, "KG", .Quantita1.Text, v, TotOlio, .iva1.Text)
 
             Dim vv As String
             vv = ""

@@ -136,6 +136,8 @@ Public Class Frmsansa
     End Sub
 
     Private Sub SalvaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaToolStripButton.Click
+        ' F9 e la domanda alla chiusura salvano da qui.
+        Salvabutt_Click(sender, e)
     End Sub
 
 
@@ -425,11 +427,15 @@ Public Class Frmsansa
                 causaletrasporto.Text = rs.Fields("causaletrasporto").Value
                 causaletrasporto1.Text = rs.Fields("causaletrasporto1").Value
                 rs.Close()
+                Return
             Else
                 rs.Close()
 
             End If
         End If
+        ' Senza destinazione si svuotano le etichette stampate sul documento, come in Frmacqua.
+        dest.Text = ""
+        dest1.Text = ""
     End Sub
 
     Private Sub NuovoToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoToolStripButton.Click

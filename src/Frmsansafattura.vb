@@ -1,7 +1,7 @@
 Public Class Frmsansafattura
     Private Sub Frmsansafattura_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim recordset As ADODB.Recordset
-        Dalladata.Text = "01/" & Microsoft.VisualBasic.Right(Today, 5)
+        Dalladata.Text = "01/" & Microsoft.VisualBasic.Right(Today, 7)
         Alladata.Text = FineMese(Dalladata.Text)
         datafattura.Text = Today.ToShortDateString
         recordset = New ADODB.Recordset
@@ -216,6 +216,10 @@ Public Class Frmsansafattura
 
     End Sub
 
+
+    Private Sub BtnChiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChiudi.Click, ToolStripButton1.Click
+        Me.Close()
+    End Sub
 
     Public Sub New()
         Me.InitializeComponent()

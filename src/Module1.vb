@@ -204,9 +204,9 @@ Module Module1
         Dim DataScadenza As Date
         Dim rsPag As New Recordset
         griglia.Columns.Clear()
-        griglia.Columns.Add("Nrata", "N. rata")
-        griglia.Columns.Add("Scadenza", "Scadenza")
-        griglia.Columns.Add("Importo", "Importo")
+        griglia.Columns.Add("nrata", "N. rata")
+        griglia.Columns.Add("scadenza", "Scadenza")
+        griglia.Columns.Add("importo", "Importo")
 
         rsPag.Open("select * from Pagamento  where codice=" & codpag, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         griglia.Rows.Clear()
@@ -427,10 +427,10 @@ Module Module1
         mform.Lista.Rows.Clear()
         mform.Lista.ColumnCount = 2
         mform.Lista.Columns.Clear()
-        mform.Lista.Columns.Add("Codice", "Codice")
-        mform.Lista.Columns.Add("Giacenza", "Giacenza")
-        mform.Lista.Columns.Add("Residuo", "Residuo")
-        mform.Lista.Columns.Add("Capacità", "Capacità")
+        mform.Lista.Columns.Add("codice", "Codice")
+        mform.Lista.Columns.Add("giacenza", "Giacenza")
+        mform.Lista.Columns.Add("residuo", "Residuo")
+        mform.Lista.Columns.Add("capacità", "Capacità")
         mform.Lista.Columns.Add("tipo", "tipo")
         aa1 = -1
         Dim giacenza As Single = 0

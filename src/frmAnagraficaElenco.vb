@@ -104,7 +104,7 @@ avanticdapanciut:
             I = I + 1
             .Rows.Add()
             .Item(1, I).Value = "Totali"
-            .Item(8, I).Value = I - 2
+            .Item(8, I).Value = I - 1
             .Item(9, I).Value = tot_oliveentr
             .Item(10, I).Value = tot_olioprod
             ElencoForm.ShowDialog()

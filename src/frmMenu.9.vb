@@ -123,12 +123,13 @@ Partial Public Class frmmenu
             Do While Not rs.EOF
                 i = i + 1
                 .Rows.Add()
-                .Item("data", i).Value = Format$(rs.Fields("dataappuntamento").Value, "d")
-                .Item("orario", i).Value = rs.Fields("orainizio").Value & " - " & rs.Fields("orafine").Value
-                .Item("descrizione", i).Value = rs.Fields("cognome").Value & " " & rs.Fields("nome").Value & IIf(rs.Fields("cognome").Value & " " & rs.Fields("nome").Value <> "", vbCrLf, "") & rs.Fields("MOTIVO").Value
+                .Item("Data", i).Value = Format$(rs.Fields("dataappuntamento").Value, "d")
+                .Item("Orario", i).Value = rs.Fields("orainizio").Value & " - " & rs.Fields("orafine").Value
+                .Item("Descrizione", i).Value = rs.Fields("cognome").Value & " " & rs.Fields("nome").Value & IIf(rs.Fields("cognome").Value & " " & rs.Fields("nome").Value <> "", vbCrLf, "") & rs.Fields("MOTIVO").Value
                 rs.MoveNext()
             Loop
             rs.Close()
+            .AutoResizeRows()
         End With
         frm.ShowDialog()
         frm.Dispose()

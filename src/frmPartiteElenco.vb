@@ -172,6 +172,10 @@ Public Class frmPartiteElenco
         rsult.Close()
     End Sub
 
+    Private Sub btn_annulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_annulla.Click
+        Me.Close()
+    End Sub
+
 
     ''' <summary>
     ''' Goods-under-processing register, layout A. A milled batch takes a block of five rows.
@@ -246,7 +250,7 @@ Public Class frmPartiteElenco
                         .Item(9, i + 1).Value = "KG. " & Int(rs2.Fields("olivekg").Value * Parametri.Fields("Sansaperc").Value / 100)
                     End If
                 Else
-                    i = i + 1
+                    i = i + 5
                     .Rows.Add()
                     .Rows.Add()
                     .Rows.Add()
@@ -263,9 +267,9 @@ Public Class frmPartiteElenco
                         .Item(4, i).Value = "Sansa vergine d'oliva"
                         .Item(4, i + 1).Value = "KG. " & Int(rs2.Fields("olivekg").Value * Parametri.Fields("Sansaperc").Value / 100)
                     End If
-                    ' Together with the four added below, this puts i on the last of the eight
-                    ' rows, so the next batch starts after them.
-                    i = i + 2
+                    ' The discharge takes the block's last three rows. With the four added below,
+                    ' this puts i on the last of the eight rows.
+                    i = i - 2
                 End If
 
                 i = i + 4

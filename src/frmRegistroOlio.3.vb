@@ -79,8 +79,8 @@ Partial Public Class frmRegistroOlio
             FrmLista.Text = Testo
             FrmLista.Lista.Rows.Clear()
             FrmLista.Lista.ColumnCount = 0
-            FrmLista.Lista.Columns.Add("Descrizione", "descrizione")
-            FrmLista.Lista.Columns.Add("Giacenza", "Giacenza")
+            FrmLista.Lista.Columns.Add("descrizione", "Descrizione")
+            FrmLista.Lista.Columns.Add("giacenza", "Giacenza")
             FrmLista.Lista.Columns.Add("Spremituraafreddo", "Spremitura a freddo")
             FrmLista.Lista.Columns.Add("Estrattoafreddo", "Estratto a freddo")
             FrmLista.Lista.Columns.Add("biologico", "Biologico")

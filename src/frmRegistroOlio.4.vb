@@ -142,7 +142,7 @@ Partial Public Class frmRegistroOlio
     Private Sub GeneraNuovaRigaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GeneraNuovaRigaToolStripMenuItem.Click
         ' Only an entry that already has an id is changed; clearing id leaves every other field as
         ' it is.
-        If CdblX(id) <> 0 Then
+        If CdblX(id.Text) <> 0 Then
             If MsgBox("Attenzione, la registrazione corrente verrà inserita come nuova", MsgBoxStyle.Information + vbYesNo) = vbNo Then Exit Sub
             NonPulire = True
             id.Text = ""

@@ -754,14 +754,14 @@ Public Class frmRegistroOlioelenco
             .griglia.Columns.Add("id", "id")
             .griglia.Columns.Add("OperazioneData", "Data operazione")
             .griglia.Columns.Add("descrizioneprodotto", "Descrizione prodotto")
-            .griglia.Columns.Add("UM", "unità di misura")
-            .griglia.Columns.Add("Biologico", "Biologico")
+            .griglia.Columns.Add("Um", "unità di misura")
+            .griglia.Columns.Add("biologico", "Biologico")
             .griglia.Columns.Add("Convenzionale", "Convenzionale")
-            .griglia.Columns.Add("N. etichetta", "N. etichetta")
-            .griglia.Columns.Add("N. documento", "N. documento")
-            .griglia.Columns.Add("Ragione Sociale", "Ragione sociale")
-            .griglia.Columns.Add("Indirizzo", "Indirizzo")
-            .griglia.Columns.Add("Partitaiva", "Partita iva/Codice fiscale")
+            .griglia.Columns.Add("n. etichetta", "N. etichetta")
+            .griglia.Columns.Add("n. documento", "N. documento")
+            .griglia.Columns.Add("ragione sociale", "Ragione sociale")
+            .griglia.Columns.Add("indirizzo", "Indirizzo")
+            .griglia.Columns.Add("partitaiva", "Partita iva/Codice fiscale")
             .griglia.Columns(0).Visible = False
 
             LeggilarghezzaColonne(griglia)
@@ -833,8 +833,8 @@ Public Class frmRegistroOlioelenco
             Do Until rs.EOF
                 k = k + 1
                 .griglia.Rows.Add()
-                ' DataGridView column lookup by name ignores case, so "n. documento" finds the
-                ' column added as "N. documento".
+                ' Mono trova le colonne per nome solo con le stesse maiuscole: i nomi delle
+                ' colonne sono scritti come li leggono queste righe.
                 .griglia.Item("id", k).Value = rs.Fields("id").Value
 
 
@@ -906,14 +906,14 @@ Public Class frmRegistroOlioelenco
             .griglia.Columns.Add("id", "id")
             .griglia.Columns.Add("OperazioneData", "Data operazione")
             .griglia.Columns.Add("descrizioneprodotto", "Descrizione prodotto")
-            .griglia.Columns.Add("UM", "unità di misura")
-            .griglia.Columns.Add("Biologico", "Biologico")
+            .griglia.Columns.Add("Um", "unità di misura")
+            .griglia.Columns.Add("biologico", "Biologico")
             .griglia.Columns.Add("Convenzionale", "Convenzionale")
-            .griglia.Columns.Add("N. etichetta", "N. etichetta")
-            .griglia.Columns.Add("N. documento", "N. documento")
-            .griglia.Columns.Add("Ragione Sociale", "Ragione sociale")
-            .griglia.Columns.Add("Indirizzo", "Indirizzo")
-            .griglia.Columns.Add("Partitaiva", "Partita iva/Codice fiscale")
+            .griglia.Columns.Add("n. etichetta", "N. etichetta")
+            .griglia.Columns.Add("n. documento", "N. documento")
+            .griglia.Columns.Add("ragione sociale", "Ragione sociale")
+            .griglia.Columns.Add("indirizzo", "Indirizzo")
+            .griglia.Columns.Add("partitaiva", "Partita iva/Codice fiscale")
             .griglia.Columns(0).Visible = False
 
             LeggilarghezzaColonne(griglia)
@@ -1048,16 +1048,18 @@ Public Class frmRegistroOlioelenco
         el.griglia.Columns.Add("Carico sansa", "Carico sansa")
         el.griglia.Columns.Add("Scarico sansa", "Scarico sansa")
         el.griglia.Columns.Add("Giacenza", "Giacenza")
-
+        ' Mono trova le colonne per nome solo con le stesse maiuscole: i nomi passano in
+        ' minuscolo, come li leggono le righe sotto.
+        For Each c As DataGridViewColumn In el.griglia.Columns : c.Name = LCase(c.Name) : Next
 
         el.griglia.Columns.Item("id").Visible = False
 
 
-        el.griglia.Columns.Item("N. partita").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        el.griglia.Columns.Item("N. prog").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        el.griglia.Columns.Item("n. partita").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        el.griglia.Columns.Item("n. prog").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         el.griglia.Columns.Item("kg. olive").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        el.griglia.Columns.Item("Carico sansa").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        el.griglia.Columns.Item("carico sansa").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         el.griglia.Columns.Item("scarico sansa").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         el.griglia.Columns.Item("giacenza").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
@@ -1080,7 +1082,7 @@ Public Class frmRegistroOlioelenco
 
 
             el.griglia.Item("n. prog", k).Value = rs.Fields("operazionenumero").Value
-            el.griglia.Item("Operazione", k).Value = rs.Fields("codiceoperazione").Value
+            el.griglia.Item("operazione", k).Value = rs.Fields("codiceoperazione").Value
             el.griglia.Item("giustificativo numero", k).Value = rs.Fields("giustificativonumero").Value
 
 

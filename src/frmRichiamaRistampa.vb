@@ -211,13 +211,14 @@ Public Class frmRichiamaRistampa
             griglia.Columns("NettoDaPagare").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             ' Column 0 holds the document id. The other handlers read it as Cells(0), so it must
             ' stay first.
+            ' Mono trova le colonne per nome solo con le stesse maiuscole: i nomi passano in
+            ' maiuscolo, come li leggono le righe sotto.
+            For Each c As DataGridViewColumn In griglia.Columns : c.Name = UCase(c.Name) : Next
             griglia.Columns("ID").Visible = False
             r = -1
             Do Until .EOF
                 r = r + 1
                 griglia.Rows.Add()
-                ' Column names are matched case-insensitively, so "ID" finds the column added as
-                ' "id".
                 griglia.Item("ID", r).Value = !Id.Value
                 griglia.Item("TIPODOCUMENTO", r).Value = !TipoDocumento.Value
                 griglia.Item("DATADOC", r).Value = Format(!DataDoc.Value, "d")
@@ -232,9 +233,8 @@ Public Class frmRichiamaRistampa
 
     Private Sub frmRichiamaRistampa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim rs As New ADODB.Recordset
-        ' This keeps the last five characters of the short date after "01/". With a dd/MM/yy
-        ' format, 15/03/24 gives 01/03/24.
-        dalladata.Text = "01/" & Microsoft.VisualBasic.Right(Today.ToShortDateString, 5)
+        ' The first day of the current month: "01/" and the month and year of the short date.
+        dalladata.Text = "01/" & Microsoft.VisualBasic.Right(Today.ToShortDateString, 7)
         alladata.Text = Today.ToShortDateString
         tipodocumento.Items.Clear()
         ' The leading empty entry lets the filter be cleared. An empty type adds no condition to
@@ -274,12 +274,12 @@ Public Class frmRichiamaRistampa
 
             .Columns.Add("id", "id")
             .Columns.Add("codice", "codice")
-            .Columns.Add("Descrizione", "Descrizione")
-            .Columns.Add("UM", "UM")
+            .Columns.Add("descrizione", "Descrizione")
+            .Columns.Add("um", "UM")
             .Columns.Add("Quantita", "Quantità")
-            .Columns.Add("Prezzo", "Prezzo U.")
-            .Columns.Add("Sconto1", "Sconto 1")
-            .Columns.Add("Sconto2", "Sconto 2")
+            .Columns.Add("prezzo", "Prezzo U.")
+            .Columns.Add("sconto1", "Sconto 1")
+            .Columns.Add("sconto2", "Sconto 2")
             .Columns.Add("Prezzo tot.", "Prezzo tot.")
             .Columns.Add("codiceiva", "Iva")
             .Columns(0).Visible = False

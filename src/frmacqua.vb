@@ -85,7 +85,7 @@ Public Class Frmacqua
         Dim MyC As Control
         For Each MyC In Container.Controls
             ' Clearing text raises TextChanged on each control. Clearing destinazione empties dest
-            ' and dest1, clearing Vettore resets ncopie, and clearing Idnum performs no query
+            ' and dest1, clearing a set Vettore resets ncopie, and clearing Idnum performs no query
             ' because its value is 0.
             If TypeOf MyC Is TextBox Or TypeOf MyC Is TestoG Then
                 With MyC
@@ -97,6 +97,8 @@ Public Class Frmacqua
         ' Short date with a two-digit year. Example: "14/03/2024" becomes "14/03/" + "24", giving
         ' "14/03/24".
         Data.Text = Strings.Left(Today, 6) + Strings.Right(Today, 2)
+        ' Vettore ora è vuoto: vale il numero di copie dei parametri.
+        ncopie.Text = Parametri!NCopieDoc.Value
 
         MyFlagCambiato = False
 
@@ -166,8 +168,8 @@ Public Class Frmacqua
     End Sub
 
     Private Sub SalvaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaToolStripButton.Click
-
-
+        ' F9 e la domanda alla chiusura salvano da qui.
+        Salvabutt_Click(sender, e)
     End Sub
 
     Private Sub Id_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Idnum.TextChanged

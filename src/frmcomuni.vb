@@ -68,11 +68,22 @@ Public Class frmcomuni
 
     Private Sub griglia_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles griglia.UserDeletingRow
         If MsgBox("Sei sicuro di eliminare la riga selezionata?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Conn.Execute("delete from " & mytabella & " where id=" & CdblX(griglia.Rows(e.Row.Index).Cells("id").Value))
+            Conn.Execute("delete from " & mytabella & " where idcomune=" & CdblX(griglia.Rows(e.Row.Index).Cells("idcomune").Value))
         Else
             ' Answering No keeps the row in the grid and in the database.
             e.Cancel = True
         End If
+    End Sub
+
+    ' Mono non alza UserDeletingRow col tasto Canc (toglie solo la riga dalla griglia): conferma ed
+    ' eliminazione passano di qui; la selezione vuota ferma la sua rimozione, Handled quella di .NET.
+    Private Sub griglia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles griglia.KeyDown
+        If e.KeyCode <> Keys.Delete OrElse griglia.CurrentRow Is Nothing OrElse griglia.CurrentRow.IsNewRow Then Exit Sub
+        Dim r As New DataGridViewRowCancelEventArgs(griglia.CurrentRow)
+        griglia_UserDeletingRow(griglia, r)
+        If Not r.Cancel Then griglia.Rows.Remove(r.Row)
+        griglia.ClearSelection()
+        e.Handled = True
     End Sub
 
     Private Sub griglia_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles griglia.CellContentClick

@@ -117,12 +117,12 @@ Partial Public Class frmfattura
                 Dim stringaricerca As String
                 ' Entries match on "number/letter", the same last two characters of the date text
                 ' and the same document type. Quotes are doubled for the SQL literal.
-                stringaricerca = " from Partitario where numdoc='" & Replace(Nfattura.Text, "'", "''") & "/" & Replace(LETTERA.Text, "'", "''") & "' and right(data,2)=right('" & Replace(datafattura.Text, "'", "''") & "',2) and Tipodocumento = '" & Replace(dizione.Text, "'", "''") & "'"
+                stringaricerca = " from Partitario where numdoc='" & Replace(Nfattura.Text, "'", "''") & "/" & Replace(LETTERA.Text, "'", "''") & "' and right(data,2)=right('" & Replace(datafattura.Text, "'", "''") & "',2) and Tipodocumento = '" & Replace(FlagProvenienza, "'", "''") & "'"
 
                 rec_verificanumero.Open("Select * " & stringaricerca, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If rec_verificanumero.BOF = False Then
-                    rec_verifica_produttori.Open("select * from produttori where id=" & rec_verificanumero.Fields("idCliente").Value, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    rec_verifica_produttori.Open("select * from produttori where idnum=" & rec_verificanumero.Fields("idanagrafica").Value, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     Dim msg_verifica_partitario As String
                     msg_verifica_partitario = "Attenzione, numero fattura già presente in partitario, associato al cliente "
                     msg_verifica_partitario = msg_verifica_partitario + rec_verifica_produttori.Fields("cognome").Value & " " & rec_verifica_produttori.Fields("nome").Value & ", sovrascrivo?"
@@ -253,7 +253,7 @@ Partial Public Class frmfattura
     ''' null counting as 0. For example, with A, B, C and C current, the result is A with A's number
     ''' + 1. If the current letter is not found, nothing changes.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim rec As New ADODB.Recordset
         rec.Open("select * from Progressivi1 WHERE TIPO='" & Replace(FlagProvenienza, "'", "''") & "' order by lettera", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         While rec.EOF = False

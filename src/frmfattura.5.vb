@@ -8,7 +8,7 @@ Partial Public Class frmfattura
 #Region "documenmto"
 
 #Region "Stampa"
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' These three statics survive between PrintPage calls. Ndoc holds the id of the last row
         ' printed, so the next page resumes after it, and numpag counts pages within one print
         ' job.
@@ -258,7 +258,7 @@ Partial Public Class frmfattura
 
             imp1 = sz.Height 'setta l'altezza del font da stampare
             y = NullotoVuoto(rs.Fields("codice").Value)
-            e.Graphics.DrawString(y, wf, Brushes.Black, New RectangleF(Dammi(150).x, f, ((CSng(Dammi(151).x) - CSng(Dammi(150).x) - 3) * s), imp1))
+            e.Graphics.DrawString(y, wf, Brushes.Black, New RectangleF(Dammi(150).x * s, f, ((CSng(Dammi(151).x) - CSng(Dammi(150).x) - 3) * s), imp1))
             Dim dl As Single = (Dammi(152).x - Dammi(151).x - 4) * s ''setta la posizione
 
             wf = New Font("Arial", Dammi(151).car, FontStyle.Regular)  ''DESCRIZIONE

@@ -112,7 +112,7 @@ Partial Public Class frmfattura
     Private Sub aspettoesteriore_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aspettoesteriore.TextChanged
 
     End Sub
-    Private Sub bancaappoggio_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub bancaappoggio_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles bancaappoggio.KeyDown
         If e.KeyCode = Keys.F2 Then
             TabellaDistinct(sender, "fatture1", "", True, "")
         End If
@@ -120,7 +120,7 @@ Partial Public Class frmfattura
     Private Sub bancaappoggio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub dativettore_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dativettore_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles vettore.KeyDown
         If e.KeyCode = Keys.F2 Then
             TabellaDistinct(sender, "fatture1", "", True, "")
         End If
@@ -138,5 +138,97 @@ Partial Public Class frmfattura
     End Sub
     Private Sub LETTERA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LETTERA.TextChanged
 
+    End Sub
+
+    Dim Pronto As Boolean = False
+
+    ''' <summary>
+    ''' Un documento salvato (idfattura dato da frmRichiamaRistampa) rilegge la sua testata, così la
+    ''' ristampa tiene tipo, numero, lettera e data; uno nuovo prende il cliente dallo scarico. Poi
+    ''' i totali delle righe in vendite e le scadenze.
+    ''' </summary>
+    Private Sub frmfattura_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim rs As New Recordset
+        ' Mono trova le colonne per nome solo con le stesse maiuscole: i nomi della griglia iva
+        ' passano in minuscolo, come li leggono i calcoli, il salvataggio e la stampa.
+        For Each c As DataGridViewColumn In grigliaiva.Columns : c.Name = LCase(c.Name) : Next
+        rs.Open("select * from fatture1 where id=" & CdblX(idfattura.Text), Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+        If Not rs.BOF Then
+            FlagProvenienza = rs.Fields("tipodocumento").Value
+            LeggiCampiToForm(rs, Me)
+            idcliente.Text = rs.Fields("idanagrafica").Value
+            Nfattura.Text = rs.Fields("numdoc").Value
+            datafattura.Text = Format(rs.Fields("datadoc").Value, "dd/MM/yyyy")
+            idagente.Text = zerotoVuoto(rs.Fields("codagente").Value)
+            idcausale.Text = rs.Fields("idcausaletrasporto").Value
+            If IsDate(rs.Fields("datapartenza").Value) Then dataritiro.Text = Format(rs.Fields("datapartenza").Value, "dd/MM/yyyy")
+            oraritiro.Text = rs.Fields("orapartenza").Value
+            memorizza.Checked = rs.Fields("memorizzainpartitario").Value
+            stampacodice.Checked = rs.Fields("stampacodiciarticolo").Value
+            opt_mittente.Checked = rs.Fields("trasportoacura").Value = 1
+            opt_destinatario.Checked = rs.Fields("trasportoacura").Value = 2
+            opt_vettore.Checked = rs.Fields("trasportoacura").Value = 3
+        ElseIf myform IsNot Nothing Then
+            idcliente.Text = myform.idanagrafica.Text
+        End If
+        rs.Close()
+        If dizione.Text = "" Then dizione.Text = IIf(FlagProvenienza = "DDT", "DOCUMENTO DI TRASPORTO", "FATTURA")
+        If CdblX(Ncopie.Text) = 0 Then Ncopie.Text = Nulloto0(Parametri.Fields("ncopiedoc").Value)
+        calcoliiniziali()
+        calcoli()
+        Pronto = True
+        idpagamento_TextChanged(idpagamento, e)
+    End Sub
+
+    ''' <summary>
+    ''' Descrizione del pagamento e rate (CalcoloScadenze) sul netto da pagare, a ogni cambio di
+    ''' pagamento, netto o data.
+    ''' </summary>
+    Private Sub idpagamento_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles idpagamento.TextChanged, nettodapagare.TextChanged, datafattura.TextChanged
+        If Not Pronto Then Exit Sub
+        Dim rs As New Recordset
+        rs.Open("select * from pagamento where codice=" & CdblX(idpagamento.Text), Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+        modpag.Text = If(rs.BOF, "", NullotoVuoto(rs.Fields("descrizione").Value))
+        rs.Close()
+        nettodapagare1.Text = Format(CdblX(nettodapagare.Text), SFormato)
+        CalcoloScadenze(datafattura.Text, CdblX(nettodapagare.Text), CdblX(idpagamento.Text), grigliascadenze)
+    End Sub
+
+    Private Sub idcliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles idcliente.KeyDown
+        If e.KeyCode = Keys.F2 Then TabellaAnagrafica(idcliente)
+    End Sub
+
+    Private Sub idcliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles idcliente.TextChanged
+        Dim rs As New Recordset
+        rs.Open("select * from produttori where idnum=" & Val(idcliente.Text), Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+        If rs.BOF Then
+            cliente_d.Text = ""
+        Else
+            cliente_d.Text = Trim(rs.Fields("cognome").Value & " " & rs.Fields("nome").Value) & vbCrLf & rs.Fields("indirizzo").Value & vbCrLf & rs.Fields("cap").Value & " " & rs.Fields("città").Value & " " & rs.Fields("provincia").Value
+        End If
+        rs.Close()
+    End Sub
+
+    ''' <summary>La causale di trasporto 1, 2 o 3 è una delle voci di TipoDasVettore.</summary>
+    Private Sub idcausale_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles idcausale.TextChanged
+        causale_d.Text = If(Val(idcausale.Text) >= 1 And Val(idcausale.Text) <= 3, TipoDasVettore(Val(idcausale.Text) - 1), "")
+    End Sub
+
+    Private Sub btn_salvanonstampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_salvanonstampa.Click
+        SalvaNonStampa = True
+        btn_stampa_Click(sender, e)
+        SalvaNonStampa = False
+    End Sub
+
+    Private Sub btn_chiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_chiudi.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim f As New FrmAnagrafica
+        f.idnum.Text = idcliente.Text
+        f.ShowDialog()
+        f.Dispose()
+        idcliente_TextChanged(idcliente, e)
     End Sub
 End Class

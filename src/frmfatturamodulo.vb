@@ -21,7 +21,7 @@ Public Class frmfatturamodulo
     ''' </summary>
     Private Sub frmSchedaMolitura_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If IO.File.Exists(My.Application.Info.DirectoryPath & "\logo.png") Then
-            Dim logo1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\logo.png")
+            Dim logo1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/logo.png") ' "/": libgdiplus apre il file senza MONO_IOMAP
         End If
         Try
             PrintDocument1.DefaultPageSettings.Landscape = False
@@ -41,6 +41,7 @@ Public Class frmfatturamodulo
         Me.Close()
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PaginaInPunti(sender, e)
         'fattura con intestazione e calcoli 
         Static pnPages As Short = 0
 
@@ -297,7 +298,7 @@ Public Class frmfatturamodulo
         'intestazione
         sv.ReportViewer1.LocalReport.SetParameters(New Microsoft.Reporting.WinForms.ReportParameter("intestazione", Intestazione1.Text & vbCrLf & Intestazione2.Text))
         'inserisci immagine
-        Dim Logom As String = My.Application.Info.DirectoryPath & "\logo.png"
+        Dim Logom As String = My.Application.Info.DirectoryPath & "/logo.png"
         If System.IO.File.Exists(Logom) = True Then
             Dim Logo As Image = Image.FromFile(Logom)
             ' The report gets the logo as a file URI. It loads only because external images were

@@ -9,30 +9,30 @@ Partial Public Class frmmenu
             .Rows.Clear()
             .Columns.Clear()
             .Columns.Add("id", "id")
-            .Columns.Add("Databoll", "Data")
+            .Columns.Add("databoll", "Data")
             .Columns.Add("progressivo", "Num.")
-            .Columns.Add("Olivekg", "Kg.olive")
+            .Columns.Add("olivekg", "Kg.olive")
 
-            .Columns.Add("Oliokg", "Kg.olio")
+            .Columns.Add("oliokg", "Kg.olio")
 
-            .Columns.Add("Cognomenome", "Cognome e nome")
+            .Columns.Add("cognomenome", "Cognome e nome")
             .Columns.Add("NumFattu", "N.Fattura")
             .Columns.Add("autofattura", "N.a.sansa")
             .Columns.Add("numautofattolio", "N.a.olio")
             .Columns.Add("ddtnumolio", "N.entr.olive")
             .Columns.Add("Olioacquistatoctrasferimento", "Olio trasf.")
-            .Columns.Add("Note", "Note")
+            .Columns.Add("note", "Note")
 
-            .Columns.Add("Ricavo prod.", "Ricavo prod.")
-            .Columns.Add("Costo prod.", "Costo prod.")
+            .Columns.Add("ricavo prod.", "Ricavo prod.")
+            .Columns.Add("costo prod.", "Costo prod.")
             LeggilarghezzaColonne(griglia)
             For Each colonna As DataGridViewColumn In .Columns
                 ' Every column starts read-only; only Note is reopened for editing.
                 colonna.ReadOnly = True
             Next
-            .Columns("NOTE").ReadOnly = False
+            .Columns("note").ReadOnly = False
 
-            .Columns("PROGREssivo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns("progressivo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns("olivekg").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("oliokg").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("Olioacquistatoctrasferimento").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -69,7 +69,7 @@ Partial Public Class frmmenu
                 .Item("progressivo", Riga).Value = Rs.Fields("progressivo").Value
                 .Item("olivekg", Riga).Value = Rs.Fields("olivekg").Value
                 lKgOlive += Rs.Fields("olivekg").Value
-                .Item("OlioKg", Riga).Value = Rs.Fields("OlioKg").Value
+                .Item("oliokg", Riga).Value = Rs.Fields("OlioKg").Value
                 lKgOlio += Rs.Fields("OlioKg").Value
                 .Item("cognomenome", Riga).Value = Rs.Fields("Cognome").Value & " " & Rs.Fields("Nome").Value
                 .Item("NumFattu", Riga).Value = Rs.Fields("NumFattu").Value

@@ -88,7 +88,7 @@ Partial Public Class frmmenu
     End Sub
 
 
-    Private Sub ToolStripButton18_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton18.Click
+    Private Sub ToolStripButton18_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton18.Click, EsciToolStripMenuItem.Click
         Close()
     End Sub
 

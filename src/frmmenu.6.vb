@@ -269,6 +269,14 @@ Partial Public Class frmmenu
         frm.Dispose()
     End Sub
 
+    ''' <summary>Fattura immediata: lo scarico con il tipo documento già scelto; da lì il documento.</summary>
+    Private Sub EmissioneFatturaDirettaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmissioneFatturaDirettaToolStripMenuItem.Click
+        Dim Fn As New frmMagazzinoScarico
+        Fn.tipodocumento.Text = "IMMEDIATA"
+        Fn.ShowDialog()
+        Fn.Dispose()
+    End Sub
+
     Private Sub TotaliToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TotaliToolStripMenuItem.Click
         Dim frm As New frmtotali
         frm.ShowDialog()
@@ -375,9 +383,7 @@ Partial Public Class frmmenu
     Private Sub OperazioniDiRegistroOlioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OperazioniDiRegistroOlioToolStripMenuItem.Click
         Dim frm As New frmlogin1
         frm.ShowDialog()
-        ' This gate checks LoginSucceeded, while the archive resets and parameter menus check
-        ' loginresponse.
-        If Not LoginSucceeded Then Exit Sub
+        If Not loginresponse Then Exit Sub
         If MsgBox("Sei sicuro di rendere le operazioni registro olio non 'INVIATE'. Al prossimo invio al SIAN verranno rinviate tutte?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
             ' All oil-register operations lose their sent flag, so the next SIAN export sends
             ' every one again.
@@ -391,7 +397,7 @@ Partial Public Class frmmenu
     Private Sub AnagraficaProduttoriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnagraficaProduttoriToolStripMenuItem.Click
         Dim frm As New frmlogin1
         frm.ShowDialog()
-        If Not LoginSucceeded Then Exit Sub
+        If Not loginresponse Then Exit Sub
         If MsgBox("Sei sicuro di rendere le anagrafiche produttori non 'INVIATE'. Al prossimo invio al SIAN verranno rinviate tutte?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
             ' All producers lose their sent flag and are re-sent at the next SIAN export.
             Conn.Execute("update produttori set inviata=false")

@@ -54,7 +54,11 @@ Partial Public Class frmmenu
     End Sub
 
     Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
-
+        ' Compatta l'archivio con il mezzo del suo motore (VACUUM: riscrive il file senza lo spazio libero).
+        Me.Cursor = Cursors.WaitCursor
+        Conn.Execute("VACUUM")
+        Me.Cursor = Cursors.Default
+        MsgBox("Operazione completata", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
     End Sub
 
     Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
@@ -113,7 +117,9 @@ Partial Public Class frmmenu
     End Sub
 
     Private Sub ToolStripButton3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        If IO.Directory.Exists(PercorsoArchivio & "\export") Then Process.Start(PercorsoArchivio & "\export")
+        ' Apre la cartella col programma del desktop (xdg-open: Process.Start di una cartella non la
+        ' apre sotto Mono).
+        If IO.Directory.Exists(PercorsoArchivio & "\export") Then Process.Start("xdg-open", """" & PercorsoArchivio & "/export""")
     End Sub
 
     Private Sub CalcoloCodiceFiscaleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalcoloCodiceFiscaleToolStripMenuItem.Click

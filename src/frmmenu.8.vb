@@ -116,8 +116,9 @@ Partial Public Class frmmenu
     End Sub
 
     Private Sub LeggiGuidaUploadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeggiGuidaUploadToolStripMenuItem.Click
-        ' Process.Start with an address opens it in the system's default handler.
-        System.Diagnostics.Process.Start("http://www.softwarehouse.example/download/Guida_upload_registro_olio v2.5.pdf")
+        ' Apre l'indirizzo col programma del desktop (xdg-open: Process.Start di un indirizzo non lo apre
+        ' sotto Mono).
+        System.Diagnostics.Process.Start("xdg-open", """http://www.softwarehouse.example/download/Guida_upload_registro_olio v2.5.pdf""")
     End Sub
 
     Private Sub AnagraficaAConvenzionaleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnagraficaAConvenzionaleToolStripMenuItem.Click
@@ -307,14 +308,16 @@ Partial Public Class frmmenu
                 contatore = contatore + 1
                 .Rows.Add()
 
-                .Item("orario", contatore).Value = rec.Fields("orainizio").Value & " - " & rec.Fields("orafine").Value
-                .Item("descrizione", contatore).Value = rec.Fields("cognome").Value & " " & rec.Fields("nome").Value & IIf(rec.Fields("cognome").Value & " " & rec.Fields("nome").Value <> "", vbCrLf & "", "") & rec.Fields("MOTIVO").Value
+                .Item("Orario", contatore).Value = rec.Fields("orainizio").Value & " - " & rec.Fields("orafine").Value
+                .Item("Descrizione", contatore).Value = rec.Fields("cognome").Value & " " & rec.Fields("nome").Value & IIf(rec.Fields("cognome").Value & " " & rec.Fields("nome").Value <> "", vbCrLf & "", "") & rec.Fields("MOTIVO").Value
 
                 rec.MoveNext()
             End While
 
 
             rec.Close()
+            ' Mono non riadatta l'altezza delle righe quando cambia il valore: la descrizione va a capo.
+            .AutoResizeRows()
         End With
         elenco.ShowDialog()
         elenco.Dispose()
@@ -340,7 +343,7 @@ Partial Public Class frmmenu
             If Not IO.Directory.Exists(My.Application.Info.DirectoryPath & "\filecampione") Then
                 IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\filecampione")
             End If
-            percorso = "Reportfatturamolitura.rdlc"
+            percorso = "reportfatturamolitura.rdlc"
             ' The report goes to the application folder, while the Excel model goes to its
             ' filecampione subfolder.
             ftpObj.Download(myftppath & "/" & percorso, My.Application.Info.DirectoryPath & "\" & percorso, 1)

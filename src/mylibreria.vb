@@ -187,14 +187,14 @@ Public Module mylibreria
         Return Nothing
     End Function
 
-    ''' <summary>Copies every field that both records have, except the keys id and idnum.</summary>
+    ''' <summary>Copies every field that both records have, except the keys id and idnum; of two same-named fields (a join) the first.</summary>
     Public Sub CopiaRecord(ByVal origine As ADODB.Recordset, ByVal destinazione As ADODB.Recordset)
         Dim nomi As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         For Each f As ADODB.Field In destinazione.Fields
             nomi.Add(f.Name)
         Next
         For Each f As ADODB.Field In origine.Fields
-            If nomi.Contains(f.Name) AndAlso Not IsChiave(f.Name) Then destinazione.Fields(f.Name).Value = f.Value
+            If nomi.Remove(f.Name) AndAlso Not IsChiave(f.Name) Then destinazione.Fields(f.Name).Value = f.Value
         Next
     End Sub
 
@@ -353,6 +353,17 @@ Public Module mylibreria
     Public Dammi(899) As RecordModulo
     Public DammiX As Single
     Public DammiY As Single
+
+    ''' <summary>
+    ''' Da chiamare in testa a una pagina disegnata in centesimi di pollice: sulla stampante (non in
+    ''' anteprima) libgdiplus pone il testo alle coordinate come fossero punti, le linee in centesimi;
+    ''' la pagina passa in punti con scala 0,72, così testo e linee coincidono (il testo esce al 72%).
+    ''' </summary>
+    Public Sub PaginaInPunti(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        If CType(sender, PrintDocument).PrintController.IsPreview Then Exit Sub
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+    End Sub
 
     ''' <summary>Page units per millimetre for the graphics' current page unit and scale.</summary>
     Private Function UnitaPerMm(ByVal g As Graphics) As Single

@@ -69,7 +69,7 @@ create table chiamatehome (id INTEGER PRIMARY KEY AUTOINCREMENT, idcliente INTEG
         Check.Throws(Sub() Conn.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=123;DBQ=/tmp/nessuno.mmd"), "missing archive")
     End Sub
 
-    ' & with Null as "", like, #date#, datevalue, date()-5 and first, right of a date, isdate and ?.
+    ' & with Null as "", like, #date#, datevalue, date()-5 and first (Format of it), right of a date, isdate and ?.
     <Test>
     Public Sub SqlTestiEDate()
         Dim Conn = Archivio()
@@ -85,6 +85,7 @@ create table chiamatehome (id INTEGER PRIMARY KEY AUTOINCREMENT, idcliente INTEG
         rs.Open("select count(*) as t,first(operazionedata) as d from registroolio where not inviata and operazionedata<date()-5", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Check.Equal(1, rs!t.Value, "date()-5")
         Check.Equal(Today.AddDays(-10), rs!d.Value, "first() as Date")
+        Check.Equal(Today.AddDays(-10).ToShortDateString, Format(rs!d, "d"), "Format of a Field")
         rs.Close()
         Check.Equal("5/A", Valori(Conn, "select numero from fatture where true and right(data,2)=right('31/12/2010',2)"), "right of a date")
         Dim cmd As New ADODB.Command
@@ -133,6 +134,7 @@ create table fatturedett (id INTEGER PRIMARY KEY AUTOINCREMENT, descrizione TEXT
         rs.Close()
         Conn.Execute("alter table partite add column [oliodepositato] single")
         Conn.Execute("alter table partite add column origineolive integer")
+        Conn.Execute("alter table partite add column flagbiologico bit")
         Check.Throws(Sub() Conn.Execute("alter table partite add column [oliodepositato] single"), "column exists")
         Conn.Execute("alter table fatturedett alter column [descrizione] memo")
         Conn.Execute("alter table partite drop CONSTRAINT progressivo1")
@@ -145,6 +147,7 @@ create table fatturedett (id INTEGER PRIMARY KEY AUTOINCREMENT, descrizione TEXT
         rs.Close()
         rs.Open("select * from partite", Conn, 3, 3)
         Check.IsTrue(rs!oliodepositato.Type = 4 AndAlso rs!origineolive.Type = 3 AndAlso rs.RecordCount = 2, "Jet's integer is a Long; rows kept")
+        Check.Equal(False, rs!flagbiologico, "a new Yes/No is No")
         rs.Close()
         Dim altro = NuovoArchivio()
         Conn.Execute("select * into produttori from [;database=" & altro.Replace("/", "\") & ";pwd=123].produttori")
@@ -244,6 +247,22 @@ create table fatturedett (id INTEGER PRIMARY KEY AUTOINCREMENT, descrizione TEXT
     End Sub
 
     ' DAO: the table list of frmmenu.6 and the relation lookup of frmmenu.5.
+    ' A table without a key (configurazione, progressivi) stays writable through an open
+    ' recordset after another statement changed its row, as with Jet's bookmarks.
+    <Test>
+    Public Sub AggiornaTabellaSenzaChiave()
+        Dim conn = Archivio("create table progressivi (campagna TEXT COLLATE NOCASE, partita INT); insert into progressivi values ('2010', 7);")
+        Dim rs As New ADODB.Recordset
+        rs.Open("select * from progressivi where campagna='2010'", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        conn.Execute("update progressivi set partita=9")
+        rs!partita.Value = rs!partita.Value + 1
+        rs.Update()
+        Dim rs2 As New ADODB.Recordset
+        rs2.Open("select * from progressivi", conn)
+        Check.Equal(8, CInt(rs2!partita.Value), "partita")
+        Check.Equal(1, rs2.RecordCount, "righe")
+    End Sub
+
     <Test>
     Public Sub DaoTabelle()
         Dim f = NuovoArchivio()

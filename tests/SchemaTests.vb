@@ -1,6 +1,5 @@
 ' Tests of the archive's schema and seed (src/oleifici.sql) through the ADODB stand-in: the start's
 ' reads, the columns the code names, and frmmenu.5's "Adegua tabelle" on a fresh archive.
-Imports System.Text.RegularExpressions
 Imports Oleificio
 
 Public Class SchemaTests
@@ -74,25 +73,46 @@ Public Class SchemaTests
         Next
     End Sub
 
-    ' frmmenu.5's statements run on a fresh archive: only "already there" errors, data and columns kept.
+    ' frmmenu.5's "Adegua tabelle" on a fresh archive with importoleificio beside it, in a child process
+    ' (it ends with End): the missing reference table is copied in, data, columns and relation kept;
+    ' then "Compatta database".
     <Test>
     Public Sub AdeguaTabelleSuArchivioNuovo()
-        Dim dir = New IO.DirectoryInfo(AppContext.BaseDirectory)
-        While Not IO.File.Exists(IO.Path.Combine(dir.FullName, "src", "frmmenu.5.vb"))
-            dir = dir.Parent
-        End While
-        Archivio.Nuovo()
+        Dim figlio = Environment.GetEnvironmentVariable("OLEIFICIO_ADEGUA")
+        If figlio IsNot Nothing Then
+            Archivio.Nuovo()
+            Module1.PercorsoArchivio = figlio
+            Using d As New Dialoghi()
+                Call New frmmenu().AdeguaTabelleToolStripMenuItem.PerformClick()
+            End Using
+            Return
+        End If
+        Dim dir = Archivio.Nuovo()
+        IO.File.Copy(dir & "/oleifici.mmd", dir & "/importoleificio.mdb")
+        Module1.Conn.Execute("drop table statiesterialfa")
+        Module1.Conn.Execute("insert into partite (idnum, progressivo, campagna) values (3, 1, '" & Today.Year & "')")
+        Module1.Conn.Execute("insert into fatture (idpartita) values (3)")
+        Module1.Conn.Close()
+        Dim psi As New ProcessStartInfo(Process.GetCurrentProcess().MainModule.FileName, """" & GetType(SchemaTests).Assembly.Location & """ SchemaTests.AdeguaTabelleSuArchivioNuovo") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("OLEIFICIO_ADEGUA") = dir
+        Dim p = Process.Start(psi), uscita = p.StandardOutput.ReadToEndAsync()
+        If Not p.WaitForExit(120000) Then p.Kill()
+        Check.IsFalse(uscita.Result.Contains(" passed"), "End dopo il messaggio: " & uscita.Result)
+        Module1.Conn.Open(Module1.Connessionestringa)
         Dim Conn = Module1.Conn
-        For Each m As Match In Regex.Matches(IO.File.ReadAllText(IO.Path.Combine(dir.FullName, "src", "frmmenu.5.vb")), "^\s*Conn\.Execute\(""((?:[^""]|"""")*)""\)", RegexOptions.Multiline)
-            Try
-                Conn.Execute(m.Groups(1).Value.Replace("""""", """"))
-            Catch ex As Exception
-                Check.IsTrue(Regex.IsMatch(ex.Message, "duplicate column|already exists|more than one primary key|no such constraint"), m.Groups(1).Value & ": " & ex.Message)
-            End Try
-        Next
         ColonneUsate(Conn)
         Dim Parametri = Apri(Conn, "select * from configurazione")
         Check.Equal(CStr(Today.Year), Parametri.Fields("campagna").Value, "campagna kept")
         Check.Equal(6, Parametri.Fields("DimCarRegOlio").Value, "DimCarRegOlio")
+        Check.Equal(3, Archivio.Valore("select count(*) from statiesterialfa where paese in ('Francia', 'Germania', 'Grecia')"), "importoleificio")
+        Conn.Execute("delete * from partite where idnum=3")
+        Check.Equal(0, Archivio.Valore("select count(*) from fatture"), "relazione partitafattura")
+        ' "Compatta database" gives back the space the rebuilt tables left.
+        Dim prima = New IO.FileInfo(dir & "/oleifici.mmd").Length
+        Using d As New Dialoghi()
+            Call New frmmenu().ToolStripMenuItem14.PerformClick()
+            Check.Equal("Operazione completata", d.Messaggi.Single(), "compatta")
+        End Using
+        Check.IsTrue(New IO.FileInfo(dir & "/oleifici.mmd").Length < prima, "compattato")
     End Sub
 End Class

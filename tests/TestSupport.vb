@@ -11,6 +11,7 @@ Public Module Archivio
         Dim exe = My.Application.Info.DirectoryPath
         If modello Is Nothing Then
             modello = IO.Path.Combine(IO.Path.GetTempPath(), "oleificio_modello_" & Process.GetCurrentProcess().Id & ".mmd")
+            If IO.File.Exists(modello) Then IO.File.Delete(modello)
             Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & modello & """ "".read '" & exe & "/oleifici.sql'""") With {.UseShellExecute = False})
             p.WaitForExit()
         End If
@@ -59,7 +60,7 @@ Public Class Dialoghi
         orologio.Start()
     End Sub
 
-    ''' <summary>Runs a once when a form whose type is named nomeTipo opens.</summary>
+    ''' <summary>Runs a (posted, so that it may itself open dialogs) on each form named nomeTipo that opens.</summary>
     Public Sub Su(nomeTipo As String, a As Action(Of Form))
         azioni.Add(New KeyValuePair(Of String, Action(Of Form))(nomeTipo, a))
     End Sub
@@ -83,7 +84,7 @@ Public Class Dialoghi
             Else
                 For Each a In azioni.Where(Function(x) f.GetType().Name = x.Key).ToList()
                     visti.Add(f)
-                    a.Value.Invoke(f)
+                    f.BeginInvoke(a.Value, f)
                 Next
             End If
         Next

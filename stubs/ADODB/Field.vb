@@ -4,7 +4,7 @@
 
 Namespace ADODB
     Public Class Field
-        Implements IConvertible
+        Implements IConvertible, IFormattable
         Private ReadOnly Rs As Recordset, Index As Integer
 
         Friend Sub New(rs As Recordset, index As Integer)
@@ -42,6 +42,11 @@ Namespace ADODB
 
         Public Overrides Function ToString() As String
             Return If(TypeOf Value Is DBNull, "", CStr(Value))
+        End Function
+
+        ' Format(rs!x, "d") formats the value.
+        Public Overloads Function ToString(format As String, p As IFormatProvider) As String Implements IFormattable.ToString
+            Return If(TypeOf Value Is IFormattable, DirectCast(Value, IFormattable).ToString(format, p), ToString())
         End Function
 
         Private Shared Function V(o As Object) As Object

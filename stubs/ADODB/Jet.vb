@@ -198,7 +198,7 @@ Namespace ADODB
                 Case "single" : type = "SINGLE"
                 Case "currency" : type = "CURRENCY"
                 Case "datetime" : type = "DATETIME"
-                Case "bit" : type = "BIT"
+                Case "bit" : type = "BIT DEFAULT 0" ' Jet's Yes/No is never Null: rows already there read No
                 Case "memo" : type = "LONGTEXT COLLATE NOCASE"
                 Case "text" : type = "TEXT" & size & " COLLATE NOCASE"
                 Case Else : type = t(1) & size

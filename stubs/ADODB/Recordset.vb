@@ -20,6 +20,9 @@ Namespace ADODB
         Friend Conn As Connection
         Friend Cols As Column()
         Private Rows As List(Of Object())
+        ' The rows' SQLite rowid when the query reads one whole table: Jet finds a row of a table
+        ' without a key by its bookmark, so an update does not depend on the row's old values.
+        Private RowIds As List(Of Long)
         Private Pos As Integer
         Private Edit As Object(), Dirty As Boolean(), IsNew As Boolean
         Private FieldList As Fields
@@ -39,20 +42,26 @@ Namespace ADODB
             If Conn Is Nothing Then Throw New InvalidOperationException("The connection cannot be used to perform this operation.")
             If Not sql.Contains(" ") Then sql = "select * from [" & sql.Trim("["c, "]"c) & "]"
             Dim l As New List(Of Object())
-            Using c = Conn.Command(Jet.Translate(sql), params), r = c.ExecuteReader()
+            Dim tsql = Jet.Translate(sql)
+            Dim rid = Regex.IsMatch(tsql, "^select\s+\*\s+from\s+\[?[^\s\],]+\]?(\s+(where|order)\b.*)?$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If rid Then tsql = "select rowid," & tsql.Substring(6)
+            RowIds = If(rid, New List(Of Long), Nothing)
+            Dim o = If(rid, 1, 0)
+            Using c = Conn.Command(tsql, params), r = c.ExecuteReader()
                 ' The columns' description is slow to get and depends only on the query's shape.
                 Dim shape = Regex.Replace(c.CommandText, "'(?:[^']|'')*'|\b\d+(\.\d+)?\b", "?")
                 If Not Conn.Shapes.TryGetValue(shape, Cols) Then
-                    Cols = Describe(r)
+                    Cols = Describe(r).Skip(o).ToArray()
                     Conn.Shapes(shape) = Cols
                 End If
                 Cols = Cols.Select(Function(x) x.Clone()).ToArray()
                 While r.Read()
                     Dim row(Cols.Length - 1) As Object
                     For i = 0 To row.Length - 1
-                        row(i) = Jet.Read(Raw(r, i), Cols(i).Type)
+                        row(i) = Jet.Read(Raw(r, i + o), Cols(i).Type)
                     Next
                     l.Add(row)
+                    If rid Then RowIds.Add(r.GetInt64(0))
                 End While
             End Using
             For i = 0 To Cols.Length - 1
@@ -184,7 +193,8 @@ Namespace ADODB
         End Sub
 
         ' Writes the new or changed row: an insert into the query's first table, or an update of
-        ' each table whose fields changed, found by its key (or by all its old values without one).
+        ' each table whose fields changed, found by its key (without one, by its rowid when the
+        ' query read the whole table, else by all its old values).
         Public Sub Update()
             Check()
             If Edit Is Nothing Then Return
@@ -196,6 +206,8 @@ Namespace ADODB
                 ' The row is read back: the autonumber and the defaults come with it.
                 Using c = Conn.Command(sql, set_.Select(Function(i) Edit(i)).ToList())
                     c.ExecuteNonQuery()
+                    c.CommandText = "select last_insert_rowid()"
+                    If RowIds IsNot Nothing Then RowIds.Add(CLng(c.ExecuteScalar()))
                     c.CommandText = "select * from [" & table & "] where rowid=last_insert_rowid()"
                     c.Parameters.Clear()
                     Using r = c.ExecuteReader()
@@ -210,10 +222,18 @@ Namespace ADODB
             Else
                 For Each g In set_.GroupBy(Function(i) Cols(i).Table)
                     Dim where = Enumerable.Range(0, Cols.Length).Where(Function(i) Cols(i).Table = g.Key AndAlso Cols(i).Key).ToList()
-                    If where.Count = 0 Then where = Enumerable.Range(0, Cols.Length).Where(Function(i) Cols(i).Table = g.Key).ToList()
                     Dim sets = g.GroupBy(Function(i) Cols(i).Base).Select(Function(x) x.Last()).ToList()
-                    Dim sql = "update [" & g.Key & "] set " & String.Join(",", sets.Select(Function(i) "[" & Cols(i).Base & "]=?")) & " where " & String.Join(" and ", where.Select(Function(i) "[" & Cols(i).Base & "] is ?"))
-                    Using c = Conn.Command(sql, sets.Select(Function(i) Edit(i)).Concat(where.Select(Function(i) Rows(Pos)(i))).ToList())
+                    Dim sql = "update [" & g.Key & "] set " & String.Join(",", sets.Select(Function(i) "[" & Cols(i).Base & "]=?")) & " where "
+                    Dim args = sets.Select(Function(i) Edit(i)).ToList()
+                    If where.Count = 0 AndAlso RowIds IsNot Nothing Then
+                        sql &= "rowid=?"
+                        args.Add(RowIds(Pos))
+                    Else
+                        If where.Count = 0 Then where = Enumerable.Range(0, Cols.Length).Where(Function(i) Cols(i).Table = g.Key).ToList()
+                        sql &= String.Join(" and ", where.Select(Function(i) "[" & Cols(i).Base & "] is ?"))
+                        args.AddRange(where.Select(Function(i) Rows(Pos)(i)))
+                    End If
+                    Using c = Conn.Command(sql, args)
                         If c.ExecuteNonQuery() = 0 Then Throw New InvalidOperationException("Row cannot be located for updating.")
                     End Using
                 Next

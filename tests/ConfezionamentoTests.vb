@@ -1,0 +1,141 @@
+' J22 confezionamento conto terzi (FrmConfezionamento); J23 dal menu: codici soggetto SIAN da
+' Excel, registrazioni e anagrafiche "non inviate", totali da un CSV del SIAN.
+Imports System.Reflection
+Imports ClosedXML.Excel
+Imports Oleificio
+
+Public Class ConfezionamentoTests
+    ' Button1 con T5: le schede frmRegistroOlio salvano T5, TL e T9; F2 elenca i lotti; Button2
+    ' stampa la bolla.
+    <Test>
+    Public Sub ConfezionamentoCreaT5TLT9EStampaBolla()
+        Archivio.Nuovo()
+        Conn.Execute("insert into anagraficasilos (codice, capacità, giacenzainiziale, codicecategoriaolio, origineolive, flagconvenzionale) values ('S1', 1000, 500, 2, 1, true)")
+        Conn.Execute("insert into produttori (idnum, cognome, nome, codicefiscale, città, statoditta, tipologiasoggetto, codicesoggettosian, origineolive) values (7, 'Rossi', 'Mario', '01234567897', 'Cefalù', 'IT', 'FO', 4321, 1)")
+        Dim errori As New List(Of String), inizio = Now
+        Using d As New Dialoghi(), f As New FrmConfezionamento
+            d.Su("frmRegistroOlio", Sub(r)
+                                        DirectCast(r, frmRegistroOlio).btn_salva_Click(Nothing, Nothing)
+                                        If r.Visible Then errori.Add(String.Join("|", d.Messaggi)) : r.Close()
+                                    End Sub)
+            f.Show()
+            f.chk_t5.Checked = True
+            f.idproduttore.Text = "7"
+            f.giustificativodata1.Text = Today.ToShortDateString : f.giustificativonumero1.Text = "T5/1"
+            f.Giustificativodata.Text = Today.ToShortDateString : f.GiustificativoNumero.Text = "9"
+            f.RecipienteDiStoccaggio.Text = "S1" : f.lotto.Text = "L1"
+            f.Confezionatocarico.Text = "100" : f.Olioscarico.Text = "91,6"
+            f.Button1.PerformClick()
+            Check.Equal("", String.Join("/", errori), "salvate")
+            Check.Equal("Operazione completata", d.Messaggi.Last, "fine")
+            Dim lotti As String = Nothing
+            d.Su("FrmListaGen", Sub(l)
+                                    lotti = String.Join("|", CType(l, FrmListaGen).Lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Descrizione").Value))
+                                    l.Close()
+                                End Sub)
+            f.GetType().GetMethod("lotto_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.lotto, New KeyEventArgs(Keys.F2)})
+            Check.Equal("|L1", lotti, "F2 lotti")
+            f.cmbstampanti.Text = "PDF"
+            f.Button2.PerformClick()
+        End Using
+        Check.Equal("T5 T5/1 91.6 0 0 0 |TL  0 91.6 100 0 L1|T9 9 0 0 0 100 L1", Archivio.Valore("select group_concat(codiceoperazione & ' ' & giustificativonumero & ' ' & oliocarico & ' ' & olioscarico & ' ' & confezionatocarico & ' ' & confezionatoscarico & ' ' & lotto, '|') from registroolio"), "righe")
+        Dim bolla = Stampato(inizio, "Rossi Mario")
+        Check.IsTrue(bolla.Contains("T5/1") AndAlso bolla.Contains("91,6"), bolla)
+    End Sub
+
+    ' Il testo del PDF scritto dalla stampante PDF da inizio in poi che contiene cerca.
+    Private Shared Function Stampato(inizio As Date, cerca As String) As String
+        Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i = 1 To 60
+            For Each f In New IO.DirectoryInfo(cartella).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1))
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim testo = p.StandardOutput.ReadToEnd()
+                If testo.Contains(cerca) Then Return testo
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
+    ' Il menu dopo l'accesso, chiuso frmProtez; file è la scelta in OpenFileDialog1.
+    Private Shared Function Menu(d As Dialoghi, Optional file As String = Nothing) As frmmenu
+        IO.File.WriteAllText("c:/windows/83432121.dll", Chr(31 + 4) & vbCrLf)
+        Dim m As New frmmenu
+        ' In una cartella con immagini il thread delle miniature di Mono può bloccare il clic.
+        If file IsNot Nothing Then m.OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(file)
+        d.Su("frmProtez", Sub(f) f.Close())
+        d.Su("DialogForm", Sub(x)
+                               Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m.OpenFileDialog1)
+                               CType(campo("fileNameComboBox"), ComboBox).Text = file
+                               CType(campo("openSaveButton"), Button).PerformClick()
+                           End Sub)
+        m.Show()
+        Return m
+    End Function
+
+    ' Dalla riga 30: colonna 3 (primo carattere scartato) codice fiscale o partita IVA, colonna 1
+    ' il codice soggetto; il terzo produttore non è nel foglio.
+    <Test>
+    Public Sub ImportCodiciSoggettiSian()
+        Dim file = IO.Path.Combine(Archivio.Nuovo(), "codicisian.xlsx")
+        Conn.Execute("insert into produttori (idnum, cognome, codicefiscale, partitaiva, inviata) values (1, 'Rossi', 'RSSMRA80A01H501U', '', false), (2, 'Bianchi', '', '01234567897', false), (3, 'Verdi', 'VRDLGU70A01H501X', '', true)")
+        Using wb As New XLWorkbook()
+            Dim ws = wb.Worksheets.Add("Foglio1")
+            ws.Cell(30, 1).Value = 1001 : ws.Cell(30, 3).Value = " RSSMRA80A01H501U "
+            ws.Cell(31, 1).Value = 1002 : ws.Cell(31, 3).Value = " 01234567897"
+            ws.Cell(32, 1).Value = 1003 : ws.Cell(32, 3).Value = " ZZZZZZ99Z99Z999Z"
+            ws.Cell(34, 1).Value = 1004 : ws.Cell(34, 3).Value = " VRDLGU70A01H501X"
+            wb.SaveAs(file)
+        End Using
+        Using d As New Dialoghi()
+            Dim m = Menu(d, file)
+            m.AnagraficaAConvenzionaleToolStripMenuItem.PerformClick()
+            Check.Equal("2 codici soggetti aggiornati", d.Messaggi.Last, "messaggio")
+            m.Dispose()
+        End Using
+        Check.Equal("1001 -1|1002 -1|0 0", Archivio.Valore("select group_concat(codicesoggettosian & ' ' & inviata, '|') from produttori"), "codici e inviata")
+    End Sub
+
+    ' SIAN CSV: colonne 9 e 10 (carico, scarico) sommate, con il punto delle migliaia.
+    <Test>
+    Public Sub CaricoOliveDaCsv()
+        Dim file = IO.Path.Combine(Archivio.Nuovo(), "giacenze.csv")
+        IO.File.WriteAllLines(file, {"a,b,c,d,e,f,g,h,Carico,Scarico", "1,2,3,4,5,6,7,8,""1.250"",""0""", "1,2,3,4,5,6,7,8,""2.000"",""300""", "1,2,3,4,5,6,7,8,"""",""1.000"""})
+        Using d As New Dialoghi()
+            Dim m = Menu(d, file)
+            m.ToolStripMenuItem27.PerformClick()
+            Check.Equal("Carico: 3250" & vbCrLf & "Scarico: 1300" & vbCrLf & "-------------------" & vbCrLf & "Giacenza: 1950", d.Messaggi.Last)
+            m.Dispose()
+        End Using
+    End Sub
+
+    ' Sblocco registro olio: solo con la password "ole" di frmlogin1; "Tutte le registrazioni olio
+    ' a Non inviate" senza password.
+    <Test>
+    Public Sub SbloccoENonInviate()
+        Archivio.Nuovo()
+        Conn.Execute("insert into produttori (idnum, cognome, inviata) values (1, 'Rossi', true)")
+        Conn.Execute("insert into registroolio (id, codiceoperazione, inviata) values (1, 'T5', true)")
+        Dim inviate = Function() Archivio.Valore("select inviata from produttori") & " " & Archivio.Valore("select inviata from registroolio")
+        Using d As New Dialoghi()
+            Dim m = Menu(d), password = "x"
+            d.Su("frmlogin1", Sub(f)
+                                  CType(f, frmlogin1).PasswordTextBox.Text = password
+                                  CType(f, frmlogin1).OK.PerformClick()
+                                  If f.Visible Then f.Close()
+                              End Sub)
+            m.AnagraficaProduttoriToolStripMenuItem.PerformClick()
+            Check.Equal("True True", inviate(), "password errata")
+            password = "ole"
+            m.AnagraficaProduttoriToolStripMenuItem.PerformClick()
+            Check.Equal("False True", inviate(), "anagrafiche")
+            Conn.Execute("update produttori set inviata=true")
+            m.OperazioniDiRegistroOlioToolStripMenuItem.PerformClick()
+            Check.Equal("True False", inviate(), "registro")
+            Conn.Execute("update registroolio set inviata=true")
+            m.TutteLeRegistrazioniOlioANonInviateToolStripMenuItem.PerformClick()
+            Check.Equal("True False", inviate(), "non inviate")
+            m.Dispose()
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,128 @@
+Imports Oleificio
+
+Public Class MagazzinoTests
+    ' Two articles made with frmMagazzinoAnagrafica (J28); a producer, a 3-instalment term and the
+    ' document layout beside the archive.
+    Private Shared Sub Articoli()
+        IO.File.Copy(My.Application.Info.DirectoryPath & "/Parammod.bia", Archivio.Nuovo() & "/Parammod.bia")
+        Conn.Execute("insert into produttori (idnum, cognome, nome, indirizzo, città) values (7, 'Rossi', 'Mario', 'Via Olivo 1', 'Cefalù')")
+        Conn.Execute("insert into pagamento (codice, descrizione, nrate, tiposcadenza1, scadenzagg, decorrenza, frequenzagg, contanti) values (5, 'Tre rate 30/60/90', 3, 0, 30, 60, 30, 0)")
+        Dim a As New frmMagazzinoAnagrafica
+        a.Show()
+        For Each r In {({"OL5", "Olio extravergine lattina 5 l", "24,40", "1", "LT", "5"}), ({"SAP", "Sapone all'olio", "11", "2", "", ""})}
+            a.btn_nuovo.PerformClick()
+            a.codice.Text = r(0) : a.descrizione.Text = r(1) : a.prezzo.Text = r(2) : a.codiceiva.Text = r(3)
+            a.um.Text = "PZ" : a.quantità.Text = "100" : a.um_r_o.Text = r(4) : a.quantitaequivalente.Text = r(5)
+            a.btn_salva.PerformClick()
+        Next
+        Check.Equal(2, a.Griglia.RowCount, "articoli")
+        a.Close()
+    End Sub
+
+    ' The cart as the program fills it: each code through FrmMagazzinoDatiScarico (2 lattine, 1 sapone).
+    Private Shared Function Carrello() As frmMagazzinoScarico
+        Dim c As New frmMagazzinoScarico, q As String = ""
+        c.Show()
+        Using d As New Dialoghi()
+            d.Su("FrmMagazzinoDatiScarico", Sub(f) DirectCast(f, FrmMagazzinoDatiScarico).quantità.Text = q)
+            d.Su("FrmMagazzinoDatiScarico", Sub(f) DirectCast(f, FrmMagazzinoDatiScarico).btn_ok.PerformClick())
+            For Each r In {({"OL5", "2"}), ({"SAP", "1"})}
+                c.codicearticolo.Text = r(0) : q = r(1)
+                c.btn_aggiungi.PerformClick()
+            Next
+        End Using
+        Return c
+    End Function
+
+    ' A document saved (not printed) from the cart on the 3-instalment term, no oil register entry
+    ' for its 10 litres; the unload it leads to is left. Buttons on modal forms are pressed through
+    ' BeginInvoke so that the dialogs they open get answered.
+    Private Shared Function Documento() As frmMagazzinoScarico
+        Articoli()
+        Dim c = Carrello()
+        c.idanagrafica.Text = "7"
+        Using d As New Dialoghi(MsgBoxResult.No)
+            d.Su("frmfattura", Sub(f)
+                                   Dim ff = DirectCast(f, frmfattura)
+                                   ff.datafattura.Text = "15/01/2025" : ff.idpagamento.Text = "5"
+                                   ff.BeginInvoke(New Action(AddressOf ff.btn_salvanonstampa.PerformClick))
+                               End Sub)
+            d.Su("FrmMagazzinoScaricoDati", Sub(f) DirectCast(f, FrmMagazzinoScaricoDati).btn_annulla.PerformClick())
+            c.btn_documento.PerformClick()
+            Check.Equal("Effettuare l'inserimento nel REGISTRO OLIO?", String.Join("|", d.Messaggi), "messaggi")
+        End Using
+        Return c
+    End Function
+
+    ' J29: totals of a two-line cart; the unload writes storico, moves stock and empties vendite.
+    <Test>
+    Public Sub CarrelloTotaliEScarico()
+        Articoli()
+        Dim c = Carrello()
+        Check.Equal(2, c.griglia.RowCount, "righe")
+        Check.Equal("59,80", c.Totaleeuro.Text, "totale")
+        Check.Equal("10", c.tot_lt.Text, "litri per il registro olio")
+        c.ScontoL.Text = "1"
+        Check.Equal("58,80", c.Totaleeuro.Text, "totale scontato")
+        Using d As New Dialoghi()
+            d.Su("FrmMagazzinoScaricoDati", Sub(f) DirectCast(f, FrmMagazzinoScaricoDati).btn_scarico.PerformClick())
+            c.btn_scarico.PerformClick()
+        End Using
+        Check.Equal("2|0", Archivio.Valore("select count(*) & '|' & (select count(*) from vendite) from storico where idmovimento=1 and quantita>0"), "storico e vendite")
+        Check.Equal(98, Archivio.Valore("select quantità from magazzinoanagrafica where codice='OL5'"), "giacenza")
+        Check.Equal(0, c.griglia.RowCount, "carrello vuoto")
+        c.Close()
+    End Sub
+
+    ' J29: MemFattura writes header, lines and three instalments (CalcoloScadenze) and hands the
+    ' number back to the cart; net 40,00 + 10,00, VAT 8,80 + 1,00.
+    <Test>
+    Public Sub MemFatturaRigheERate()
+        Dim c = Documento()
+        Check.Equal("1|IMMEDIATA|7", Archivio.Valore("select numdoc & '|' & tipodocumento & '|' & idanagrafica from fatture1"), "testata")
+        Check.Equal(59.8D, Archivio.Valore("select nettodapagare from fatture1"), "netto")
+        Check.Equal("2|Sapone all'olio", Archivio.Valore("select count(*) & '|' & max(descrizione) from fatturedett"), "righe")
+        Check.Equal(59.8D, Archivio.Valore("select sum(quantita*prezzo) from fatturedett"), "importo righe")
+        Check.Equal(3, Archivio.Valore("select count(*) from partitario"), "rate")
+        Check.Equal(59.8D, Archivio.Valore("select sum(totale) from partitario"), "somma rate")
+        Check.Equal(#2/15/2025#, CDate(Archivio.Valore("select min(scadenza) from partitario")), "prima scadenza")
+        Check.Equal(#4/15/2025#, CDate(Archivio.Valore("select max(scadenza) from partitario")), "ultima scadenza")
+        Check.Equal(1, Archivio.Valore("select numero from progressivi1 where tipo='IMMEDIATA'"), "progressivo")
+        Check.Equal("1|7|IMMEDIATA", c.numerodoc.Text & "|" & c.idanagrafica.Text & "|" & c.tipodocumento.Text, "dati per lo scarico")
+        c.Close()
+    End Sub
+
+    ' J31/J32: the archive lists the document; a reprint (printed through PrintPage) keeps its
+    ' number, lines and instalments; the register shows it.
+    <Test>
+    Public Sub ArchivioRistampaERegistro()
+        Documento().Close()
+        Dim r As New frmRichiamaRistampa
+        r.Show()
+        r.dalladata.Text = "01/01/2025"
+        r.ok.PerformClick()
+        Check.Equal("1|Rossi Mario|59,80", r.griglia.Item("NUMDOC", 0).Value & "|" & r.griglia.Item("CLIENTE", 0).Value & "|" & r.griglia.Item("NETTODAPAGARE", 0).Value, "elenco")
+        r.griglia.CurrentCell = r.griglia.Item(1, 0)
+        Dim letto As String = ""
+        Using d As New Dialoghi()
+            d.Su("frmfattura", Sub(f)
+                                   Dim ff = DirectCast(f, frmfattura)
+                                   letto = ff.Nfattura.Text & "|" & ff.datafattura.Text & "|" & CdblX(ff.nettodapagare.Text)
+                                   ff.PrintDocument1.PrintController = New Printing.PreviewPrintController
+                                   ff.BeginInvoke(New Action(AddressOf ff.btn_stampa.PerformClick))
+                               End Sub)
+            r.Button3.PerformClick()
+            Check.IsTrue(d.Messaggi(0).StartsWith("Numero documento non consecutivo"), d.Messaggi(0))
+        End Using
+        Check.Equal("1|15/01/2025|59,8", letto, "documento riletto")
+        Check.Equal("1|1|2|3|0", Archivio.Valore("select count(*) & '|' & max(numdoc) & '|' & (select count(*) from fatturedett where descrizione<>'') & '|' & (select count(*) from partitario) & '|' & (select count(*) from vendite where sottocassan=9) from fatture1"), "dopo la ristampa")
+        Check.Equal(1, Archivio.Valore("select numero from progressivi1 where tipo='IMMEDIATA'"), "progressivo")
+        r.Close()
+        Dim g As New FrmFattureElenco
+        g.Show()
+        g.dalladata.Text = "01/01/2025"
+        g.ok.PerformClick()
+        Check.Equal("15/01/2025|1|FATTURA|Rossi Mario|59,80", String.Join("|", {0, 1, 2, 3, 6}.Select(Function(i) g.griglia.Item(i, 0).Value)), "registro")
+        g.Close()
+    End Sub
+End Class

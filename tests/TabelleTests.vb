@@ -1,0 +1,83 @@
+' Parametri, modalità di pagamento e libro cassa (FrmParametri, frmpagamento, contabilità).
+Imports System.Reflection
+Imports Oleificio
+
+Public Class TabelleTests
+    <Test> Public Sub ParametroSalvatoLettoDalProgramma()
+        Archivio.Nuovo()
+        Dim campagna = Module1.Parametri.Fields("campagna").Value
+        Using f As New FrmParametri
+            f.Show()
+            ' Senza window manager (Xvfb) Mono non alza Activated da sé.
+            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+            Check.Equal(campagna, f.campagna.Text, "caricato all'apertura")
+            f.ragione.Text = "Frantoio Prova srl"
+            f.NCopieDoc.Text = "3"
+            f.StampaIntestazione.Checked = True
+            f.Button1.PerformClick()
+        End Using
+        Check.Equal("Frantoio Prova srl", Module1.Parametri.Fields("ragione").Value)
+        Check.Equal(3, CInt(Module1.Parametri.Fields("ncopiedoc").Value))
+        Check.IsTrue(Module1.Parametri.Fields("stampaintestazione").Value, "casella")
+        Check.Equal(campagna, Module1.Parametri.Fields("campagna").Value, "gli altri restano")
+    End Sub
+
+    <Test> Public Sub PagamentoSalvatoDaLeRateDiCalcoloScadenze()
+        Archivio.Nuovo()
+        Using d As New Dialoghi(), f As New frmpagamento
+            f.Show()
+            f.Codice.Text = "7" : f.Descrizione.Text = "RIBA 30/60/90 FM"
+            f.btn_salva.PerformClick()
+            Check.Equal("Numero rate previste inferiore a 1", d.Messaggi.Last)
+            f.Nrate.Text = "3" : f.Scadenzagg.Text = "30" : f.Decorrenza.Text = "60" : f.Frequenzagg.Text = "30" : f.Tiposcadenza1.Text = "1"
+            f.btn_salva.PerformClick()
+            Check.Equal("", f.Descrizione.Text, "campi svuotati")
+            f.Codice.Text = "7"
+            Check.Equal("RIBA 30/60/90 FM", f.Descrizione.Text, "ricaricato dal codice")
+        End Using
+        Dim g As New DataGridView With {.AllowUserToAddRows = False}
+        Module1.CalcoloScadenze("15/01/2024", 100, 7, g)
+        Dim rate = g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("scadenza").Value & " " & r.Cells("importo").Value)
+        Check.Equal("29/02/2024 33,33|31/03/2024 33,33|30/04/2024 33,34", String.Join("|", rate))
+    End Sub
+
+    <Test> Public Sub ComuneEliminatoColTastoCanc()
+        Archivio.Nuovo()
+        Using d As New Dialoghi(), f As New frmcomuni
+            f.Show()
+            f.filtro.Text = "Bari"
+            f.griglia.CurrentCell = f.griglia("denominazione", 0)
+            GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.griglia, New Object() {New KeyEventArgs(Keys.Delete)})
+            Check.Equal("Sei sicuro di eliminare la riga selezionata?", d.Messaggi.Single())
+        End Using
+        Check.Equal(Nothing, Archivio.Valore("select idcomune from tcomuni where denominazione='Bari'"))
+    End Sub
+
+    <Test> Public Sub MovimentiDiCassaSalvatiETrovatiConITotali()
+        Archivio.Nuovo()
+        Using f As New FrmContabilita
+            f.Show()
+            f.data.Value = #3/10/2024# : f.conto.Text = "OLIO" : f.clifor.Text = "ROSSI" : f.Entrata.Text = "150,50"
+            f.SalvaToolStripButton.PerformClick()
+            f.data.Value = #3/12/2024# : f.conto.Text = "GASOLIO" : f.Uscita.Text = "40"
+            f.SalvaToolStripButton.PerformClick()
+        End Using
+        Dim aperto As String = Nothing
+        Using d As New Dialoghi(), r As New frmcontabilitaRic
+            d.Su("FrmContabilita", Sub(m)
+                                       Dim c = DirectCast(m, FrmContabilita)
+                                       aperto = c.conto.Text & " " & c.clifor.Text & " " & c.Entrata.Text
+                                       m.Close()
+                                   End Sub)
+            r.Show()
+            Check.Equal("150,50 40,00 110,50", r.TotaleEntrate.Text & " " & r.TotaleUscite.Text & " " & r.Saldo.Text)
+            r.Dal.Text = "11/03/2024"
+            Check.Equal(1, r.Griglia.RowCount, "dal 11/03")
+            Check.Equal("-40,00", r.Saldo.Text)
+            r.Dal.Text = "" : r.Conto.Text = "OL"
+            Check.Equal("150,50", r.Saldo.Text, "conto per iniziali")
+            GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.Griglia, New Object() {New DataGridViewCellEventArgs(1, 0)})
+        End Using
+        Check.Equal("OLIO ROSSI 150,5", aperto, "aperto col doppio clic")
+    End Sub
+End Class
