@@ -577,8 +577,7 @@ L0:
         Dim Intlineheight As Int16
         Dim lineleft As Integer = 10
         Dim linetop As Integer = 10
-        ' Mono's printer places text in points whatever the page unit: points scaled to 1/100 inch.
-        e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
+        PaginaInPunti(sender, e)
 
         fnt = New Font(Me.Font.FontFamily, 12, FontStyle.Regular)
         Intlineheight = fnt.Height + 3

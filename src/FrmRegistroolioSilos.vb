@@ -553,6 +553,7 @@ Public Class FrmRegistroolioSilos
     ''' inch from the left and top edges.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PaginaInPunti(sender, e)
         '  http://www.myvbcode.com/vb-code/Printing/Setting-Up-Fonts-For-Printing.aspx
 
         Dim rec As Recordset

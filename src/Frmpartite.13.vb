@@ -332,6 +332,7 @@ Partial Public Class Frmpartite
     End Sub
 
     Private Sub PrintDocumentricevuta_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocumentricevuta.PrintPage
+        PaginaInPunti(sender, e)
         Dim rs As New ADODB.Recordset
         rs.Open("select * from produttori where idnum=" & Val(Idproduttore.Text), Conn, 3, 3)
         Dim f As New Font("arial", 10, FontStyle.Regular)
@@ -375,6 +376,7 @@ Partial Public Class Frmpartite
 
     ' Dichiarazione del produttore sulla partita, col testo scritto nei parametri.
     Private Sub PrintDocumentDichiarazione_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocumentDichiarazione.PrintPage
+        PaginaInPunti(sender, e)
         Dim rs As New ADODB.Recordset
         rs.Open("select * from produttori where idnum=" & Val(Idproduttore.Text), Conn, 3, 3)
         Dim f As New Font("arial", 11, FontStyle.Regular)

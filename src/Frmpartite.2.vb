@@ -152,6 +152,7 @@ Partial Public Class Frmpartite
     ''' of TabPage1.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PaginaInPunti(sender, e)
         ' Static values keep their contents between PrintPage calls. riga is set back to -1 at the
         ' end so the next print starts clean.
         Static NumeroRec As Integer = 0

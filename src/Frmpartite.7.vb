@@ -13,6 +13,7 @@ Partial Public Class Frmpartite
 
 #Region "Ricevuta olio"
     Private Sub PrintRicevutaOlive_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintRicevutaOlive.PrintPage
+        PaginaInPunti(sender, e)
         Dim nuova As Recordset
         nuova = New Recordset
         ' Val turns the id text into a number, so non-numeric text looks up idnum 0.

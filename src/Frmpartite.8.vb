@@ -16,6 +16,7 @@ Partial Public Class Frmpartite
     ''' end of the previous one.
     ''' </summary>
     Private Sub PrintDocumentolio_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintRicevutaOlio.PrintPage
+        PaginaInPunti(sender, e)
         Dim rsp, rspar, rsang As ADODB.Recordset
         rsp = New ADODB.Recordset
         ' Val turns non-numeric text into 0, so the query always gets a number. A blank field

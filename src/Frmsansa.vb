@@ -212,6 +212,7 @@ Public Class Frmsansa
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PaginaInPunti(sender, e)
         ' row and col keep their values between PrintPage calls, so the next page continues where
         ' this one stopped. row is set to -1 at the last row so that a later print starts over.
         Static row As Int16 = 0
@@ -650,6 +651,7 @@ Public Class Frmsansa
     End Sub
 
     Private Sub PrintDocument2_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
+        PaginaInPunti(sender, e)
         Dim testo As String = ""
         Dim xx As Integer = 50
         Dim yy1 As Integer = 20

@@ -4,7 +4,7 @@ Partial Public Class frmRegistroOlio
     Dim FlagChange As Boolean = False
     Dim MyTabella = "RegistroOlio"
 
-    Private Function CreaRigaExportNuova() As String
+    Friend Function CreaRigaExportNuova() As String
         Dim ris As String
         ris = ""
 

@@ -242,6 +242,7 @@ Public Class Frmacqua
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PaginaInPunti(sender, e)
 
         ' Static, so the row position survives between the calls made for successive pages.
         Static rows As Short = 0
@@ -741,6 +742,7 @@ Public Class Frmacqua
     End Sub
 
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
+        PaginaInPunti(sender, e)
         Dim testo As String
         Dim marginesx As Integer
         Dim marginealto As Integer

@@ -67,7 +67,7 @@ CREATE TABLE produttori (
   codicefiscale TEXT COLLATE NOCASE DEFAULT '', partitaiva TEXT COLLATE NOCASE DEFAULT '',
   contrada TEXT COLLATE NOCASE DEFAULT '', note LONGTEXT COLLATE NOCASE DEFAULT '',
   memo LONGTEXT COLLATE NOCASE DEFAULT '', noteinfattura TEXT COLLATE NOCASE DEFAULT '', socio INT DEFAULT 0,
-  tipologiasoggetto TEXT COLLATE NOCASE DEFAULT '', statoditta TEXT COLLATE NOCASE DEFAULT '',
+  tipologiasoggetto TEXT COLLATE NOCASE DEFAULT '', statoditta TEXT COLLATE NOCASE DEFAULT 'IT-Nazionale',
   codicenazione TEXT COLLATE NOCASE DEFAULT '', luogonascita TEXT COLLATE NOCASE DEFAULT '', datanascita DATETIME,
   luogodestinazione TEXT COLLATE NOCASE DEFAULT '', codicesoggettosian INT DEFAULT 0,
   nrsilosassegnato TEXT COLLATE NOCASE DEFAULT '', origineolive INT DEFAULT 0, emissionefattura BIT DEFAULT 0,

@@ -102,6 +102,7 @@ Public Class PartiteTests
         Dim righe = Archivio.Valore("select group_concat(codiceoperazione & ' ' & olivecarico & ' ' & olivescarico & ' ' & oliocarico & ' ' & olioscarico & ' ' & recipientedistoccaggio, '|') from (select * from registroolio where idpartita=" & f.idnum.Text & " order by operazionenumero)")
         Check.Equal("T1 1000 0 0 0 |T2 0 1000 0 0 |T3 0 0 10 0 S2|T3 0 0 140 0 |T4 0 0 0 140 |C4 0 0 20 0 M1|C0 0 0 20 0 S1", righe, "righe")
         Check.Equal("7|1|Rossi Mario|OL", Archivio.Valore("select max(operazionenumero) & '|' & min(operazionenumero) & '|' & max(fornitoredestinatario) & '|' & max(tipologiasoggetto) from registroolio"), "soggetto")
+        Check.Equal(0, Archivio.Valore("select count(*) from registroolio where rigaexport1=''"), "righe SIAN")
         Check.Equal(7, f.griglia.RowCount, "griglia")
         f.Close()
     End Sub
