@@ -1,5 +1,5 @@
 # Sourced by start.sh and test.sh: the machine set-up the program runs in (shared/DESIGN.md).
-export LANG=it_IT.UTF-8 MONO_IOMAP=all
+export LANG=it_IT.UTF-8 MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
 # CUPS with the cups-pdf printer "PDF" (each job becomes a PDF in ~/PDF).
 if command -v cupsd >/dev/null; then
   pgrep -x cupsd >/dev/null || cupsd
