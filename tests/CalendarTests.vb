@@ -25,11 +25,6 @@ Public Class CalendarTests
         Next
     End Sub
 
-    Private Shared Function Testo(pdf As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Return p.StandardOutput.ReadToEnd()
-    End Function
-
     Private Shared Function Appuntamenti(m As frmmenu) As List(Of Calendar.Appointment)
         Dim a As New Calendar.ResolveAppointmentsEventArgs(Giorno, Giorno.AddDays(5))
         GetType(frmmenu).GetMethod("DayView1_ResolveAppointments", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, New Object() {m.DayView1, a})
@@ -114,7 +109,7 @@ Public Class CalendarTests
             Check.Equal("Piano di lavoro: 04/11/2024|04/11/2024 09:00 - 10:00 Rossi Mario" & vbCrLf & "potatura", righe(1), "con filtro")
             Dim pdf As String = Nothing
             For i = 1 To 60
-                pdf = New IO.DirectoryInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1)).Select(Function(x) Testo(x.FullName)).FirstOrDefault(Function(t) t.Contains("Piano di lavoro: 04/11/2024"))
+                pdf = New IO.DirectoryInfo(CartellaPdf).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1)).Select(Function(x) TestoPdf(x.FullName)).FirstOrDefault(Function(t) t.Contains("Piano di lavoro: 04/11/2024"))
                 If pdf IsNot Nothing Then Exit For
                 Threading.Thread.Sleep(500)
             Next

@@ -4,21 +4,6 @@ Imports System.Reflection
 Imports Oleificio
 
 Public Class CondivisiTests
-    ' Il testo del primo PDF scritto in ~/PDF dalla stampante PDF da inizio in poi che contiene cerca.
-    Private Shared Function PdfStampato(inizio As Date, cerca As String) As String
-        Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        IO.Directory.CreateDirectory(cartella)
-        For i = 1 To 60
-            For Each f In New IO.DirectoryInfo(cartella).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1))
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim testo = p.StandardOutput.ReadToEnd()
-                If testo.Contains(cerca) Then Return testo
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     ' F2 su un campo silos (tabellasilos): Invio sulla riga scelta ne mette il codice nel campo.
     <Test>
     Public Sub ListaSilosRiempieIlCampo()
@@ -88,8 +73,7 @@ Public Class CondivisiTests
             Else
                 f.Nomestampante = "PDF"
                 f.StampaReport()
-                Dim doc = PdfSharp.Pdf.IO.PdfReader.Open(pdf, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
-                Dim testo = Text.Encoding.GetEncoding(1252).GetString(doc.Pages(0).Contents.CreateSingleContent().Stream.UnfilteredValue)
+                Dim testo = TestoPdf(pdf)
                 For Each v In {"Frantoio Rossi", "F-4711", "Molitura olive", "1.234,50"}
                     Check.IsTrue(testo.Contains(v), "report " & v)
                 Next

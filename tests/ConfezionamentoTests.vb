@@ -39,23 +39,9 @@ Public Class ConfezionamentoTests
             f.Button2.PerformClick()
         End Using
         Check.Equal("T5 T5/1 91.6 0 0 0 |TL  0 91.6 100 0 L1|T9 9 0 0 0 100 L1", Archivio.Valore("select group_concat(codiceoperazione & ' ' & giustificativonumero & ' ' & oliocarico & ' ' & olioscarico & ' ' & confezionatocarico & ' ' & confezionatoscarico & ' ' & lotto, '|') from registroolio"), "righe")
-        Dim bolla = Stampato(inizio, "Rossi Mario")
+        Dim bolla = PdfStampato(inizio, "Rossi Mario")
         Check.IsTrue(bolla.Contains("T5/1") AndAlso bolla.Contains("91,6"), bolla)
     End Sub
-
-    ' Il testo del PDF scritto dalla stampante PDF da inizio in poi che contiene cerca.
-    Private Shared Function Stampato(inizio As Date, cerca As String) As String
-        Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i = 1 To 60
-            For Each f In New IO.DirectoryInfo(cartella).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1))
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim testo = p.StandardOutput.ReadToEnd()
-                If testo.Contains(cerca) Then Return testo
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
 
     ' Il menu dopo l'accesso, chiuso frmProtez; file è la scelta in OpenFileDialog1.
     Private Shared Function Menu(d As Dialoghi, Optional file As String = Nothing) As frmmenu

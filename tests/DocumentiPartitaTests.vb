@@ -4,7 +4,6 @@ Imports System.Reflection
 Imports Oleificio
 
 Public Class DocumentiPartitaTests
-    Private Shared ReadOnly Cartella As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
     ' The lot idnum of Rossi Mario on 01/12/2026 (1250 kg of olives milled for 150,00 + 4% iva),
     ' on the form as it shows a loaded lot, or a new lot not saved yet for idnum 0; nuovo starts
@@ -42,24 +41,17 @@ Public Class DocumentiPartitaTests
 
     ' The text of the PDF the invoice report writes (frmfatturamodulo.StampaReport).
     Private Shared Function Modulo() As String
-        Return Testo(IO.Path.Combine(My.Application.Info.DirectoryPath, "fatturacorrente.pdf"))
-    End Function
-
-    Private Shared Function Testo(pdf As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout -enc UTF-8 """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = Text.Encoding.UTF8})
-        Dim t = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return t
+        Return TestoPdf(IO.Path.Combine(My.Application.Info.DirectoryPath, "fatturacorrente.pdf"))
     End Function
 
     ' The text of the pages the PDF printer writes while a runs, once one shows segno.
     Private Shared Function Stampato(a As Action, segno As String) As String
-        Dim prima = IO.Directory.GetFiles(Cartella)
+        Dim prima = IO.Directory.GetFiles(CartellaPdf)
         a()
         Dim t = ""
         For i = 1 To 60
             Threading.Thread.Sleep(500)
-            t = String.Join(vbLf, IO.Directory.GetFiles(Cartella).Except(prima).Select(Function(n) Testo(n)))
+            t = String.Join(vbLf, IO.Directory.GetFiles(CartellaPdf).Except(prima).Select(Function(n) TestoPdf(n)))
             If t.Contains(segno) Then Exit For
         Next
         Return t

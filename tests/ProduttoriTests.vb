@@ -12,20 +12,6 @@ Public Class ProduttoriTests
         Return f
     End Function
 
-    ' The text of a PDF written by the PDF printer from inizio on with cerca in it.
-    Private Shared Function PdfStampato(inizio As Date, cerca As String) As String
-        Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i = 1 To 60
-            For Each f In New IO.DirectoryInfo(cartella).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1))
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim testo = p.StandardOutput.ReadToEnd()
-                If testo.Contains(cerca) Then Return testo
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     ' J13/J15: a card filled with the code from the calculator ("Calcolo", then "<") and saved,
     ' found by the search (DaDoveVieni 1) and opened with the same fields.
     <Test>

@@ -40,6 +40,32 @@ Public Module Archivio
     End Function
 End Module
 
+''' <summary>The pages of the printer "PDF" (cups-pdf writes each job into ~/PDF).</summary>
+Public Module Stampe
+    Public ReadOnly CartellaPdf As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    ''' <summary>The text of a PDF file.</summary>
+    Public Function TestoPdf(pdf As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout -enc UTF-8 """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = Text.Encoding.UTF8})
+        Dim t = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return t
+    End Function
+
+    ''' <summary>The text of the first page file written from inizio on with cerca in it ("" after 30 s).</summary>
+    Public Function PdfStampato(inizio As Date, cerca As String) As String
+        IO.Directory.CreateDirectory(CartellaPdf)
+        For i = 1 To 60
+            For Each f In New IO.DirectoryInfo(CartellaPdf).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= inizio.AddSeconds(-1))
+                Dim testo = TestoPdf(f.FullName)
+                If testo.Contains(cerca) Then Return testo
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+End Module
+
 ''' <summary>
 ''' While alive, answers the message boxes the program shows (in order from Risposte, else Yes/OK)
 ''' and records their texts; runs the actions given with Su on modal forms when they open.
