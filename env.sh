@@ -2,10 +2,10 @@
 export LANG=it_IT.UTF-8 MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
 # CUPS with the cups-pdf printer "PDF" (each job becomes a PDF in ~/PDF).
 if command -v cupsd >/dev/null; then
-  pgrep -x cupsd >/dev/null || cupsd
+  pgrep -x cupsd >/dev/null || cupsd || true
   for i in 1 2 3 4 5 6 7 8 9 10; do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
-  lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
-  lpstat -d 2>/dev/null | grep -q PDF || lpadmin -d PDF
+  lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd || true
+  lpstat -d 2>/dev/null | grep -q PDF || lpadmin -d PDF || true
 fi
 # Drive-letter paths resolve under the working folder. Mono maps "c:\x\y" to c:/x/y when it opens
 # a file but not in File/Directory.Exists, which look for the literal name: a link under that
