@@ -3,24 +3,6 @@
 Imports Oleificio
 
 Public Class AvvioTests
-    Private Const Contatore As String = "c:/windows/83432121.dll"
-
-    ' Il contatore di prova a n partenze; il nome letterale cercato da File.Exists è collegato come
-    ' fa env.sh dalla seconda partenza in poi.
-    Private Shared Sub ScriviContatore(n As Integer)
-        IO.File.WriteAllText(Contatore, Chr(31 + n) & vbCrLf)
-        If Not IO.File.Exists("c:\windows\83432121.dll") Then Process.Start("ln", "-s " & Contatore & " 'c:\windows\83432121.dll'").WaitForExit()
-    End Sub
-
-    ' Il menu come lo mostra Main dopo il login; frmProtez chiusa come fa chi usa la demo.
-    Private Shared Function ApriMenu(d As Dialoghi) As frmmenu
-        ScriviContatore(4)
-        d.Su("frmProtez", Sub(f) f.Close())
-        Dim m As New frmmenu
-        m.Show()
-        Return m
-    End Function
-
     <Test>
     Public Sub MenuSuArchivioNuovo()
         Archivio.Nuovo()

@@ -6,12 +6,10 @@ Imports Oleificio
 Public Class CalendarTests
     Private Shared ReadOnly Giorno As New Date(2024, 11, 4)
 
-    Private Shared Function ApriMenu(d As Dialoghi) As frmmenu
+    Private Shared Function MenuAlGiorno(d As Dialoghi) As frmmenu
         Archivio.Nuovo()
         Module1.Conn.Execute("insert into produttori (idnum, cognome, nome) values (7, 'Rossi', 'Mario')")
-        d.Su("frmProtez", Sub(f) f.Close())
-        Dim m As New frmmenu
-        m.Show()
+        Dim m = ApriMenu(d)
         m.MonthCalendar1.SetDate(Giorno)
         Return m
     End Function
@@ -36,7 +34,7 @@ Public Class CalendarTests
     <Test>
     Public Sub NuovoDaDoppioClicESpostato()
         Using d As New Dialoghi()
-            Dim m = ApriMenu(d)
+            Dim m = MenuAlGiorno(d)
             d.Su("frmchiamate2", Sub(f)
                                      Dim c = CType(f, frmchiamate2)
                                      c.idcliente.Text = "7" : c.motivo.Text = "potatura" : c.urgente.Checked = True
@@ -60,7 +58,7 @@ Public Class CalendarTests
     <Test>
     Public Sub ModificaEdElimina()
         Using d As New Dialoghi()
-            Dim m = ApriMenu(d)
+            Dim m = MenuAlGiorno(d)
             Module1.Conn.Execute("insert into chiamatehome (idcliente, motivo, dataappuntamento, orainizio, orafine, colore) values (7, 'potatura', #11/04/2024#, '09:00', '10:00', -1)")
             m.MonthCalendar1.SetDate(Giorno.AddDays(1)) : m.MonthCalendar1.SetDate(Giorno)
             Dim letto = ""
@@ -90,7 +88,7 @@ Public Class CalendarTests
     <Test>
     Public Sub PianiDiLavoro()
         Using d As New Dialoghi()
-            Dim m = ApriMenu(d)
+            Dim m = MenuAlGiorno(d)
             Module1.Conn.Execute("insert into chiamatehome (idcliente, motivo, dataappuntamento, orainizio, orafine, colore) values (7, 'potatura', #11/04/2024#, '09:00', '10:00', -1)")
             Module1.Conn.Execute("insert into chiamatehome (idcliente, motivo, dataappuntamento, orainizio, orafine, colore) values (0, 'riunione', #11/05/2024#, '15:00', '16:00', -1)")
             Dim righe As New List(Of String), inizio = Now

@@ -45,17 +45,14 @@ Public Class ConfezionamentoTests
 
     ' Il menu dopo l'accesso, chiuso frmProtez; file è la scelta in OpenFileDialog1.
     Private Shared Function Menu(d As Dialoghi, Optional file As String = Nothing) As frmmenu
-        IO.File.WriteAllText("c:/windows/83432121.dll", Chr(31 + 4) & vbCrLf)
-        Dim m As New frmmenu
+        Dim m = ApriMenu(d)
         ' In una cartella con immagini il thread delle miniature di Mono può bloccare il clic.
         If file IsNot Nothing Then m.OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(file)
-        d.Su("frmProtez", Sub(f) f.Close())
         d.Su("DialogForm", Sub(x)
                                Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m.OpenFileDialog1)
                                CType(campo("fileNameComboBox"), ComboBox).Text = file
                                CType(campo("openSaveButton"), Button).PerformClick()
                            End Sub)
-        m.Show()
         Return m
     End Function
 

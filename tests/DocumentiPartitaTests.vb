@@ -270,12 +270,9 @@ Public Class DocumentiPartitaTests
         f.olioriti.Text = "200"
         f.btn_stampa_fattura.PerformClick()
         f.btn_stampaddtolio.PerformClick()
-        IO.File.WriteAllText("c:/windows/83432121.dll", Chr(31 + 4) & vbCrLf)
         Using d As New Dialoghi()
             f.Btn_Salva.PerformClick()
-            d.Su("frmProtez", Sub(x) x.Close())
-            Dim m As New frmmenu
-            m.Show()
+            Dim m = ApriMenu(d)
             m.griglia.Rows(0).Cells(1).Selected = True
             m.RitampaFattureToolStripMenuItem.PerformClick()
             Contiene(Modulo(), "Rossi Mario", "Numero: 11", "156,00")

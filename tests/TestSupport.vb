@@ -31,6 +31,23 @@ Public Module Archivio
         Return dir
     End Function
 
+    Public Const Contatore As String = "c:/windows/83432121.dll"
+
+    ''' <summary>The trial counter at n starts; the literal name File.Exists looks for is linked as env.sh does from the second start on.</summary>
+    Public Sub ScriviContatore(n As Integer)
+        IO.File.WriteAllText(Contatore, Chr(31 + n) & vbCrLf)
+        If Not IO.File.Exists("c:\windows\83432121.dll") Then Process.Start("ln", "-s " & Contatore & " 'c:\windows\83432121.dll'").WaitForExit()
+    End Sub
+
+    ''' <summary>The menu as Main shows it after the login (trial counter at 4 starts), frmProtez closed as a demo user does.</summary>
+    Public Function ApriMenu(d As Dialoghi) As frmmenu
+        ScriviContatore(4)
+        d.Su("frmProtez", Sub(f) f.Close())
+        Dim m As New frmmenu
+        m.Show()
+        Return m
+    End Function
+
     ''' <summary>The first column of the first row of a query on the open archive, or Nothing.</summary>
     Public Function Valore(sql As String) As Object
         Dim rs As New ADODB.Recordset
