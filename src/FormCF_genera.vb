@@ -11,12 +11,8 @@ Public Class FormCF_genera
             MsgBox("Inserire cognome, nome e data di nascita", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim Cmd As New ADODB.Command
         Dim rs As New ADODB.Recordset
-        Cmd.ActiveConnection = Conn
-        Cmd.CommandText = "select cfcomune from tcomuni where denominazione=?"
-        Cmd.Parameters.Append(Cmd.CreateParameter("comune", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Trim(comune.Text)))
-        rs.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        rs.Open(Comando("select cfcomune from tcomuni where denominazione=?", Trim(comune.Text)), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.BOF Then
             MsgBox("Comune di nascita inesistente in tabella Istat", MsgBoxStyle.Critical)
             comune.Focus()

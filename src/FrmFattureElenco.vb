@@ -23,18 +23,10 @@ Public Class FrmFattureElenco
     End Sub
 
     ''' <summary>Le date dei filtri come parametri di cmd; una data non valida non filtra.</summary>
-    Private Function Comando(ByVal sql As String, ByVal campo As String) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = sql
-        If IsDate(dalladata.Text) Then
-            cmd.CommandText &= " and " & campo & ">=?"
-            cmd.Parameters.Append(cmd.CreateParameter("dalla", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, 0, CDate(dalladata.Text)))
-        End If
-        If IsDate(alladata.Text) Then
-            cmd.CommandText &= " and " & campo & "<=?"
-            cmd.Parameters.Append(cmd.CreateParameter("alla", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, 0, CDate(alladata.Text)))
-        End If
+    Private Function ComandoDate(ByVal sql As String, ByVal campo As String) As ADODB.Command
+        Dim cmd = Comando(sql)
+        If IsDate(dalladata.Text) Then Filtra(cmd, " and " & campo & ">=?", CDate(dalladata.Text))
+        If IsDate(alladata.Text) Then Filtra(cmd, " and " & campo & "<=?", CDate(alladata.Text))
         Return cmd
     End Function
 
@@ -42,13 +34,13 @@ Public Class FrmFattureElenco
         Dim rs As New ADODB.Recordset
         Dim Righe As New List(Of Object())
         Dim Imponibile, Imposta, TotImp, TotIva As Decimal
-        rs.Open(Comando("select fatture.*, produttori.cognome, produttori.nome from fatture left join produttori on produttori.idnum=fatture.idcliente where 1=1", "fatture.data"), , 3, 3)
+        rs.Open(ComandoDate("select fatture.*, produttori.cognome, produttori.nome from fatture left join produttori on produttori.idnum=fatture.idcliente where 1=1", "fatture.data"), , 3, 3)
         Do While Not rs.EOF
             Righe.Add({rs.Fields("data").Value, rs.Fields("numero").Value, TipiFatture(Math.Min(Nulloto0(rs.Fields("tipo").Value), 5)), rs.Fields("cognome").Value & " " & rs.Fields("nome").Value, Nulloto0(rs.Fields("imponibile").Value), Nulloto0(rs.Fields("imposta").Value)})
             rs.MoveNext()
         Loop
         rs.Close()
-        rs.Open(Comando("select fatture1.*, produttori.cognome, produttori.nome from fatture1 left join produttori on produttori.idnum=fatture1.idanagrafica where tipodocumento<>'DDT'", "fatture1.datadoc"), , 3, 3)
+        rs.Open(ComandoDate("select fatture1.*, produttori.cognome, produttori.nome from fatture1 left join produttori on produttori.idnum=fatture1.idanagrafica where tipodocumento<>'DDT'", "fatture1.datadoc"), , 3, 3)
         Do While Not rs.EOF
             Imponibile = 0
             Imposta = 0

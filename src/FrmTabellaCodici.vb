@@ -37,17 +37,14 @@ Public Class FrmTabellaCodici
     End Sub
 
     Sub RiempiGriglia()
-        Dim rs As New Recordset, cmd As New Command
+        Dim rs As New Recordset
         Elenco.Rows.Clear()
         Elenco.ColumnCount = Titoli.Length
         For i As Integer = 0 To Titoli.Length - 1
             Elenco.Columns(i).HeaderText = Titoli(i)
         Next
         ' Il filtro cerca le descrizioni che iniziano col testo scritto; un sì/no si legge "SI" o niente.
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = "select * from " & Tabella & " where descrizione like ? order by " & Campi(0)
-        cmd.Parameters.Append(cmd.CreateParameter("testo", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, Filtro.Text & "%"))
-        rs.Open(cmd, , 3, 3)
+        rs.Open(Comando("select * from " & Tabella & " where descrizione like ? order by " & Campi(0), Filtro.Text & "%"), , 3, 3)
         Do While Not rs.EOF
             Elenco.Rows.Add(Campi.Select(Function(n) rs.Fields(n).Value).Select(Function(v) If(TypeOf v Is Boolean, IIf(v, "SI", ""), v)).ToArray())
             rs.MoveNext()

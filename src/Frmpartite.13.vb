@@ -4,17 +4,6 @@ Partial Public Class Frmpartite
 
 #Region "Documenti della partita"
 
-    ' Comando con parametri posizionali (?), come in Frmsansa.
-    Private Function Comando(ByVal sql As String, ByVal ParamArray valori() As Object) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = sql
-        For Each v As Object In valori
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, v))
-        Next
-        Return cmd
-    End Function
-
     ' Numero nuovo dal progressivo: il primo dopo il contatore che nessun'altra partita dello
     ' stesso anno usa già, come le altre numerazioni della partita.
     Private Function NumeroLibero(ByVal contatore As String, ByVal colonna As String) As Long

@@ -107,15 +107,9 @@ Public Class frmMagazzinoAnagrafica
     ''' </summary>
     Public Shared Sub ElencoArticoli(ByVal campo As Control)
         Dim rs As New ADODB.Recordset
-        Dim cmd As New ADODB.Command
         Dim f As New FrmListaGen
         ActControl = campo
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = "select * from magazzinoanagrafica where codice like ? or descrizione like ? order by codice"
-        For i As Integer = 1 To 2
-            cmd.Parameters.Append(cmd.CreateParameter("testo", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, campo.Text & "%"))
-        Next
-        rs.Open(cmd, , 3, 3)
+        rs.Open(Comando("select * from magazzinoanagrafica where codice like ? or descrizione like ? order by codice", campo.Text & "%", campo.Text & "%"), , 3, 3)
         f.Text = "Elenco articoli"
         f.Lista.Rows.Clear()
         f.Lista.ColumnCount = 4

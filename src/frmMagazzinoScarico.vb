@@ -68,11 +68,7 @@ Public Class frmMagazzinoScarico
     ''' </summary>
     Private Sub btn_aggiungi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_aggiungi.Click
         Dim rs As New ADODB.Recordset
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = "select * from magazzinoanagrafica where codice=?"
-        cmd.Parameters.Append(cmd.CreateParameter("codice", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, codicearticolo.Text))
-        rs.Open(cmd, , 3, 3)
+        rs.Open(Comando("select * from magazzinoanagrafica where codice=?", codicearticolo.Text), , 3, 3)
         If rs.BOF Then
             rs.Close()
             MsgBox("Articolo inesistente (F2 per l'elenco)", MsgBoxStyle.Exclamation)

@@ -26,11 +26,7 @@ Public Class frmMagazzinoStorico
 
     Private Sub codicearticolo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles codicearticolo.TextChanged
         Dim rs As New ADODB.Recordset
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = "select * from magazzinoanagrafica where codice=?"
-        cmd.Parameters.Append(cmd.CreateParameter("codice", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, codicearticolo.Text))
-        rs.Open(cmd, , 3, 3)
+        rs.Open(Comando("select * from magazzinoanagrafica where codice=?", codicearticolo.Text), , 3, 3)
         articolo_d.Text = If(rs.BOF, "", NullotoVuoto(rs.Fields("descrizione").Value))
         rs.Close()
     End Sub
@@ -38,22 +34,11 @@ Public Class frmMagazzinoStorico
     ''' <summary>Un codice articolo vuoto o una data non valida non filtrano.</summary>
     Private Sub ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ok.Click
         Dim rs As New ADODB.Recordset
-        Dim cmd As New ADODB.Command
         Dim Documento As String
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = "select storico.*, magazzinoanagrafica.codice, causalimovimento.descrizione as movimento, produttori.cognome, produttori.nome from ((storico left join magazzinoanagrafica on magazzinoanagrafica.id=storico.idarticolo) left join causalimovimento on causalimovimento.id=storico.idmovimento) left join produttori on produttori.idnum=storico.idcliente where 1=1 "
-        If codicearticolo.Text <> "" Then
-            cmd.CommandText &= " and magazzinoanagrafica.codice=?"
-            cmd.Parameters.Append(cmd.CreateParameter("codice", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, codicearticolo.Text))
-        End If
-        If IsDate(dalladata.Text) Then
-            cmd.CommandText &= " and storico.data>=?"
-            cmd.Parameters.Append(cmd.CreateParameter("dalla", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, 0, CDate(dalladata.Text)))
-        End If
-        If IsDate(alladata.Text) Then
-            cmd.CommandText &= " and storico.data<=?"
-            cmd.Parameters.Append(cmd.CreateParameter("alla", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, 0, CDate(alladata.Text)))
-        End If
+        Dim cmd = Comando("select storico.*, magazzinoanagrafica.codice, causalimovimento.descrizione as movimento, produttori.cognome, produttori.nome from ((storico left join magazzinoanagrafica on magazzinoanagrafica.id=storico.idarticolo) left join causalimovimento on causalimovimento.id=storico.idmovimento) left join produttori on produttori.idnum=storico.idcliente where 1=1 ")
+        If codicearticolo.Text <> "" Then Filtra(cmd, " and magazzinoanagrafica.codice=?", codicearticolo.Text)
+        If IsDate(dalladata.Text) Then Filtra(cmd, " and storico.data>=?", CDate(dalladata.Text))
+        If IsDate(alladata.Text) Then Filtra(cmd, " and storico.data<=?", CDate(alladata.Text))
         cmd.CommandText &= " order by storico.data, storico.id"
         rs.Open(cmd, , 3, 3)
         griglia.Rows.Clear()

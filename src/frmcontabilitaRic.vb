@@ -17,7 +17,7 @@ Public Class frmcontabilitaRic
     End Sub
 
     Sub RiempiGriglia()
-        Dim rs As New Recordset, cmd As New Command
+        Dim rs As New Recordset, cmd As Command = Comando("select * from contabilità where true")
         Dim entrate, uscite As Decimal
         Dim t() As String = {"", "Data", "Conto", "Sottoconto", "Entrata", "Uscita", "Entrata FC.", "Uscita FC.", "Note"}
         Griglia.Rows.Clear()
@@ -29,8 +29,6 @@ Public Class frmcontabilitaRic
         ' La colonna 0 tiene l'id del movimento da aprire col doppio clic.
         Griglia.Columns(0).Visible = False
         ' Ogni filtro scritto aggiunge la sua condizione; conto e sottoconto valgono per iniziali.
-        cmd.ActiveConnection = Conn
-        cmd.CommandText = "select * from contabilità where true"
         If IsDate(pdata(Dal.Text)) Then Filtra(cmd, " and data>=?", CDate(pdata(Dal.Text)))
         If IsDate(pdata(Al.Text)) Then Filtra(cmd, " and data<=?", CDate(pdata(Al.Text)))
         If Conto.Text <> "" Then Filtra(cmd, " and conto like ?", Conto.Text & "%")
@@ -48,11 +46,6 @@ Public Class frmcontabilitaRic
         TotaleEntrate.Text = Format(entrate, SFormato)
         TotaleUscite.Text = Format(uscite, SFormato)
         Saldo.Text = Format(entrate - uscite, SFormato)
-    End Sub
-
-    Private Sub Filtra(ByVal cmd As Command, ByVal condizione As String, ByVal valore As Object)
-        cmd.CommandText &= condizione
-        cmd.Parameters.Append(cmd.CreateParameter("p", If(TypeOf valore Is Date, DataTypeEnum.adDate, DataTypeEnum.adVarWChar), ParameterDirectionEnum.adParamInput, 255, valore))
     End Sub
 
     ' Come FrmContabilita: gli importi a zero restano vuoti.

@@ -262,15 +262,21 @@ Public Module mylibreria
     End Sub
 
     ''' <summary>A command on Conn with one ? parameter for each value.</summary>
-    Private Function Comando(ByVal sql As String, ByVal ParamArray valori() As Object) As ADODB.Command
+    Public Function Comando(ByVal sql As String, ByVal ParamArray valori() As Object) As ADODB.Command
         Dim c As New ADODB.Command
         c.ActiveConnection = Conn
         c.CommandText = sql
         For Each v In valori
-            c.Parameters.Append(c.CreateParameter("p", If(TypeOf v Is String, ADODB.DataTypeEnum.adVarWChar, ADODB.DataTypeEnum.adInteger), ADODB.ParameterDirectionEnum.adParamInput, 255, v))
+            Filtra(c, "", v)
         Next
         Return c
     End Function
+
+    ''' <summary>Appends condizione to the command's SQL and its value as the next ? parameter.</summary>
+    Public Sub Filtra(ByVal c As ADODB.Command, ByVal condizione As String, ByVal valore As Object)
+        c.CommandText &= condizione
+        c.Parameters.Append(c.CreateParameter("p", If(TypeOf valore Is String, ADODB.DataTypeEnum.adVarWChar, If(TypeOf valore Is Date, ADODB.DataTypeEnum.adDate, ADODB.DataTypeEnum.adInteger)), ADODB.ParameterDirectionEnum.adParamInput, 255, valore))
+    End Sub
 
     ''' <summary>The larghezzacolonne code of a grid: a hash of its form, its name and its column names.</summary>
     Private Function ChiaveGriglia(ByVal g As DataGridView) As Integer
