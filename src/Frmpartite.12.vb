@@ -165,6 +165,21 @@ Partial Public Class Frmpartite
             Next
         End If
         rs.Close()
+        ' Le righe SIAN dell'export, dalla routine del registro sulle registrazioni appena scritte.
+        Using r As New frmRegistroOlio
+            rs.Open("select * from registroolio where idpartita=" & id, Conn, 3, 3)
+            Do Until rs.EOF
+                r.id.Text = rs.Fields("id").Value
+                Dim m As String = r.CreaRigaExportNuova()
+                rs.Fields("rigaexport1").Value = m.Substring(0, 250)
+                rs.Fields("rigaexport2").Value = m.Substring(250, 250)
+                rs.Fields("rigaexport3").Value = m.Substring(500, 250)
+                rs.Fields("rigaexport4").Value = Mid(m, 751)
+                rs.Update()
+                rs.MoveNext()
+            Loop
+            rs.Close()
+        End Using
         RiempiRegistro()
     End Sub
 
@@ -203,16 +218,6 @@ Partial Public Class Frmpartite
         rs.Fields("estrattoafreddo").Value = estrattoafreddo.Checked
         rs.Fields("contoterzi").Value = Strings.Left(Codice, 1) = "T"
         rs.Update()
-        ' La riga SIAN dell'export, dalla routine del registro sulla registrazione appena scritta.
-        Using r As New frmRegistroOlio
-            r.id.Text = rs.Fields("id").Value
-            Dim m As String = r.CreaRigaExportNuova()
-            rs.Fields("rigaexport1").Value = m.Substring(0, 250)
-            rs.Fields("rigaexport2").Value = m.Substring(250, 250)
-            rs.Fields("rigaexport3").Value = m.Substring(500, 250)
-            rs.Fields("rigaexport4").Value = Mid(m, 751)
-            rs.Update()
-        End Using
         cod.Close()
     End Sub
 
