@@ -23,5 +23,10 @@ if [ -w /etc/hosts ]; then
     grep -qw "$h" /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts
   done
 fi
-# Without a display, run under Xvfb.
-xrun() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a -s "-screen 0 1600x1000x24" "$@"; fi; }
+# Without a display, run under Xvfb with a window manager (openbox) in the same session: Mono
+# raises Form.Activated only under one.
+xrun() {
+  if [ -n "$DISPLAY" ]; then "$@"; else
+    xvfb-run -a -s "-screen 0 1600x1000x24" bash -c 'openbox >/dev/null 2>&1 & wm=$!; sleep 1; "$@"; r=$?; kill $wm; exit $r' xrun "$@"
+  fi
+}

@@ -119,6 +119,7 @@ Public Class FrmContabilita
         ' Rows are pre-allocated and then trimmed to the number read. With no records
         ' MyRigaAttuale stays -1 and RowCount becomes 0. Hiding the grid while it fills avoids
         ' repainting each cell.
+        griglia.Rows.Clear()
         griglia.RowCount = 10000
         griglia.ColumnCount = 9
 

@@ -120,9 +120,10 @@ Public Class FrmElenco
     End Sub
     Private Sub StampaToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StampaToolStripButton.Click
         ' A new PrinterSettings points at the system default printer, so this prints there
-        ' whatever CMBSTAMPANTI or Orientamento show.
+        ' whatever CMBSTAMPANTI shows, in the orientation chosen as the preview does.
         Dim Ncopie As New Printing.PrinterSettings
         PrintDocument1.PrinterSettings = Ncopie
+        PrintDocument1.DefaultPageSettings.Landscape = UCase(Orientamento.Text) <> "VERTICALE"
         PrintDocument1.Print()
     End Sub
 
@@ -213,11 +214,12 @@ Public Class FrmElenco
 
             R.Update()
             R.Close()
-            ' The highest id in fatturedett is written back into the row, so a row that had no
-            ' record takes the id of the newest one.
-            R.Open("select * from fatturedett order by id desc ", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-            griglia.CurrentRow.Cells("id").Value = R.Fields("id").Value
-            R.Close()
+            ' A line just inserted takes the id of the newest record, so its next cells update it.
+            If VaInserito Then
+                R.Open("select * from fatturedett order by id desc ", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+                griglia.CurrentRow.Cells("id").Value = R.Fields("id").Value
+                R.Close()
+            End If
         End If
     End Sub
 

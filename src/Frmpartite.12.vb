@@ -277,7 +277,7 @@ Partial Public Class Frmpartite
         End Try
     End Sub
 
-    Private Sub Oliokg_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Oliokg.TextChanged
+    Private Sub Oliokg_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Oliokg.TextChanged, olivekg.TextChanged
         If CdblX(olivekg.Text) <> 0 Then RESA.Text = Arrot(CdblX(Oliokg.Text) * 100 / CdblX(olivekg.Text), 0.01D)
         CalcoloOlioDepositato()
         calcoloproduzionesansaacqua()

@@ -22,12 +22,14 @@ Partial Public Class Frmpartite
     End Sub
 
 
-    Public Sub CalcoloOlioDepositato()
+    Public Sub CalcoloOlioDepositato(Optional ByVal RitiroDigitato As Boolean = False)
 
         Dim Riga As Integer
 
         'questi controlli nptrebbero essere eterni cioè nn connessi ad un datasource
-        If TipoEntrataOlive.SelectedIndex <> 0 Then
+        If RitiroDigitato Then
+            ' The oil given back was typed (olioriti_TextChanged): it stays as it is.
+        ElseIf TipoEntrataOlive.SelectedIndex <> 0 Then
 
             ' olioriti has to be set before the balance below, because that balance reads it back
             ' from this field.

@@ -77,7 +77,7 @@ Partial Public Class Frmpartite
 
             .totaleimponibile1.Text = Format((TotOlio), SFormato)
             Dim imposta As Double
-            imposta = Arrot(TotOlio * rs_progressivicollegata.Fields("AliquotaIvaSansa").Value / 100, NDec, 0)
+            imposta = IvaDocumento(RPT, CdblX(.iva1.Text), TotOlio)
             .Imposta1.Text = Format(imposta, SFormato)
             .totalefattura.Text = Format(TotOlio + imposta, SFormato)
             .Totaleimposta.Text = .Imposta1.Text

@@ -8,10 +8,9 @@ Public Class Frmregistrooliopar
     ''' Copies the first row of configurazione into the controls whose Name equals a field name,
     ''' compared case-insensitively. Controls are searched at top level and inside up to two levels
     ''' of containers. Fields with no matching control are ignored, and an empty table loads
-    ''' nothing. Mono non solleva Activated né Deactivate: si carica anche al Load e si salva
-    ''' anche in FormClosing.
+    ''' nothing.
     ''' </summary>
-    Private Sub FrmParametri_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, MyBase.Load
+    Private Sub FrmParametri_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Dim Rs As New ADODB.Recordset, c As ADODB.Field
         Dim Ctrl As Control, ctrl2 As Control, Testo As String, MyTesto As String, a As CheckBox
         ' Cursor type 3 and lock type 3 are adOpenStatic and adLockOptimistic, so the row can be
@@ -86,7 +85,7 @@ Public Class Frmregistrooliopar
     ''' Writes the controls back into the configurazione row every time the form loses activation,
     ''' with the same name matching as the load.
     ''' </summary>
-    Private Sub FrmParametri_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate, Me.FormClosing
+    Private Sub FrmParametri_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         Dim Rs As New ADODB.Recordset, c As ADODB.Field
         Dim Ctrl As Control, ctrl2 As Control, Testo As String, MyTesto As String
         Rs.Open("select * from " & MyTabella, Conn, 3, 3)

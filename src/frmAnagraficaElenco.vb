@@ -42,10 +42,10 @@ Public Class frmAnagraficaElenco
             ' If both Soci and Non soci are unchecked, the query asks for "not socio and socio"
             ' and returns no growers.
             If Not soci.Checked Then
-                stringasql = stringasql & " and not socio"
+                stringasql = stringasql & " and socio=0"
             End If
             If Not nonsoci.Checked Then
-                stringasql = stringasql & " and socio"
+                stringasql = stringasql & " and socio<>0"
             End If
 
             stringasql = stringasql & " order by cognome,nome"

@@ -1,6 +1,6 @@
 Public Class frmAttendere
 
-    Private Sub frmAttendere_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmAttendere_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         If Not System.IO.Directory.Exists("c:\copiaole") Then IO.Directory.CreateDirectory("c:\copiaole")
         Application.DoEvents()

@@ -136,6 +136,7 @@ Public Class frmMagazzinoScarico
         ' Scaricate le righe, documento e cliente non valgono per la vendita seguente.
         If griglia.RowCount = 0 Then
             idanagrafica.Text = ""
+            tipodocumento.Text = ""
             numerodoc.Text = ""
             datadoc.Text = ""
             ScontoL.Text = ""

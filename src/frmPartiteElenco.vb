@@ -376,7 +376,7 @@ Public Class frmPartiteElenco
 
                             .Item(11, i).Value = Int(rs.Fields("olivekg").Value * Parametri.Fields("Sansaperc").Value / 100)
                         Else
-                            .Item(11, i).Value = Int(rs.Fields("olivekg").Value * Parametri.Fields("Sansaperc").Value / 100)
+                            .Item(12, i).Value = Int(rs.Fields("olivekg").Value * Parametri.Fields("Sansaperc").Value / 100)
                         End If
                     End If
                     ' The pomace total includes every listed batch, whether or not its column 11

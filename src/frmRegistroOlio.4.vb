@@ -119,7 +119,7 @@ Partial Public Class frmRegistroOlio
         cmdCancella.ActiveConnection = Conn
         ' Any invoice that matches this year, number and type is removed first, so reprinting
         ' replaces it instead of adding a duplicate.
-        cmdCancella.CommandText = "DELETE * FROM FATTURE WHERE YEAR(DATA)=" & Year(Giustificativodata.Text) & " AND NUMERO=? and tipo=2"
+        cmdCancella.CommandText = "DELETE * FROM FATTURE WHERE YEAR(DATA)=" & Year(Giustificativodata.Text) & " AND NUMERO=? and tipo=5"
         ' ADO rejects a size of zero for a variable-length parameter, so an empty number is still
         ' given size 1.
         cmdCancella.Parameters.Append(cmdCancella.CreateParameter("numero", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, numeroDocumento.Length), numeroDocumento))

@@ -56,6 +56,8 @@ Public Class frmcomuni
         End If
         Rs.Fields(griglia.Columns(e.ColumnIndex).HeaderText).Value = griglia.CurrentCell.Value
         Rs.Update()
+        ' The new town's id goes back into the row, so its next cells update the same town.
+        griglia.CurrentRow.Cells("idcomune").Value = Rs.Fields("idcomune").Value
         Rs.Close()
     End Sub
 

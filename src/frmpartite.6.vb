@@ -233,6 +233,7 @@ Partial Public Class Frmpartite
     Private Sub olioriti_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles olioriti.TextChanged
         olioritiratopoduttore.Text = olioriti.Text
         oliodepositato.Text = CdblX(Oliokg.Text) - CdblX(olioriti.Text) - CdblX(oliodepositatomolenda.Text) - CdblX(oliodepositato1.Text)
+        CalcoloOlioDepositato(True)
         Registroolio()
     End Sub
 

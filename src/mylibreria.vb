@@ -16,8 +16,9 @@ Public Module mylibreria
         Dim s As String = CStr(v).Replace("€", "").Replace(" ", "")
         ' With a comma the dots group thousands; without one, a single dot is the decimal point.
         If s.Contains(",") OrElse s.Split("."c).Length > 2 Then s = s.Replace(".", "").Replace(",", ".")
-        Dim d As Double
-        Return If(Double.TryParse(s, NumberStyles.Float, CultureInfo.InvariantCulture, d), d, 0)
+        ' As Val, the leading number counts and what follows it ("1/", "10%") is left out.
+        Dim m = Text.RegularExpressions.Regex.Match(s, "^[-+]?(\d+\.?\d*|\.\d+)([eE][-+]?\d+)?")
+        Return If(m.Success, Double.Parse(m.Value, NumberStyles.Float, CultureInfo.InvariantCulture), 0)
     End Function
 
     ''' <summary>"" for Null; rs!x (a Field) counts as its value, here and in CdblX.</summary>
@@ -399,10 +400,10 @@ Public Module mylibreria
         Scrivi(e, testo, font, pennello, x, y, StringAlignment.Near)
     End Sub
 
-    ''' <summary>Text starting at x, y; then y moves down one line of the font.</summary>
+    ''' <summary>Text starting at x, y; then y moves below all its lines.</summary>
     Public Sub AllineaPrnCR(ByVal e As PrintPageEventArgs, ByVal testo As Object, ByVal font As Font, ByVal pennello As Brush, ByVal x As Single, ByRef y As Single)
         Scrivi(e, testo, font, pennello, x, y, StringAlignment.Near)
-        y += font.GetHeight(e.Graphics)
+        y += font.GetHeight(e.Graphics) * NullotoVuoto(testo).Split(CChar(vbLf)).Length
     End Sub
 
     ''' <summary>Text ending at x (right-aligned), at y.</summary>

@@ -320,8 +320,8 @@ INSERT INTO registroolicodici (id, codice, descrizione, categoriaolio, campiobbl
   (16, 'T9', 'Restituzione olio confezionato conto terzi', 2, '1;2;3;9;11;18;19;21;22;25;35'),
   (17, 'C0', 'Carico olio acquistato dal produttore conto terzi', 2, '1;2;3;7;9;11;12;19'),
   (18, 'T12', 'Classificazione olio conto terzi', 3, '7;9;10;11;12;13;35'),
-  (19, 'TL', 'Confezionamento olio conto terzi', 2, '3;7;9;10;11;13;14;18;19;20;24;35'),
-  (20, 'TL1', 'Confezionamento olio conto terzi con etichetta', 2, '3;7;9;10;11;13;14;18;19;20;24;27;35'),
+  (19, 'TL', 'Confezionamento olio conto terzi con etichetta', 2, '3;7;9;10;11;13;14;18;19;20;21;22;24;27;35'),
+  (20, 'TL1', 'Confezionamento olio conto terzi senza etichetta', 2, '3;7;9;10;11;13;14;18;19;20;21;22;24;35'),
   (21, 'TL2', 'Confezionamento olio conto terzi in altro stabilimento', 2, '3;7;9;10;11;13;14;18;19;20;24;35');
 
 INSERT INTO codiceiva (codice, aliquota, descrizione, tipo) VALUES (1, 22, 'IVA 22%', 1), (2, 10, 'IVA 10%', 1),

@@ -128,4 +128,18 @@ Public Class ServizioTests
         Check.Equal(2, Archivio.Valore("select count(*) from comandisql"), "registrate")
         Check.Equal("update produttori set cognome='D''Amico' where idnum=7", Archivio.Valore("select descrizione from comandisql where descrizione like '%Amico%'"), "registrata")
     End Sub
+    ' "Copia di sicurezza interna" (J38) copies the archive into c:\copiaole each time it is chosen,
+    ' also twice in one session.
+    <Test>
+    Public Sub CopiaDiSicurezzaDueVolte()
+        Archivio.Nuovo()
+        Dim prima = IO.Directory.GetFiles("c:/copiaole").Length
+        Using d As New Dialoghi()
+            Dim m As New frmmenu
+            m.ToolStripMenuItem13.PerformClick()
+            m.ToolStripMenuItem13.PerformClick()
+            Check.Equal("Operazione completata|Operazione completata", String.Join("|", d.Messaggi))
+        End Using
+        Check.Equal(prima + 2, IO.Directory.GetFiles("c:/copiaole").Length, "due copie")
+    End Sub
 End Class

@@ -3,23 +3,56 @@ Imports System.Reflection
 Imports Oleificio
 
 Public Class TabelleTests
+    ' Tabelle > Parametri and the campaign counters (J33, J34), behind "ole": the form loads the
+    ' row when it is activated and writes it back on closing.
+    Private Shared Sub DaMenu(voce As Func(Of frmmenu, ToolStripMenuItem), nomeForm As String, campo As Func(Of Form, TextBox), cambia As Action(Of Form))
+        Using d As New Dialoghi()
+            d.Su("frmlogin1", Sub(f)
+                                  DirectCast(f, frmlogin1).PasswordTextBox.Text = "ole"
+                                  DirectCast(f, frmlogin1).OK.PerformClick()
+                              End Sub)
+            d.Su(nomeForm, Sub(f)
+                               Dim fine = Now.AddSeconds(10)
+                               Do While campo(f).Text = "" AndAlso Now < fine
+                                   Application.DoEvents()
+                               Loop
+                               cambia(f)
+                               f.Close()
+                           End Sub)
+            voce(New frmmenu).PerformClick()
+        End Using
+    End Sub
+
     <Test> Public Sub ParametroSalvatoLettoDalProgramma()
         Archivio.Nuovo()
-        Dim campagna = Module1.Parametri.Fields("campagna").Value
-        Using f As New FrmParametri
-            f.Show()
-            ' Senza window manager (Xvfb) Mono non alza Activated da sé.
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-            Check.Equal(campagna, f.campagna.Text, "caricato all'apertura")
-            f.ragione.Text = "Frantoio Prova srl"
-            f.NCopieDoc.Text = "3"
-            f.StampaIntestazione.Checked = True
-            f.Button1.PerformClick()
-        End Using
+        Dim campagna = Module1.Parametri.Fields("campagna").Value, letto As String = Nothing
+        DaMenu(Function(m) m.ParametriToolStripMenuItem1, "FrmParametri", Function(f) DirectCast(f, FrmParametri).campagna,
+               Sub(x)
+                   Dim f = DirectCast(x, FrmParametri)
+                   letto = f.campagna.Text
+                   f.ragione.Text = "Frantoio Prova srl"
+                   f.NCopieDoc.Text = "3"
+                   f.StampaIntestazione.Checked = True
+               End Sub)
+        Check.Equal(campagna, letto, "caricato all'apertura")
         Check.Equal("Frantoio Prova srl", Module1.Parametri.Fields("ragione").Value)
         Check.Equal(3, CInt(Module1.Parametri.Fields("ncopiedoc").Value))
         Check.IsTrue(Module1.Parametri.Fields("stampaintestazione").Value, "casella")
         Check.Equal(campagna, Module1.Parametri.Fields("campagna").Value, "gli altri restano")
+    End Sub
+
+    <Test> Public Sub ProgressiviCampagnaSalvati()
+        Archivio.Nuovo()
+        Dim prezzo = Archivio.Valore("select prezzomolitura from progressivi"), letto As String = Nothing
+        DaMenu(Function(m) m.ProgressiviToolStripMenuItem, "frmprogressivi1", Function(f) DirectCast(f, frmprogressivi1).PrezzoMolitura,
+               Sub(x)
+                   Dim f = DirectCast(x, frmprogressivi1)
+                   letto = f.PrezzoMolitura.Text
+                   f.fattura.Text = "41"
+               End Sub)
+        Check.Equal(CDbl(prezzo), CdblX(letto), "caricato all'apertura")
+        Check.Equal(41, Archivio.Valore("select fattura from progressivi"), "salvato")
+        Check.Equal(CDbl(prezzo), CDbl(Archivio.Valore("select prezzomolitura from progressivi")), "gli altri restano")
     End Sub
 
     <Test> Public Sub PagamentoSalvatoDaLeRateDiCalcoloScadenze()
