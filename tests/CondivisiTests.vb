@@ -24,23 +24,29 @@ Public Class CondivisiTests
     End Sub
 
     ' Come "Stampa griglia home": DuplicaGriglia riempie l'elenco, che stampa sulla stampante PDF, va
-    ' in anteprima e copia negli appunti.
+    ' in anteprima e copia negli appunti. Stampa segue "Orientamento" (J17, J30, J14): l'ultima
+    ' colonna, oltre la larghezza di una pagina verticale, sta su quella orizzontale.
     <Test>
     Public Sub ElencoStampaAnteprimaCopia()
         Archivio.Nuovo()
         Dim g As New DataGridView
         g.Columns.Add("campo", "Campo")
         g.Columns.Add("valore", "Valore")
-        g.Rows.Add("Olive", "Leccino 1250")
+        g.Columns.Add("note", "Note")
+        g.Columns("valore").Width = 750
+        g.Columns("note").Width = 200
+        g.Rows.Add("Olive", "Leccino 1250", "Ultima colonna")
         Dim f As New FrmElenco With {.Text = "Elenco campi"}
         DuplicaGriglia(g, f.griglia)
         Using d As New Dialoghi()
             d.Su("PrintPreviewDialog", Sub(p) p.Close())
             f.Show()
+            f.Orientamento.Text = "Orizzontale"
             Dim inizio = Now
             f.StampaToolStripButton.PerformClick()
             Dim testo = PdfStampato(inizio, "Leccino 1250")
             Check.IsTrue(testo.Contains("Elenco campi - pag. 1") AndAlso testo.Contains("Valore"), "stampa: " & testo)
+            Check.IsTrue(testo.Contains("Ultima colonna"), "stampa orizzontale: " & testo)
             f.ToolStripButton1.PerformClick()
             f.ToolStripButton2.PerformClick()
             Check.IsTrue(Clipboard.GetText().Contains("Leccino 1250"), "appunti")

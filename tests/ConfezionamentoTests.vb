@@ -6,11 +6,12 @@ Imports Oleificio
 
 Public Class ConfezionamentoTests
     ' Button1 con T5: le schede frmRegistroOlio salvano T5, TL e T9; F2 elenca i lotti; Button2
-    ' stampa la bolla.
+    ' stampa la bolla. Olio biologico: TL e T9 lo restano (campi 21 e 22 dei codici TL/TL1), il
+    ' lotto è uno solo.
     <Test>
     Public Sub ConfezionamentoCreaT5TLT9EStampaBolla()
         Archivio.Nuovo()
-        Conn.Execute("insert into anagraficasilos (codice, capacità, giacenzainiziale, codicecategoriaolio, origineolive, flagconvenzionale) values ('S1', 1000, 500, 2, 1, true)")
+        Conn.Execute("insert into anagraficasilos (codice, capacità, giacenzainiziale, codicecategoriaolio, origineolive, flagbiologico) values ('S1', 1000, 500, 2, 1, true)")
         Conn.Execute("insert into produttori (idnum, cognome, nome, codicefiscale, città, statoditta, tipologiasoggetto, codicesoggettosian, origineolive) values (7, 'Rossi', 'Mario', '01234567897', 'Cefalù', 'IT', 'FO', 4321, 1)")
         Dim errori As New List(Of String), inizio = Now
         Using d As New Dialoghi(), f As New FrmConfezionamento
@@ -21,6 +22,7 @@ Public Class ConfezionamentoTests
             f.Show()
             f.chk_t5.Checked = True
             f.idproduttore.Text = "7"
+            f.biologico.Checked = True
             f.giustificativodata1.Text = Today.ToShortDateString : f.giustificativonumero1.Text = "T5/1"
             f.Giustificativodata.Text = Today.ToShortDateString : f.GiustificativoNumero.Text = "9"
             f.RecipienteDiStoccaggio.Text = "S1" : f.lotto.Text = "L1"
@@ -38,7 +40,7 @@ Public Class ConfezionamentoTests
             f.cmbstampanti.Text = "PDF"
             f.Button2.PerformClick()
         End Using
-        Check.Equal("T5 T5/1 91.6 0 0 0 |TL  0 91.6 100 0 L1|T9 9 0 0 0 100 L1", Archivio.Valore("select group_concat(codiceoperazione & ' ' & giustificativonumero & ' ' & oliocarico & ' ' & olioscarico & ' ' & confezionatocarico & ' ' & confezionatoscarico & ' ' & lotto, '|') from registroolio"), "righe")
+        Check.Equal("T5 T5/1 91.6 0 0 0  -1|TL  0 91.6 100 0 L1 -1|T9 9 0 0 0 100 L1 -1", Archivio.Valore("select group_concat(codiceoperazione & ' ' & giustificativonumero & ' ' & oliocarico & ' ' & olioscarico & ' ' & confezionatocarico & ' ' & confezionatoscarico & ' ' & lotto & ' ' & biologico, '|') from registroolio"), "righe")
         Dim bolla = PdfStampato(inizio, "Rossi Mario")
         Check.IsTrue(bolla.Contains("T5/1") AndAlso bolla.Contains("91,6"), bolla)
     End Sub

@@ -162,7 +162,7 @@ Public Class ProduttoriTests
     End Sub
 
     ' J14 frmAnagraficaElenco: members only, first all of them, then only those with lots this
-    ' season (conmolitura), with the season's totals.
+    ' season (conmolitura), with the season's totals; then "Non soci" alone lists no member.
     <Test>
     Public Sub ElencoAnagraficaSociConMolitura()
         Archivio.Nuovo()
@@ -180,7 +180,11 @@ Public Class ProduttoriTests
             e.btn_ok.PerformClick()
             e.conmolitura.Checked = True
             e.btn_ok.PerformClick()
+            e.conmolitura.Checked = False
+            e.soci.Checked = False
+            e.nonsoci.Checked = True
+            e.btn_ok.PerformClick()
         End Using
-        Check.Equal("Rossi  1000;Verdi  0;  ;Totali 2 1000/Rossi  1000;  ;Totali 1 1000/", righe)
+        Check.Equal("Rossi  1000;Verdi  0;  ;Totali 2 1000/Rossi  1000;  ;Totali 1 1000/Bianchi  0;  ;Totali 1 0/", righe)
     End Sub
 End Class

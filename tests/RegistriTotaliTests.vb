@@ -43,6 +43,10 @@ Public Class RegistriTotaliTests
         Check.Equal("3500|360|14,4|374,4|450", String.Join("|", r.Last().Skip(4).Take(6).Where(Function(x) x <> "")), "scheda molitura: totali")
         r = Elenco(f, "Button2")
         Check.Equal("3500|450|1750", String.Join("|", r.Last()(4), r.Last()(9), r.Last()(11)), "tipo B: olive, olio, sansa")
+        ' Tipo B: pomace "ritirata" (lot 1) under "Sansa ritirata dal produttore", "ceduta" (lot 2)
+        ' under "Sansa ceduta al frantoio".
+        Dim B = Function(n As String) r.First(Function(x) x(1) = n)
+        Check.Equal("|500|1000|", String.Join("|", B("1")(11), B("1")(12), B("2")(11), B("2")(12)), "tipo B: sansa ceduta / ritirata")
         ' Tipo A: the lot not milled keeps its producer lines and is discharged below them.
         r = Elenco(f, "Button1")
         Check.Equal("CF. VRDLCU|Via C|Termini|SCARICO", String.Join("|", r(11)(3), r(12)(3), r(13)(3), r(15)(1)), "tipo A: partita da molire")

@@ -60,20 +60,26 @@ Public Class SansaAcquaTests
         Check.Equal(3, CInt(Archivio.Valore("select count(*) from destinazione")), "nessuna riga 100 vuota")
     End Sub
 
+    ' J26: fattura sulla stampante PDF; le quattro righe dell'indirizzo del cliente stanno sopra
+    ' l'elenco delle bolle, non sovrastampate.
     <Test> Public Sub FatturaSansaSommaIMovimentiDelMese()
         Archivio.Nuovo()
         For Each m In {"2024-03-01 00:00:00|1000", "2024-03-31 00:00:00|500", "2024-04-01 00:00:00|700"}
             Module1.Conn.Execute("insert into sansa (data, numbolletta, quantità, destinazione) values ('" & m.Split("|"c)(0) & "', 1, " & m.Split("|"c)(1) & ", 1)")
         Next
+        Module1.Conn.Execute("insert into produttori (idnum, cognome, nome, indirizzo, cap, città, provincia, codicefiscale) values (5, 'Rossi', 'Mario', 'Via Roma 1', '70121', 'Bari', 'BA', 'RSSMRA80A01A662X')")
+        Dim inizio = Now
         Using d As New Dialoghi(), f As New Frmsansafattura
             f.Show()
             Check.Equal(Format(Today, "01/MM/yyyy"), f.Dalladata.Text, "inizio mese")
             Check.Equal(FineMese(f.Dalladata.Text), f.Alladata.Text)
-            f.PrintDocument1.PrintController = New PreviewPrintController
             f.Dalladata.Text = "01/03/2024" : f.Alladata.Text = "31/03/2024" : f.TXTdestinazione.Text = "5"
             f.BtnStampaScheda.PerformClick()
             Check.Equal("1", f.nfattura.Text)
         End Using
+        Dim righe = PdfStampato(inizio, "Rif. bolle sansa").Split(CChar(vbLf)).ToList()
+        Dim riga = Function(t As String) righe.FindIndex(Function(x) x.Contains(t))
+        Check.IsTrue(riga("Rossi Mario") >= 0 AndAlso riga("Rossi Mario") < riga("70121 Bari (BA)") AndAlso riga("70121 Bari (BA)") < riga("P.I. RSSMRA80A01A662X") AndAlso riga("P.I. RSSMRA80A01A662X") < riga("Rif. bolle sansa") AndAlso riga("Rif. bolle sansa") < riga("Kg. 1000"), "indirizzo sopra le bolle: " & String.Join(vbLf, righe))
         Check.Equal(1500.0, CDbl(Archivio.Valore("select quantità from fatture where tipo=4 and numero='1'")))
         Check.Equal(45D, CDec(Archivio.Valore("select imponibile from fatture")))
         Check.Equal(9.9D, CDec(Archivio.Valore("select imposta from fatture")))
