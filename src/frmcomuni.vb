@@ -2,6 +2,8 @@ Imports ADODB
 Public Class frmcomuni
 
     Dim mytabella As String = "tcomuni"
+    ' The value typed into the cell being edited (griglia_CellValidating).
+    Dim ValoreDigitato As Object
 
     Private Sub btn_chiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_chiudi.Click
         Me.Close()
@@ -54,11 +56,17 @@ Public Class frmcomuni
         If Rs.BOF Then
             Rs.AddNew()
         End If
-        Rs.Fields(griglia.Columns(e.ColumnIndex).HeaderText).Value = griglia.CurrentCell.Value
+        Rs.Fields(griglia.Columns(e.ColumnIndex).HeaderText).Value = ValoreDigitato
         Rs.Update()
         ' The new town's id goes back into the row, so its next cells update the same town.
         griglia.CurrentRow.Cells("idcomune").Value = Rs.Fields("idcomune").Value
         Rs.Close()
+    End Sub
+
+    ' Mono raises CellEndEdit while the row being added is still the grid's new row, whose cells
+    ' read back Nothing: the typed value is taken here, where it is validated before the commit.
+    Private Sub griglia_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles griglia.CellValidating
+        ValoreDigitato = e.FormattedValue
     End Sub
 
     Private Sub griglia_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles griglia.CellLeave

@@ -233,8 +233,9 @@ Public Class DocumentiPartitaTests
         f.Dispose()
     End Sub
 
-    ' J9 the linked archive: the oil self-invoice numbered from its progressivi, then its
-    ' register row and counter written there.
+    ' J9 the linked archive: the oil self-invoice numbered from its progressivi, taxed at the oil
+    ' rate (not the pomace one) with its VAT summary row, then its register row and counter
+    ' written there.
     <Test>
     Public Sub ArchivioCollegato()
         Dim f = Lotto(1)
@@ -243,7 +244,7 @@ Public Class DocumentiPartitaTests
         Dim c As New ADODB.Connection
         c.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=123;DBQ=" & collegato)
         c.Execute("insert into produttori (idnum,cognome,nome,codicefiscale) values (3,'Bianchi','Luca','BNCLCU70A01G273X')")
-        c.Execute("update progressivi set numautofattolio=80, carnumautofattolio='/C'")
+        c.Execute("update progressivi set numautofattolio=80, carnumautofattolio='/C', aliquotaivasansa=10")
         Parametri.Fields("archiviocollegato").Value = collegato
         Parametri.Update()
         f.TabControl1.SelectedTab = f.TabPage2
@@ -253,7 +254,7 @@ Public Class DocumentiPartitaTests
         f.Olioacquistatoctrasferimento.Text = "150"
         f.Button6.PerformClick()
         Check.Equal("81", f.NumAutofattOliocollegata.Text, "numero")
-        Contiene(Modulo(), "Autofattura", "Bianchi Luca", "81/C", "| 150 |", "750,00")
+        Contiene(Modulo(), "Autofattura", "Bianchi Luca", "81/C", "| 150 |", "750,00", "Aliquota: 4", "Imposta: 30,00", "Totale imposta: 30,00", "780,00")
         f.Button5.PerformClick()
         Check.Equal(81, Valore(c, "select numautofattolio from progressivi"), "progressivo collegato")
         Check.Equal("81/C", Valore(c, "select giustificativonumero from registroolio where idpartita=1"), "registro collegato")

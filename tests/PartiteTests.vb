@@ -22,7 +22,8 @@ Public Class PartiteTests
     End Function
 
     ' J4/J5: salvata con il numero successivo a progressivi.partita, riaperta dall'id come fa la
-    ' griglia della home, modificata e risalvata resta la stessa partita.
+    ' griglia della home, modificata e risalvata resta la stessa partita. J6: i kg di olive
+    ' cambiati ricalcolano resa, sansa e acqua; l'olio ritirato digitato rifà il bilancio olio.
     <Test>
     Public Sub NuovaSalvataERiaperta()
         Prepara()
@@ -39,7 +40,13 @@ Public Class PartiteTests
         Check.Equal("Rossi Mario|1000|150|15,00|" & Today.ToShortDateString, g.Nominativo.Text & "|" & g.olivekg.Text & "|" & g.Oliokg.Text & "|" & g.RESA.Text & "|" & g.datalavo.Text, "riletta")
         g.Show()
         g.Oliokg.Text = "160"
+        g.olivekg.Text = "1200"
+        Check.Equal("13,33|600|480", g.RESA.Text & "|" & g.sansaprodotta.Text & "|" & g.acquaprodotta.Text, "olive cambiate")
+        g.olioriti.Text = "100"
+        Dim bilancio = g.grigliabilancioolio.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("codice").Value & " " & r.Cells("carico").Value & " " & r.Cells("scarico").Value)
+        Check.Equal("T3 160 |T3  100|T4  60", String.Join("|", bilancio), "bilancio olio")
         Check.IsTrue(g.memorizza(), "risalvata")
+        Check.Equal("600|480|100", String.Join("|", {"sansaprodotta", "acquaprodotta", "olioriti"}.Select(Function(c) Archivio.Valore("select " & c & " from partite"))), "sansa, acqua e ritiro salvati")
         Check.Equal(1, Archivio.Valore("select count(*) from partite"), "stessa partita")
         Check.Equal(160, Archivio.Valore("select oliokg from partite"), "olio risalvato")
         Check.Equal(1, Archivio.Valore("select partita from progressivi"), "numero invariato")

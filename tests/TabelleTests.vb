@@ -86,6 +86,24 @@ Public Class TabelleTests
         Check.Equal(Nothing, Archivio.Valore("select idcomune from tcomuni where denominazione='Bari'"))
     End Sub
 
+    ' J35: a town typed cell after cell into the grid's new row is one town with all its values.
+    <Test> Public Sub ComuneNuovoDallaRigaNuova()
+        Archivio.Nuovo()
+        Dim prima = CLng(Archivio.Valore("select count(*) from tcomuni"))
+        Using f As New frmcomuni
+            f.Show()
+            f.filtro.Text = "Zaff"
+            For Each v In {"denominazione=Zafferana Etnea", "siglaprovincia=CT", "cap=95019", "cfcomune=M139"}
+                f.griglia.CurrentCell = f.griglia(v.Split("="c)(0), 0)
+                f.griglia.BeginEdit(True)
+                f.griglia.EditingControl.Text = v.Split("="c)(1)
+                f.griglia.EndEdit()
+            Next
+        End Using
+        Check.Equal(prima + 1, CLng(Archivio.Valore("select count(*) from tcomuni")), "una riga")
+        Check.Equal("CT 95019 M139", Archivio.Valore("select siglaprovincia & ' ' & cap & ' ' & cfcomune from tcomuni where denominazione='Zafferana Etnea'"))
+    End Sub
+
     <Test> Public Sub MovimentiDiCassaSalvatiETrovatiConITotali()
         Archivio.Nuovo()
         Using f As New FrmContabilita
@@ -94,6 +112,9 @@ Public Class TabelleTests
             f.SalvaToolStripButton.PerformClick()
             f.data.Value = #3/12/2024# : f.conto.Text = "GASOLIO" : f.Uscita.Text = "40"
             f.SalvaToolStripButton.PerformClick()
+            ' The grid of the last entries shows each entry's own amounts only.
+            Dim righe = f.griglia.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(4).Value & "|" & r.Cells(5).Value)
+            Check.Equal("GASOLIO |40,00;OLIO 150,50|", String.Join(";", righe), "ultimi movimenti")
         End Using
         Dim aperto As String = Nothing
         Using d As New Dialoghi(), r As New frmcontabilitaRic
