@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Oleificio
 
 Public Class MagazzinoTests
@@ -19,10 +20,11 @@ Public Class MagazzinoTests
         a.Close()
     End Sub
 
-    ' The cart as the program fills it: each code through FrmMagazzinoDatiScarico (2 lattine, 1 sapone).
-    Private Shared Function Carrello() As frmMagazzinoScarico
-        Dim c As New frmMagazzinoScarico, q As String = ""
-        c.Show()
+    ' The cart as the program fills it: each code through FrmMagazzinoDatiScarico (2 lattine, 1 sapone),
+    ' on a new unload form or on the one given.
+    Private Shared Function Carrello(Optional c As frmMagazzinoScarico = Nothing) As frmMagazzinoScarico
+        Dim q As String = ""
+        If c Is Nothing Then c = New frmMagazzinoScarico : c.Show()
         Using d As New Dialoghi()
             d.Su("FrmMagazzinoDatiScarico", Sub(f) DirectCast(f, FrmMagazzinoDatiScarico).quantità.Text = q)
             d.Su("FrmMagazzinoDatiScarico", Sub(f) DirectCast(f, FrmMagazzinoDatiScarico).btn_ok.PerformClick())
@@ -34,17 +36,17 @@ Public Class MagazzinoTests
         Return c
     End Function
 
-    ' A document saved (not printed) from the cart on the 3-instalment term, no oil register entry
-    ' for its 10 litres; the unload it leads to is left. Buttons on modal forms are pressed through
-    ' BeginInvoke so that the dialogs they open get answered.
-    Private Shared Function Documento() As frmMagazzinoScarico
+    ' A document saved (not printed) from the cart on the 3-instalment term with the discount given
+    ' (none by default), no oil register entry for its 10 litres; the unload it leads to is left.
+    ' Buttons on modal forms are pressed through BeginInvoke so that the dialogs they open get answered.
+    Private Shared Function Documento(Optional sconto As String = "") As frmMagazzinoScarico
         Articoli()
         Dim c = Carrello()
         c.idanagrafica.Text = "7"
         Using d As New Dialoghi(MsgBoxResult.No)
             d.Su("frmfattura", Sub(f)
                                    Dim ff = DirectCast(f, frmfattura)
-                                   ff.datafattura.Text = "15/01/2025" : ff.idpagamento.Text = "5"
+                                   ff.datafattura.Text = "15/01/2025" : ff.idpagamento.Text = "5" : ff.Sconto.Text = sconto
                                    ff.BeginInvoke(New Action(AddressOf ff.btn_salvanonstampa.PerformClick))
                                End Sub)
             d.Su("FrmMagazzinoScaricoDati", Sub(f) DirectCast(f, FrmMagazzinoScaricoDati).btn_annulla.PerformClick())
@@ -54,7 +56,8 @@ Public Class MagazzinoTests
         Return c
     End Function
 
-    ' J29: totals of a two-line cart; the unload writes storico, moves stock and empties vendite.
+    ' J29: totals of a two-line cart; the unload (with a DDT typed) writes storico, moves stock and
+    ' empties vendite; a following unload without document has no document type in storico.
     <Test>
     Public Sub CarrelloTotaliEScarico()
         Articoli()
@@ -64,6 +67,7 @@ Public Class MagazzinoTests
         Check.Equal("10", c.tot_lt.Text, "litri per il registro olio")
         c.ScontoL.Text = "1"
         Check.Equal("58,80", c.Totaleeuro.Text, "totale scontato")
+        c.tipodocumento.Text = "DDT" : c.numerodoc.Text = "4"
         Using d As New Dialoghi()
             d.Su("FrmMagazzinoScaricoDati", Sub(f) DirectCast(f, FrmMagazzinoScaricoDati).btn_scarico.PerformClick())
             c.btn_scarico.PerformClick()
@@ -71,6 +75,12 @@ Public Class MagazzinoTests
         Check.Equal("2|0", Archivio.Valore("select count(*) & '|' & (select count(*) from vendite) from storico where idmovimento=1 and quantita>0"), "storico e vendite")
         Check.Equal(98, Archivio.Valore("select quantità from magazzinoanagrafica where codice='OL5'"), "giacenza")
         Check.Equal(0, c.griglia.RowCount, "carrello vuoto")
+        Carrello(c)
+        Using d As New Dialoghi()
+            d.Su("FrmMagazzinoScaricoDati", Sub(f) DirectCast(f, FrmMagazzinoScaricoDati).btn_scarico.PerformClick())
+            c.btn_scarico.PerformClick()
+        End Using
+        Check.Equal("DDT4|DDT4||", String.Join("|", Enumerable.Range(1, 4).Select(Function(i) Archivio.Valore("select tipodocumento & numerodoc from storico where id=" & i))), "documento nello storico")
         c.Close()
     End Sub
 
@@ -92,16 +102,49 @@ Public Class MagazzinoTests
         c.Close()
     End Sub
 
-    ' J31/J32: the archive lists the document; a reprint (printed through PrintPage) keeps its
-    ' number, lines and instalments; the register shows it.
+    ' J31 edit lines (FrmElenco, Flag 520, from a double click in the archive): each cell edited is
+    ' written to its own line, twice on the same line too; a new line takes its id at once.
     <Test>
-    Public Sub ArchivioRistampaERegistro()
-        Documento().Close()
+    Public Sub ArchivioModificaRighe()
+        Archivio.Nuovo()
+        Conn.Execute("insert into produttori (idnum, cognome, nome) values (7, 'Rossi', 'Mario')")
+        Conn.Execute("insert into fatture1 (id, tipodocumento, numdoc, datadoc, idanagrafica) values (1, 'DDT', 4, '2025-01-10', 7), (2, 'IMMEDIATA', 1, '2025-01-15', 7)")
+        Conn.Execute("insert into fatturedett (id, idfattura, descrizione, quantita, prezzo) values (1, 1, 'Olio', 2, 24.4), (2, 2, 'Sapone', 1, 11)")
         Dim r As New frmRichiamaRistampa
         r.Show()
         r.dalladata.Text = "01/01/2025"
         r.ok.PerformClick()
-        Check.Equal("1|Rossi Mario|59,80", r.griglia.Item("NUMDOC", 0).Value & "|" & r.griglia.Item("CLIENTE", 0).Value & "|" & r.griglia.Item("NETTODAPAGARE", 0).Value, "elenco")
+        Using d As New Dialoghi()
+            d.Su("FrmElenco", Sub(f)
+                                  Dim g = DirectCast(f, FrmElenco).griglia
+                                  For Each c In {({"descrizione", "0", "Olio extravergine"}), ({"Quantita", "0", "3"}), ({"descrizione", "1", "Tappo"}), ({"Quantita", "1", "5"})}
+                                      g.CurrentCell = g(c(0), CInt(c(1)))
+                                      g.BeginEdit(True)
+                                      g.EditingControl.Text = c(2)
+                                      g.EndEdit()
+                                  Next
+                                  f.Close()
+                              End Sub)
+            GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.griglia, New Object() {New DataGridViewCellEventArgs(1, 0)})
+        End Using
+        Check.Equal("1 Olio extravergine 3.0|2 Sapone 1.0", Archivio.Valore("select idfattura & ' ' & descrizione & ' ' & quantita from fatturedett where id=1") & "|" & Archivio.Valore("select idfattura & ' ' & descrizione & ' ' & quantita from fatturedett where id=2"), "righe")
+        ' Mono commits the first cell of a new row after CellEndEdit: only its next cell is checked.
+        Check.Equal("1|1|5.0", Archivio.Valore("select count(*) & '|' & max(idfattura) & '|' & max(quantita) from fatturedett where id>2"), "riga nuova")
+        r.Close()
+    End Sub
+
+    ' J31/J32: a document with discount "10%" is saved with it; the archive lists it; a reprint
+    ' (printed through PrintPage) keeps its number, lines, discount, net and instalments; the
+    ' register shows it.
+    <Test>
+    Public Sub ArchivioRistampaERegistro()
+        Documento("10%").Close()
+        Check.Equal("10.0|53.82|53.82", Archivio.Valore("select sconto & '|' & nettodapagare & '|' & (select sum(totale) from partitario) from fatture1"), "sconto 10%")
+        Dim r As New frmRichiamaRistampa
+        r.Show()
+        r.dalladata.Text = "01/01/2025"
+        r.ok.PerformClick()
+        Check.Equal("1|Rossi Mario|53,82", r.griglia.Item("NUMDOC", 0).Value & "|" & r.griglia.Item("CLIENTE", 0).Value & "|" & r.griglia.Item("NETTODAPAGARE", 0).Value, "elenco")
         r.griglia.CurrentCell = r.griglia.Item(1, 0)
         Dim letto As String = ""
         Using d As New Dialoghi()
@@ -114,15 +157,16 @@ Public Class MagazzinoTests
             r.Button3.PerformClick()
             Check.IsTrue(d.Messaggi(0).StartsWith("Numero documento non consecutivo"), d.Messaggi(0))
         End Using
-        Check.Equal("1|15/01/2025|59,8", letto, "documento riletto")
+        Check.Equal("1|15/01/2025|53,82", letto, "documento riletto")
         Check.Equal("1|1|2|3|0", Archivio.Valore("select count(*) & '|' & max(numdoc) & '|' & (select count(*) from fatturedett where descrizione<>'') & '|' & (select count(*) from partitario) & '|' & (select count(*) from vendite where sottocassan=9) from fatture1"), "dopo la ristampa")
+        Check.Equal("10.0|53.82|53.82", Archivio.Valore("select sconto & '|' & nettodapagare & '|' & (select sum(totale) from partitario) from fatture1"), "sconto dopo la ristampa")
         Check.Equal(1, Archivio.Valore("select numero from progressivi1 where tipo='IMMEDIATA'"), "progressivo")
         r.Close()
         Dim g As New FrmFattureElenco
         g.Show()
         g.dalladata.Text = "01/01/2025"
         g.ok.PerformClick()
-        Check.Equal("15/01/2025|1|FATTURA|Rossi Mario|59,80", String.Join("|", {0, 1, 2, 3, 6}.Select(Function(i) g.griglia.Item(i, 0).Value)), "registro")
+        Check.Equal("15/01/2025|1|FATTURA|Rossi Mario|53,82", String.Join("|", {0, 1, 2, 3, 6}.Select(Function(i) g.griglia.Item(i, 0).Value)), "registro")
         g.Close()
     End Sub
 End Class

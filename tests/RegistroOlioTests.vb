@@ -74,6 +74,29 @@ Public Class RegistroOlioTests
         Check.Equal("RSSMRA80A01H501U", Parametri.Fields("cuaa").Value, "salvato")
     End Sub
 
+    ' J18: the sales invoice of the unload row, its number cleared, takes the next one ("1/", no
+    ' letter); printed again from the saved row, it keeps it and its one fatture row (tipo 5).
+    <Test>
+    Public Sub FatturaVenditaOlioRistampa()
+        Registra()
+        For i = 1 To 2
+            Dim f As New frmRegistroOlio
+            f.Show()
+            f.id.Text = "2"
+            If i = 1 Then f.GiustificativoNumero.Text = ""
+            Using d As New Dialoghi()
+                f.EmissioneFatturaVenditaOlioToolStripMenuItem.PerformClick()
+                Check.Equal("Stampa completata", String.Join("|", d.Messaggi), "messaggi")
+                Check.Equal("1/", f.GiustificativoNumero.Text, "numero")
+                f.btn_salva_Click(Nothing, Nothing)
+            End Using
+            f.Close()
+        Next
+        Check.Equal("1/", Archivio.Valore("select giustificativonumero from registroolio where id=2"), "sulla registrazione")
+        Check.Equal(1, Archivio.Valore("select numero from progressivi1 where tipo='IMMEDIATA'"), "progressivo")
+        Check.Equal("1|1/", Archivio.Valore("select count(*) & '|' & max(numero) from fatture where tipo=5"), "una riga")
+    End Sub
+
     ' frmRegistroOlioExport (J21): the file holds the unsent lines, the rows become sent and are
     ' refused for change; a second export finds nothing.
     <Test>
