@@ -2,6 +2,8 @@ Imports ADODB
 Public Class FrmElenco
     Public Flag As Integer
     Public IdFattura As Long = 0
+    ' The value typed into the cell being edited (griglia_CellValidating).
+    Dim ValoreDigitato As Object
 
     Private Sub Frmelenco_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(27) Then Me.Close()
@@ -204,10 +206,10 @@ Public Class FrmElenco
                 R.Fields("sconto2").Value = 0
             End If
             R.Fields("idfattura").Value = IdFattura
-            If Not IsNothing(griglia.CurrentCell.Value) Then
+            If Not IsNothing(ValoreDigitato) Then
                 ' The column name must match a fatturedett field. Dots become commas, so a decimal
                 ' like 2.5 is stored as 2,5.
-                R.Fields(griglia.Columns(e.ColumnIndex).Name).Value = griglia.CurrentCell.Value.ToString.Replace(".", ",")
+                R.Fields(griglia.Columns(e.ColumnIndex).Name).Value = ValoreDigitato.ToString.Replace(".", ",")
             Else
                 R.Fields(griglia.Columns(e.ColumnIndex).Name).Value = ""
             End If
@@ -221,6 +223,12 @@ Public Class FrmElenco
                 R.Close()
             End If
         End If
+    End Sub
+
+    ' Mono raises CellEndEdit while the row being added is still the grid's new row, whose cells
+    ' read back Nothing: the typed value is taken here, where it is validated before the commit.
+    Private Sub griglia_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles griglia.CellValidating
+        ValoreDigitato = e.FormattedValue
     End Sub
 
     Private Sub griglia_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles griglia.ColumnWidthChanged

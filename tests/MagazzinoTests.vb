@@ -128,8 +128,7 @@ Public Class MagazzinoTests
             GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.griglia, New Object() {New DataGridViewCellEventArgs(1, 0)})
         End Using
         Check.Equal("1 Olio extravergine 3.0|2 Sapone 1.0", Archivio.Valore("select idfattura & ' ' & descrizione & ' ' & quantita from fatturedett where id=1") & "|" & Archivio.Valore("select idfattura & ' ' & descrizione & ' ' & quantita from fatturedett where id=2"), "righe")
-        ' Mono commits the first cell of a new row after CellEndEdit: only its next cell is checked.
-        Check.Equal("1|1|5.0", Archivio.Valore("select count(*) & '|' & max(idfattura) & '|' & max(quantita) from fatturedett where id>2"), "riga nuova")
+        Check.Equal("1|1|Tappo|5.0", Archivio.Valore("select count(*) & '|' & max(idfattura) & '|' & max(descrizione) & '|' & max(quantita) from fatturedett where id>2"), "riga nuova")
         r.Close()
     End Sub
 
