@@ -76,10 +76,7 @@ Public Class AvvioTests
             Module1.Conn.Execute("insert into partite (idnum, progressivo, campagna, idproduttore, databoll, olivekg) values (4, 2, '" & Today.Year & "', 7, date(), 250)")
             m.Button1.PerformClick()
             Check.Equal(750.0, m.griglia("olivekg", 2).Value, "totale del produttore")
-            m.griglia.CurrentCell = m.griglia("note", 1)
-            m.griglia.BeginEdit(True)
-            m.griglia.EditingControl.Text = "ritira sabato"
-            m.griglia.EndEdit()
+            Digita(m.griglia, "note", 1, "ritira sabato")
             Check.Equal("ritira sabato", Archivio.Valore("select note from partite where idnum=3"), "nota")
             m.griglia.Columns("cognomenome").Width = 234
             m.Button1.PerformClick()

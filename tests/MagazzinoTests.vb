@@ -118,10 +118,7 @@ Public Class MagazzinoTests
             d.Su("FrmElenco", Sub(f)
                                   Dim g = DirectCast(f, FrmElenco).griglia
                                   For Each c In {({"descrizione", "0", "Olio extravergine"}), ({"Quantita", "0", "3"}), ({"descrizione", "1", "Tappo"}), ({"Quantita", "1", "5"})}
-                                      g.CurrentCell = g(c(0), CInt(c(1)))
-                                      g.BeginEdit(True)
-                                      g.EditingControl.Text = c(2)
-                                      g.EndEdit()
+                                      Digita(g, c(0), CInt(c(1)), c(2))
                                   Next
                                   f.Close()
                               End Sub)

@@ -94,10 +94,7 @@ Public Class TabelleTests
             f.Show()
             f.filtro.Text = "Zaff"
             For Each v In {"denominazione=Zafferana Etnea", "siglaprovincia=CT", "cap=95019", "cfcomune=M139"}
-                f.griglia.CurrentCell = f.griglia(v.Split("="c)(0), 0)
-                f.griglia.BeginEdit(True)
-                f.griglia.EditingControl.Text = v.Split("="c)(1)
-                f.griglia.EndEdit()
+                Digita(f.griglia, v.Split("="c)(0), 0, v.Split("="c)(1))
             Next
         End Using
         Check.Equal(prima + 1, CLng(Archivio.Valore("select count(*) from tcomuni")), "una riga")

@@ -57,6 +57,16 @@ Public Module Archivio
     End Function
 End Module
 
+''' <summary>A cell typed as a user does: edit begun, text typed, edit ended.</summary>
+Public Module Griglie
+    Public Sub Digita(g As DataGridView, colonna As String, riga As Integer, testo As String)
+        g.CurrentCell = g(colonna, riga)
+        g.BeginEdit(True)
+        g.EditingControl.Text = testo
+        g.EndEdit()
+    End Sub
+End Module
+
 ''' <summary>The pages of the printer "PDF" (cups-pdf writes each job into ~/PDF).</summary>
 Public Module Stampe
     Public ReadOnly CartellaPdf As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
