@@ -135,6 +135,10 @@ Public Class Dialoghi
                 End If
                 f.DialogResult = CType(r, DialogResult)
             Else
+                ' Mono ignores Close on a form while another modal form is the active one, as it is
+                ' until the window manager activates the dialog just shown: wait for that.
+                Dim attiva = Form.ActiveForm
+                If attiva IsNot Nothing AndAlso attiva IsNot f AndAlso attiva.Modal Then Continue For
                 For Each a In azioni.Where(Function(x) f.GetType().Name = x.Key).ToList()
                     visti.Add(f)
                     f.BeginInvoke(a.Value, f)
