@@ -27,6 +27,7 @@ Partial Public Class frmfattura
                             ' so pressing Enter cancels.
                             If MsgBox("Numero documento non consecutivo al progressivo, " _
                             & Chr(13) & Chr(10) & "continuare? (" & Str(nf) & ")", 4 + 16 + 256) = vbNo Then
+                                rs1.Close()
                                 Exit Sub
                             Else
                                 FlagProgr = True
@@ -36,6 +37,7 @@ Partial Public Class frmfattura
 
                 End Select
             End If
+            rs1.Close()
             ' The duplicate check runs only when idfattura is zero. A document matches on type,
             ' number, year of the date and letter.
             If CdblX(idfattura.Text) = 0 Then
@@ -43,7 +45,10 @@ Partial Public Class frmfattura
                 & FlagProvenienza & "' and  numdoc=" & CdblX(Nfattura.Text) _
                     & " and year(datadoc)=" & Year(CType(datafattura.Text, Date)) & " and lettera ='" & Replace(LETTERA.Text, "'", "''") & "'", Conn, 3, 3)
                 If Not rs.BOF Then
-                    If MsgBox("Attenzione, documento esistente nei documenti emessi. Continuare?", 4 + 32) = vbNo Then Exit Sub
+                    If MsgBox("Attenzione, documento esistente nei documenti emessi. Continuare?", 4 + 32) = vbNo Then
+                        rs.Close()
+                        Exit Sub
+                    End If
                 End If
                 rs.Close()
             End If
@@ -75,7 +80,7 @@ Partial Public Class frmfattura
                             Dammi(((Val(s(0))))).x = Val(s(1)) + DammiX
                             Dammi(((Val(s(0))))).y = Val(s(2)) + DammiY
                             Dammi((Val(s(0))) + 0).car = Val(s(3))
-                            Dammi((Val(s(0))) + 0).testo = s(4)
+                            If s.Length > 4 Then Dammi((Val(s(0))) + 0).testo = s(4)
                         End If
                     End If
                 End If
@@ -89,6 +94,8 @@ Partial Public Class frmfattura
             '        Parametro per stampa Fatture
             'Codice Riferimento;ColoneX;RigheY;Carattere Stampante;SiNo da Stampare
 
+        Else
+            daticliente.Close()
         End If
     End Sub
 
@@ -199,7 +206,10 @@ Partial Public Class frmfattura
         With ada_lle_iml_article
             ' With no sale lines the routine returns before the grid is rebuilt, so rows and
             ' totals from a previous run stay.
-            If .BOF Then Exit Sub
+            If .BOF Then
+                .Close()
+                Exit Sub
+            End If
             While Not ada_lle_iml_article.EOF
                 ' rs1 is closed at the end of each pass because an open ADODB recordset cannot be
                 ' opened again.
@@ -253,6 +263,7 @@ primavolta:
 
             'calcolo imposta e imponibile per aliquota a portare a tot.Fattura
         End With
+        ada_lle_iml_article.Close()
 
         grigliaiva.Rows.Clear()
         For i = 1 To NIva
