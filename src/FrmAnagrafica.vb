@@ -65,6 +65,7 @@ Public Class FrmAnagrafica
             listcity.Add(NullotoVuoto(rs.Fields(campo).Value))
             rs.MoveNext()
         Loop
+        rs.Close()
         t.AutoCompleteCustomSource = listcity
 
     End Sub
@@ -147,6 +148,7 @@ Public Class FrmAnagrafica
             rs.Open("select * from produttori where idnum<>" & idnum.Text & " and codicefiscale='" & Rp(codicefiscale.Text) & "' and tipologiasoggetto='" & Rp(Me.Tipologiasoggetto.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF = False Then
                 MsgBox("Codice fiscale già memorizzato in: " & Trim(rs.Fields("Cognome").Value) & " " & Trim(rs.Fields("Nome").Value), MsgBoxStyle.Critical)
+                rs.Close()
                 codicefiscale.Focus()
                 Exit Sub
             End If
@@ -158,6 +160,7 @@ Public Class FrmAnagrafica
             rs.Open("select * from produttori where idnum<>" & idnum.Text & " and partitaiva='" & Rp(partitaiva.Text) & "' and tipologiasoggetto='" & Rp(Me.Tipologiasoggetto.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF = False Then
                 MsgBox("Partita iva già memorizzata in: " & Trim(rs.Fields("Cognome").Value) & " " & Trim(rs.Fields("Nome").Value), MsgBoxStyle.Critical)
+                rs.Close()
                 partitaiva.Focus()
                 Exit Sub
             End If
@@ -168,6 +171,7 @@ Public Class FrmAnagrafica
             rs.Open("select * from anagraficasilos where codice='" & Rp(nrsilosassegnato.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If (rs.BOF = True) Then
                 MsgBox("Codice silos inesistente", MsgBoxStyle.Exclamation)
+                rs.Close()
                 nrsilosassegnato.Focus()
                 Exit Sub
             End If
@@ -181,6 +185,7 @@ Public Class FrmAnagrafica
             rs.Open("select * from produttori where idnum<>" & idnum.Text & " and codicesoggettosian=" & CdblX(codicesoggettosian.Text) & "  and codicesoggettosian<>0", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF = False Then
                 MsgBox("codice soggetto sian già memorizzata in: " & Trim(rs.Fields("Cognome").Value) & " " & Trim(rs.Fields("Nome").Value), MsgBoxStyle.Critical)
+                rs.Close()
                 codicesoggettosian.Focus()
                 Exit Sub
             End If
@@ -208,6 +213,7 @@ Public Class FrmAnagrafica
             rs.Open("select * from tcomuni where  denominazione='" & Rp(città.Text) & "' and siglaprovincia='" & Rp(Provincia.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If (rs.BOF = True) Then
                 MsgBox("Città inesistente o provincia errata in tabella Istat. Obbligatorio per registro olio", MsgBoxStyle.Critical)
+                rs.Close()
                 città.Focus()
                 Exit Sub
             End If
@@ -215,6 +221,7 @@ Public Class FrmAnagrafica
             ' The tax code check runs only for Italian subjects.
             If (Not (CON_CF_PI(codicefiscale.Text))) Then
                 MsgBox("Codice fiscale o partita iva errata", MsgBoxStyle.Critical)
+                rs.Close()
                 codicefiscale.Focus()
                 Exit Sub
             End If
@@ -449,6 +456,7 @@ Public Class FrmAnagrafica
                 socio.Checked = IIf(rs.Fields("socio").Value = 1, True, False)
                 socio.Text = "Socio"
             End If
+            rs.Close()
         Else
             puliscicampi(Me)
         End If
@@ -522,6 +530,7 @@ Public Class FrmAnagrafica
         rs.Open("select * from partite where idproduttore=" & CdblX(idnum.Text), Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.BOF = False Then
             MsgBox("Questo produttore non può essere eliminato perchè incluso in partite", MsgBoxStyle.Critical)
+            rs.Close()
             Exit Sub
         End If
         If MsgBox("Sei sicuro di voler eliminare questo produttore e tutte le sue partite?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Attenzione") = MsgBoxResult.Yes Then
@@ -655,6 +664,7 @@ L0:
                 End If
                 e.Graphics.DrawRectangle(Pens.Black, headerPosition)
                 e.Graphics.DrawString(strappo, fnt, Brushes.Black, headerBox, drawFormat)
+                fnt.Dispose()
             End If
             If TypeOf c Is DateTimePicker Then
                 Dim dtp As DateTimePicker = c
@@ -668,6 +678,7 @@ L0:
                 e.Graphics.DrawRectangle(Pens.Black, headerPosition)
                 Dim b As New SolidBrush(dtp.BackColor)
                 e.Graphics.DrawString(strappo, fnt, Brushes.Black, headerBox, drawFormat)
+                b.Dispose()
             End If
         Next
         ' The whole sheet fits one page, so printing always stops after this call.
@@ -770,6 +781,7 @@ L0:
                 Provincia.Text = rs.Fields("siglaProvincia").Value
                 cap.Text = rs.Fields("cap").Value
             End If
+            rs.Close()
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
