@@ -75,20 +75,24 @@ Public Class FrmConfezionamento
                 ' For producers whose Statoditta starts with "IT", the city must exist in tcomuni.
                 ' If it is missing, the method exits before origin and organic flag are copied, so
                 ' they keep their earlier values.
-                If rs.Fields("Statoditta").Value.ToString.Substring(0, 2) = "IT" Then
+                If rs.Fields("Statoditta").Value.ToString.StartsWith("IT", StringComparison.Ordinal) Then
                     rs2.Open("select * from tcomuni where denominazione='" & Rp(rs.Fields("città").Value) & "'", Conn, 3, 3)
                     If rs2.BOF Then
                         MsgBox("Città inesistente in tabella Istat. Obbligatorio per registro olio", MsgBoxStyle.Critical)
                         fornitoredestinatario.Focus()
                         fornitoredestinatario.Focus()
+                        rs2.Close()
+                        rs.Close()
                         Exit Sub
                     End If
+                    rs2.Close()
                 End If
                 Origineolive.Text = rs.Fields("Origineolive").Value
                 biologico.Checked = rs.Fields("flagbiologico").Value
             Else
                 fornitoredestinatario.Text = ""
             End If
+            rs.Close()
         End If
     End Sub
     Private Sub RecipienteDiStoccaggio_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RecipienteDiStoccaggio.KeyDown
@@ -139,7 +143,7 @@ Public Class FrmConfezionamento
         f.origineolivedopo.Text = Origineolive.Text
         ' Origineolive must hold a number at this point. Origin 12 also sets the specific oil
         ' fields to 1, both before and after.
-        If CDbl(Origineolive.Text) = 12 Then
+        If CdblX(Origineolive.Text) = 12 Then
             f.oliospecifico.Text = 1
             f.oliospecificodopo.Text = 1
         End If
@@ -177,7 +181,7 @@ Public Class FrmConfezionamento
 
     Private Sub Origineolive_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Origineolive.TextChanged
         ' A code not listed here leaves the previous description in place.
-        Select Case Origineolive.Text
+        Select Case CdblX(Origineolive.Text)
             Case 1
                 d_origineolive.Text = "Italia"
             Case 2
@@ -193,7 +197,7 @@ Public Class FrmConfezionamento
         End Select
     End Sub
     Private Sub Categoria_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Categoria.TextChanged
-        Select Case Categoria.Text
+        Select Case CdblX(Categoria.Text)
             Case 1
                 d_categoria.Text = "Olio di oliva vergine"
             Case 2
@@ -265,10 +269,11 @@ Public Class FrmConfezionamento
                 If rs.Fields("biologico").Value Then f.Lista.Item("biologico", i).Value = "SI"
                 rs.MoveNext()
             End While
+            rs.Close()
             If i > -1 Then
                 f.ShowDialog()
-                f.Dispose()
             End If
+            f.Dispose()
         End If
     End Sub
 
