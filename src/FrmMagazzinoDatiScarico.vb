@@ -14,9 +14,11 @@ Public Class FrmMagazzinoDatiScarico
         RSmag = New ADODB.Recordset
         rsvendite = New ADODB.Recordset
 
+        Try
         ' The article row is read first because the sale line copies its id, code, description, UM
         ' and VAT code.
         RSmag.Open("select * from magazzinoanagrafica where id=" & CdblX(Me.idarticolo.Text), Module1.Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If RSmag.EOF Then Exit Sub
 
         rsvendite.Open("vendite", Module1.Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -59,6 +61,13 @@ Public Class FrmMagazzinoDatiScarico
         RSmag = Nothing
 
         Me.Close()
+        Finally
+            If rsvendite IsNot Nothing AndAlso rsvendite.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If rsvendite.EditMode = ADODB.EditModeEnum.adEditAdd Then rsvendite.CancelUpdate()
+                rsvendite.Close()
+            End If
+            If RSmag IsNot Nothing AndAlso RSmag.State = ADODB.ObjectStateEnum.adStateOpen Then RSmag.Close()
+        End Try
     End Sub
 
     Private Sub idarticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles idarticolo.Click, CODICE.Click

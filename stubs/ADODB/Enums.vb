@@ -1,5 +1,5 @@
 ' Stands in for the ADODB enumerations the program names (CursorTypeEnum, LockTypeEnum,
-' DataTypeEnum, ParameterDirectionEnum), with ADO's own numbers.
+' DataTypeEnum, ParameterDirectionEnum, ObjectStateEnum, EditModeEnum), with ADO's own numbers.
 Namespace ADODB
     Public Enum CursorTypeEnum
         adOpenDynamic = 2
@@ -25,5 +25,16 @@ Namespace ADODB
 
     Public Enum ParameterDirectionEnum
         adParamInput = 1
+    End Enum
+
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
+    Public Enum EditModeEnum
+        adEditNone = 0
+        adEditInProgress = 1
+        adEditAdd = 2
     End Enum
 End Namespace

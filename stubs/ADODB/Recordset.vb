@@ -169,6 +169,24 @@ Namespace ADODB
             Edit = Nothing
         End Sub
 
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(Rows Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
+
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                Check()
+                Return If(Edit Is Nothing, EditModeEnum.adEditNone, If(IsNew, EditModeEnum.adEditAdd, EditModeEnum.adEditInProgress))
+            End Get
+        End Property
+
+        Public Sub CancelUpdate()
+            Check()
+            Edit = Nothing
+        End Sub
+
         Friend Function Current() As Object()
             If Edit IsNot Nothing Then Return Edit
             If BOF OrElse EOF Then Throw New InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted. Requested operation requires a current record.")
