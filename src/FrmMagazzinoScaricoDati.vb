@@ -21,7 +21,7 @@ Public Class FrmMagazzinoScaricoDati
         Dim ImportoPagato As String
 
         Me.Cursor = Cursors.WaitCursor
-        If CdblX(Me.myform.Totaleeuro.Text) <= 0 Then Exit Sub
+        If CdblX(Me.myform.Totaleeuro.Text) <= 0 Then Me.Cursor = Cursors.Default : Exit Sub
         Fiscale = "KX"
         Dim MyCom1 As Object, MyPar As Object
         MyCom1 = Parametri.Fields("PortaEcr").Value
@@ -58,9 +58,12 @@ Public Class FrmMagazzinoScaricoDati
                 SerialPort1.DataBits = parms(2)
                 SerialPort1.ReceivedBytesThreshold = parms(3)
                 Try
+                    If SerialPort1.IsOpen Then SerialPort1.Close()
                     SerialPort1.Open()
                 Catch ex As Exception
                     MsgBox("Errore nell'apertura della porta COM. " & ex.Message, MsgBoxStyle.Critical)
+                    Recordset2.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End Try
                 SerialPort1.DiscardOutBuffer()
@@ -122,7 +125,8 @@ Public Class FrmMagazzinoScaricoDati
 avanti:
             Recordset2.MoveNext()
         Loop
-        If primo = False Then Exit Sub
+        Recordset2.Close()
+        If primo = False Then Me.Cursor = Cursors.Default : Exit Sub
         ' "ST" is the subtotal. The global discount ScontoL is applied after it.
         MyCom = Fiscale & "ST"
         Invia100(MyCom)
@@ -188,8 +192,8 @@ avanti:
         Recordset1.Open("select * from clienti where id=" & CdblX(idanagrafica.Text), Conn, 3, 3)
         If Recordset1.BOF = False Then
             Dim Mioform As New FrmAnagrafica
-            Mioform.ShowDialog()
             Mioform.idnum.Text = idanagrafica.Text
+            Mioform.ShowDialog()
             Mioform.Dispose()
         Else
             Dim Mioform As New FrmAnagrafica
@@ -252,6 +256,7 @@ avanti:
             Else
                 ragioneCli.Text = ""
             End If
+            Recordset1.Close()
         End If
     End Sub
 
