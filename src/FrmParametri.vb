@@ -7,8 +7,8 @@ Public Class FrmParametri
     Dim Ric2ch As Boolean
     Dim Ric3ch As Boolean
     ''' <summary>
-    ''' This runs on every activation, not only the first show. Values are reloaded from the table
-    ''' each time the window regains focus, and unsaved edits in the controls are replaced.
+    ''' This runs on every activation, but values are loaded from the table only on the first one
+    ''' after Load, so unsaved edits in the controls are kept when the window regains focus.
     ''' </summary>
     Private Sub FrmParametri_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Dim Miotesto, Nomecampo, Mydescrizione As String
@@ -19,6 +19,8 @@ Public Class FrmParametri
         Dim myckecklist As CheckBox
         Dim myckeck As CheckBox
         Dim myspin As Control
+        If Giavenuto Then Exit Sub
+        Giavenuto = True
         Miotesto = "select * from " & MyTabella
         MyRs.Open(Miotesto, Conn, 3, 3)
         If MyRs.BOF = False Then
@@ -84,6 +86,7 @@ Public Class FrmParametri
                 Next
             Next
         End If
+        MyRs.Close()
     End Sub
     ''' <summary>
     ''' Saving happens here, so every way of closing (the button, Escape, the window's close box)
@@ -145,13 +148,16 @@ Public Class FrmParametri
                                     Mydescrizione = UCase(a.Name)
                                     If Nomecampo = Mydescrizione Then
                                         If MyField.Type = 7 Or MyField.Type = 135 Then
-                                            If IsDate(a) Then
-                                                MyField.Value = a
+                                            If IsDate(a.Text) Then
+                                                MyField.Value = a.Text
                                             Else
                                                 MyField.Value = DBNull.Value
                                             End If
                                         ElseIf MyField.Type = 6 Or MyField.Type = 5 Or MyField.Type = 4 Or MyField.Type = 3 Then
                                             MyField.Value = CdblX(a.Text)
+                                        ElseIf MyField.Type = 11 Then
+                                            aa = a
+                                            MyField.Value = aa.Checked
                                         Else
                                             MyField.Value = a.Text
                                         End If
@@ -328,6 +334,7 @@ Public Class FrmParametri
                 FrmListaGen.Lista.Item(0, myindice).Value = Mydatasetp.Fields.Item(Campo).Value
                 Mydatasetp.MoveNext()
             Loop
+            Mydatasetp.Close()
             ' With no campaigns, the list form is not shown.
             If myindice > -1 Then
                 FrmListaGen.Lista.RowCount = myindice + 1
