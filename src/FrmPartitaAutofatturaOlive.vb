@@ -14,6 +14,7 @@ Public Class FrmPartitaAutofatturaOlive
         Else
             emissioneautofattura()
         End If
+        rs.Close()
         ' The form closes after either document, whatever the print outcome.
         Me.Close()
     End Sub
@@ -117,7 +118,7 @@ Public Class FrmPartitaAutofatturaOlive
         frmstampa.griglia.Item("descrizione", frmstampa.griglia.RowCount - 1).Value = "Olive di origine italiana"
         frmstampa.griglia.Item("um", frmstampa.griglia.RowCount - 1).Value = "KG"
         frmstampa.griglia.Item("quantita", frmstampa.griglia.RowCount - 1).Value = olivekg.Text
-        Dim prezzolive As Single = CdblX(prezzoolive.Text)
+        Dim prezzolive As Double = CdblX(prezzoolive.Text)
         frmstampa.griglia.Item("prezzou", frmstampa.griglia.RowCount - 1).Value = Format(prezzolive, "#,##0.###0")
         ' The taxable amount is kg × price, kept unrounded. The same value feeds the line total,
         ' the VAT table and the document totals, so all three agree.
@@ -183,6 +184,7 @@ Public Class FrmPartitaAutofatturaOlive
 
         End If
         frmstampa.Dispose()
+        rs.Close()
 
     End Sub
     Public Sub Emissionefattura()
@@ -247,7 +249,7 @@ Public Class FrmPartitaAutofatturaOlive
         frmstampa.griglia.Item("descrizione", frmstampa.griglia.RowCount - 1).Value = "Olive di origine italiana"
         frmstampa.griglia.Item("um", frmstampa.griglia.RowCount - 1).Value = "KG"
         frmstampa.griglia.Item("quantita", frmstampa.griglia.RowCount - 1).Value = olivekg.Text
-        Dim prezzolive As Single = CdblX(prezzoolive.Text)
+        Dim prezzolive As Double = CdblX(prezzoolive.Text)
         frmstampa.griglia.Item("prezzou", frmstampa.griglia.RowCount - 1).Value = Format(prezzolive, "#,##0.###0")
         Dim prezzoolivedouem As Decimal = CdblX(olivekg.Text) * prezzolive
         frmstampa.griglia.Item("prezzot", frmstampa.griglia.RowCount - 1).Value = Format(prezzoolivedouem, SFormato)
@@ -301,6 +303,7 @@ Public Class FrmPartitaAutofatturaOlive
             End If
         End If
         frmstampa.Dispose()
+        rs.Close()
 
     End Sub
 
