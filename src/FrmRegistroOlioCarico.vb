@@ -29,7 +29,7 @@ Partial Public Class frmRegistroOlio
                 frmlista.Lista.Rows.Add()
                 frmlista.Lista("Silos", i).Value = NullotoVuoto(rsManut("RecipienteDiStoccaggio").Value)
                 frmlista.Lista("Quantità", i).Value = NullotoVuoto(rsManut("Olioscarico").Value)
-                Tot += rsManut("Olioscarico").Value
+                If Not IsDBNull(rsManut("Olioscarico").Value) Then Tot += rsManut("Olioscarico").Value
                 frmlista.Lista("tipo", i).Value = DescrizionetipoOlio(Not (rsManut("biologico").Value), rsManut("biologico").Value, rsManut("estrattoafreddo").Value, rsManut("origineolive").Value, rsManut("contoterzi").Value)
                 rsManut.MoveNext()
             Loop
