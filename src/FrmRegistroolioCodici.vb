@@ -157,6 +157,7 @@ Public Class FrmRegistroolioCodici
                     Next
                 Next
             End If
+            LocalRs.Close()
         End If
         ' Focus moves to the description on every change of Id, even when nothing was loaded.
         descrizione.Focus()
@@ -296,6 +297,7 @@ Public Class FrmRegistroolioCodici
 
     Private Sub frm_elimina_Click(sender As System.Object, e As System.EventArgs) Handles frm_elimina.Click
         If MsgBox("Attenzione, eliminare la riga corrente?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+        If Griglia.CurrentRow Is Nothing Then Exit Sub
         ' Deletes the grid's current row, which need not be the record shown in the fields.
         Conn.Execute("delete * from " & MyTabella & " where id=" & CdblX(Griglia.CurrentRow.Cells(0).Value))
         puliscicampi(Me)
