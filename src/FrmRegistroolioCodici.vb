@@ -62,9 +62,8 @@ Public Class FrmRegistroolioCodici
 
         ' "where true" lets each filter be appended with " and ..." whatever came before.
         sqls = "select * from " & MyTabella & " where true"
-        ' Exact match on codice after passing the filter through CdblX, not a prefix search. An
-        ' empty filter lists every code.
-        If Filtro.Text <> "" Then sqls = sqls & " and codice='" & CdblX(Filtro.Text) & "'"
+        ' Exact match on codice, not a prefix search. An empty filter lists every code.
+        If Filtro.Text <> "" Then sqls = sqls & " and codice='" & mylibreria.Rp(Filtro.Text) & "'"
         sqls = sqls & " order by codice"
         LocalRs.Open(sqls, Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         mt = 0

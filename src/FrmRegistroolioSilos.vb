@@ -81,7 +81,7 @@ Public Class FrmRegistroolioSilos
         ' exact match on codice, not a prefix search.
         srec = "select * from " & MyTabella & " where true"
         If Filtro.Text <> "" Then
-            srec = srec & " and codice='" & mylibreria.CdblX(Filtro.Text) & "'"
+            srec = srec & " and codice='" & mylibreria.Rp(Filtro.Text) & "'"
         End If
         srec = srec & " order by codice"
 
@@ -218,6 +218,7 @@ Public Class FrmRegistroolioSilos
 
                 End With
             End If
+            rec.Close()
         End If
 
 
@@ -310,6 +311,7 @@ Public Class FrmRegistroolioSilos
 
                 rec.Close()
                 If y = -1 Then
+                    Listagenerica.Dispose()
                     Exit Sub
                 End If
             End With
@@ -566,6 +568,14 @@ Public Class FrmRegistroolioSilos
 
         Dim Y As Long = 100
         Do While Not rec.EOF
+            ' A label is drawn only when all six of its lines fit on this page. Otherwise its id
+            ' is not yet stored in Id_stampa, so the next page starts with that same label.
+            If Y + 6 * e.Graphics.MeasureString(" ", fnt).Height > e.PageBounds.Height Then
+                e.HasMorePages = True
+                rec.Close()
+                fnt.Dispose()
+                Exit Sub
+            End If
 
 
             stringa_da_stampare = "Codice silos: " & rec.Fields("codice").Value
@@ -593,21 +603,14 @@ Public Class FrmRegistroolioSilos
             Y = Y + e.Graphics.MeasureString(stringa_da_stampare, fnt).Height
 
 
-            ' The check runs after a label is drawn, so the last label may cross the page edge.
-            ' Its id is not yet stored in Id_stampa, so the next page starts again with that same
-            ' label.
-            If Y > e.PageBounds.Height Then
-                e.HasMorePages = True
-                Exit Sub
-
-            End If
-
             ' Id_stampa only advances once a label has fitted, and the next PrintPage call reads
             ' from this id onward.
             Id_stampa = rec.Fields("id").Value
 
             rec.MoveNext()
         Loop
+        rec.Close()
+        fnt.Dispose()
         e.HasMorePages = False
     End Sub
 
