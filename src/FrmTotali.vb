@@ -206,6 +206,7 @@ salta:
                 .MoveNext()
             Loop
         End With
+        rs2.Close()
 
         ' This is pomace sent to the pomace plant in the range. A null sum is shown as 0 through
         ' Nulloto0.
@@ -354,6 +355,7 @@ salta:
                 .MoveNext()
             Loop
         End With
+        rs1.Close()
         ' At this point acquascaricatainc and acquascaricataltro are still 0. The water left in
         ' the mill is therefore produced minus discharged, for example 10000 - 7500 = 2500.
         acquascaricatalav = acquaprodkg - da - acquascaricatainc - acquascaricataltro
@@ -604,9 +606,9 @@ salta:
             .Item(0, nr).Value = "Sansa"
             sqlqueryreg = "Select sum(sansaprodotta) as t from partite  where true "
             ' Opening pomace is the progressiv stock plus pomace produced before the start date,
-            ' minus pomace sent before it. With no start date, the partite sum covers every lot
-            ' and the sansa query is forced empty by "and false".
-            If IsDate(Me.dalladata.Text) Then sqlqueryreg = sqlqueryreg & " and databoll<datevalue('" & dalladata.Text & "')"
+            ' minus pomace sent before it. With no start date, both the partite and the sansa
+            ' queries are forced empty by "and false".
+            If IsDate(Me.dalladata.Text) Then sqlqueryreg = sqlqueryreg & " and databoll<datevalue('" & dalladata.Text & "')" Else sqlqueryreg = sqlqueryreg & " and false "
             rs1.Open(sqlqueryreg, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             sqlqueryreg = "select sum(Quantità) as t from sansa where true "
             If IsDate(Me.dalladata.Text) Then
@@ -726,9 +728,9 @@ salta:
                     End If
 
                     rspred.Open(sqlqueryreg, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                    ' Each row starts from the single progressiv value giacenzaconfezionato, plus
-                    ' that category's net movements before the start date.
-                    .Item(1, nr).Value = progressiv.Fields("giacenzaconfezionato").Value + Nulloto0(rspred.Fields("t").Value)
+                    ' Only the first row adds the single progressiv value giacenzaconfezionato. Each
+                    ' row adds that category's net movements before the start date.
+                    .Item(1, nr).Value = IIf(tipi = 1 And ntipi = 2, progressiv.Fields("giacenzaconfezionato").Value, 0) + Nulloto0(rspred.Fields("t").Value)
                     rspred.Close()
                     sqlqueryreg = "Select sum(confezionatocarico) as t from registroolio  where true "
                     sqlqueryreg = sqlqueryreg + " and categoria=" & nri

@@ -112,6 +112,9 @@ Public Class RegistriTotaliTests
             t.Btn_stampa.PerformClick()
         End Using
         Check.Equal("Oleificio Demo - Totali  - |" & t.griglia.RowCount, titolo & "|" & righe, "stampa")
+        ' Stock without dates: the pomace opens at the campaign's stock, every lot's pomace is loaded.
+        t.Button2.PerformClick()
+        Check.Equal("0|1500|0|1500", V("Sansa"), "giacenza sansa")
         t.dalladata.Text = "08/11/" & A
         t.Button1.PerformClick()
         Check.Equal("2500|0|2500", V("Totale olive entrate nel frantoio"), "dalla data")
