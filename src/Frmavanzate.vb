@@ -18,8 +18,8 @@ Public Class FrmAvanzate
         End Try
 
         ' The command is logged before it runs, so failed commands are logged too.
-        Conn.Execute("insert into comandisql (descrizione) values ('" & mylibreria.Rp(Me.stringa.Text) & "')")
         Try
+            Conn.Execute("insert into comandisql (descrizione) values ('" & mylibreria.Rp(Me.stringa.Text) & "')")
             Conn.Execute(Me.stringa.Text)
             MsgBox("Fatto", vbInformation)
         Catch ex As Exception
@@ -60,6 +60,7 @@ Public Class FrmAvanzate
                 ListBox2.Items.Add(td.Name)
             End If
         Next
+        db.Close()
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
@@ -97,14 +98,26 @@ Public Class FrmAvanzate
         sgran = archivio
 
         Try
+            ' The source is read first, so a missing table or a different password leaves the local table in place.
+            Conn.Execute("select top 1 * from [;database=" & sgran & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
+            Exit Sub
+        End Try
+        Try
             ' The drop error is ignored so a table missing here can still be imported. If the copy
-            ' below fails, the table stays dropped.
+            ' below fails for another reason, the table stays dropped.
             Conn.Execute("drop table " & tabellaimport.Text)
         Catch ex As Exception
 
         End Try
         ' The source archive must hold a table with the same name and open with the same password.
-        Conn.Execute("select * into " & tabellaimport.Text & " from [;database=" & sgran & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
+        Try
+            Conn.Execute("select * into " & tabellaimport.Text & " from [;database=" & sgran & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
+            Exit Sub
+        End Try
 
         MsgBox("Fatto", vbInformation)
 

@@ -93,11 +93,14 @@ Public Class ServizioTests
     End Sub
 
     ' "Avanzate" behind the password "ole": the typed statement runs and is logged in comandisql,
-    ' a failing one is logged and its error shown; the chosen table's rows in frmAvanzateGriglia.
+    ' a failing one is logged and its error shown; the chosen table's rows in frmAvanzateGriglia;
+    ' a table imported from an archive that lacks it stays as it was.
     <Test>
     Public Sub ConsoleAvanzata()
-        Archivio.Nuovo()
+        Dim dir = Archivio.Nuovo()
         Module1.Conn.Execute("insert into produttori (idnum, cognome) values (7, 'Rossi')")
+        IO.File.Copy(dir & "/oleifici.mmd", dir & "/altro.mmd")
+        Process.Start(New ProcessStartInfo("sqlite3", """" & dir & "/altro.mmd"" ""drop table comandisql""") With {.UseShellExecute = False}).WaitForExit()
         Dim griglia As Object = Nothing
         Using d As New Dialoghi()
             d.Su("frmlogin1", Sub(f)
@@ -117,11 +120,25 @@ Public Class ServizioTests
                                                                     a.Button1.PerformClick()
                                                                     a.ListBox2.SelectedItem = "produttori"
                                                                     a.Button2.PerformClick()
+                                                                    a.OpenFileDialog1.InitialDirectory = dir
+                                                                    d.Su("DialogForm", Sub(x)
+                                                                                           Dim campo = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(a.OpenFileDialog1)
+                                                                                           CType(campo("fileNameComboBox"), ComboBox).Text = dir & "/altro.mmd"
+                                                                                           CType(campo("openSaveButton"), Button).PerformClick()
+                                                                                       End Sub)
+                                                                    a.tabellaimport.Text = "comandisql"
+                                                                    ' An error it lets through would stop here in Mono's exception dialog.
+                                                                    Try
+                                                                        a.Button4.PerformClick()
+                                                                    Catch ex As Exception
+                                                                        d.Messaggi.Add(ex.Message)
+                                                                    End Try
                                                                     a.Close()
                                                                 End Sub)))
             Call New frmmenu().ToolStripMenuItem3.PerformClick()
             Check.Equal("Fatto", d.Messaggi(0), "eseguita")
             Check.IsTrue(d.Messaggi(1).Contains("nessuna"), "errore: " & d.Messaggi(1))
+            Check.IsTrue(d.Messaggi(2).Contains("comandisql"), "importazione: " & d.Messaggi(2))
         End Using
         Check.Equal("D'Amico", Archivio.Valore("select cognome from produttori where idnum=7"), "aggiornato")
         Check.Equal("D'Amico", griglia, "griglia")

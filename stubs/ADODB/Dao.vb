@@ -1,5 +1,5 @@
 ' Stands in for the DAO members the program uses: DBEngine.OpenDatabase, Database.TableDefs (the
-' table names), the Relation built by frmmenu.5 and DataTypeEnum.dbBoolean, over the SQLite file.
+' table names), Database.Close, the Relation built by frmmenu.5 and DataTypeEnum.dbBoolean, over the SQLite file.
 
 Namespace DAO
     Public Enum DataTypeEnum
@@ -32,6 +32,10 @@ Namespace DAO
             End Using
             Return l
         End Function
+
+        Public Sub Close()
+            Path = Nothing
+        End Sub
 
         Public ReadOnly Property TableDefs As List(Of TableDef)
             Get

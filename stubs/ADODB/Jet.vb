@@ -11,6 +11,7 @@ Namespace ADODB
         Friend ReadOnly It As CultureInfo = CultureInfo.GetCultureInfo("it-IT")
         Private ReadOnly Tok As New Regex("'(?:[^']|'')*'|""(?:[^""]|"""")*""|#[^#]*#|\[[^\]]*\]|[\p{L}_][\p{L}\p{N}_]*|\d+(?:\.\d+)?|<>|<=|>=|\S")
         Private ReadOnly SelectInto As New Regex("^\s*select\s+(.+?)\s+into\s+(\S+)\s+from\s+\[;database=([^;\]]*)[^\]]*\]\.(\S+)\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        Private ReadOnly OtherArchive As New Regex("\[;database=([^;\]]*)[^\]]*\]\.", RegexOptions.IgnoreCase)
         Private ReadOnly Compare As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {"=", "<>", "<", ">", "<=", ">=", "like", "is", "in", "between", "not", "exists", "null", "("}
 
         Friend Function Iso(d As Date) As String
@@ -136,6 +137,17 @@ Namespace ADODB
             If m.Success Then
                 c.Shapes.Clear()
                 CopyFrom(c, m.Groups(3).Value, m.Groups(4).Value, m.Groups(2).Value, m.Groups(1).Value)
+                Return
+            End If
+            m = OtherArchive.Match(sql)
+            If m.Success Then
+                ' A statement on a table of another archive reads it from the attached file.
+                Attach(c, m.Groups(1).Value)
+                Try
+                    Run(c, Translate(OtherArchive.Replace(sql, "jet_src.")))
+                Finally
+                    Run(c, "detach database jet_src")
+                End Try
                 Return
             End If
             Dim t = Tokens(sql)
@@ -266,10 +278,14 @@ Namespace ADODB
         End Sub
 
         ' select * into T from [;database=file;pwd=...].S: T takes S's definition and rows.
-        Private Sub CopyFrom(c As Connection, file As String, source As String, target As String, list As String)
+        Private Sub Attach(c As Connection, file As String)
             file = file.Replace("\", "/")
             If Not IO.File.Exists(file) Then Throw New IO.FileNotFoundException("Could not find file", file)
             Run(c, "attach database '" & file.Replace("'", "''") & "' as jet_src")
+        End Sub
+
+        Private Sub CopyFrom(c As Connection, file As String, source As String, target As String, list As String)
+            Attach(c, file)
             Try
                 Dim sql = TryCast(Scalar(c, "select sql from jet_src.sqlite_master where type='table' and name=? collate nocase", Unquote(source)), String)
                 If sql Is Nothing Then Throw New SqliteException("no such table: " & source)
