@@ -44,7 +44,7 @@ Public Class Frmdestinazioni
                                 Else
                                     F.Value = DBNull.Value
                                 End If
-                            ElseIf F.Type = 6 Or F.Type = 5 Or F.Type = 4 Or F.Type = 3 Then
+                            ElseIf F.Type = 6 Or F.Type = 5 Or F.Type = 4 Or F.Type = 3 Or F.Type = 2 Then
                                 F.Value = CdblX(T.Text)
                             ElseIf F.Type = 11 Then
                                 Dim cb1 As CheckBox
@@ -67,8 +67,12 @@ Public Class Frmdestinazioni
                                         Else
                                             F.Value = DBNull.Value
                                         End If
-                                    ElseIf F.Type = 6 Or F.Type = 5 Or F.Type = 4 Or F.Type = 3 Then
+                                    ElseIf F.Type = 6 Or F.Type = 5 Or F.Type = 4 Or F.Type = 3 Or F.Type = 2 Then
                                         F.Value = CdblX(c.Text)
+                                    ElseIf F.Type = 11 Then
+                                        Dim cbc As CheckBox
+                                        cbc = c
+                                        F.Value = cbc.Checked
                                     Else
                                         F.Value = c.Text
                                     End If
@@ -220,6 +224,7 @@ Public Class Frmdestinazioni
                 Next
             End With
         End If
+        rs.Close()
     End Sub
 
     Private Sub Frmdestinazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
