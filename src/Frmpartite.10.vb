@@ -156,6 +156,7 @@ Partial Public Class Frmpartite
         If Not rs.BOF Then
             tiposilosmolenda.Text = DescrizionetipoOlio(rs.Fields("flagconvenzionale").Value, rs.Fields("Flagbiologico").Value, rs.Fields("flagestrattoafreddo").Value, rs.Fields("origineolive").Value, rs.Fields("contoterzi").Value)
         End If
+        rs.Close()
 
     End Sub
 
