@@ -154,7 +154,7 @@ Public Class FrmPartitaAutofatturaOlive
 
 
         testo = ""
-        If rs!contrada <> "" Then
+        If NullotoVuoto(rs!contrada) <> "" Then
             testo = testo & "Dichiaro che le olive indicate provengono dai terreni siti in C.da " & rs!contrada & vbCrLf
         End If
         testo = testo & vbCrLf
@@ -279,7 +279,7 @@ Public Class FrmPartitaAutofatturaOlive
 
         frmstampa.totalefattura.Text = Format(CDbl(prezzoolivedouem) + imposta, SFormato)
         testo = ""
-        If rs!contrada <> "" Then
+        If NullotoVuoto(rs!contrada) <> "" Then
             testo = testo & "Dichiaro che le olive indicate provengono dai terreni siti in C.da " & rs!contrada & vbCrLf
         End If
         testo = testo & vbCrLf

@@ -162,9 +162,10 @@ Partial Public Class Frmpartite
 
         Dim Descrizione As String = ""
         ' The origin statement appears only when the producer has a contrada.
-        If rs.Fields("contrada").Value <> "" Then
+        If NullotoVuoto(rs.Fields("contrada").Value) <> "" Then
             Descrizione = Descrizione & "Dichiaro che le olive indicate provengono dai terreni siti in C.da " & rs.Fields("contrada").Value & vbCrLf
         End If
+        rs.Close()
         Descrizione = Descrizione & vbCrLf
         Descrizione = Descrizione & "D.L.196/2003:TUTELA DELLA PRIVACY" & vbCrLf
         Descrizione = Descrizione & "Vi informiamo che i vostri dati anagrafici sono inseriti in una banca dati e vengono utilizzati per fini amministrativi e per adempimento di obblighi di legge." & vbCrLf

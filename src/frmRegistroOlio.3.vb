@@ -213,7 +213,7 @@ Partial Public Class frmRegistroOlio
 
                 varappo = ""
                 ' The land declaration is printed only when the producer has a contrada.
-                If Rec.Fields("contrada").Value <> "" Then
+                If NullotoVuoto(Rec.Fields("contrada").Value) <> "" Then
                     varappo = varappo & "Dichiaro che le olive indicate provengono dai terreni siti in C.da " & Rec.Fields("contrada").Value & vbCrLf
                 End If
                 varappo = varappo & "Il sottoscritto dichiara di essere esonerato dall'obbligo della fatturazione ai sensi dell'Art.34 D.P.R. 26/10/1972 N. 633 e successive modifiche" & vbCrLf
