@@ -41,6 +41,7 @@ Partial Public Class Frmpartite
             mylista.Add(NullotoVuoto(rs.Fields(nomecampo).Value))
             rs.MoveNext()
         Loop
+        rs.Close()
         col.AutoCompleteCustomSource = mylista
 
     End Sub
@@ -56,8 +57,8 @@ Partial Public Class Frmpartite
             Dim frmx As New Oleificio.FrmListaGen
             frmx.Text = "Elenco voci"
             frmx.Lista.ColumnCount = 1
-            ' The grid is sized up front and written by row index, then trimmed to the rows
-            ' actually read.
+            ' The grid is sized up front, grown as needed while written by row index, then
+            ' trimmed to the rows actually read.
             frmx.Lista.RowCount = 1000
             frmx.Lista.Columns(0).HeaderText = campobase
             frmx.Lista.Columns(0).Width = frmx.Width
@@ -67,9 +68,11 @@ Partial Public Class Frmpartite
             Dim Conta As Short = -1
             Do While Not rs.EOF
                 Conta = Conta + 1
+                If Conta >= frmx.Lista.RowCount Then frmx.Lista.RowCount = frmx.Lista.RowCount + 1000
                 frmx.Lista.Item(0, Conta).Value = rs.Fields(campobase).Value
                 rs.MoveNext()
             Loop
+            rs.Close()
             If Conta > -1 Then
                 frmx.Lista.RowCount = Conta + 1
                 frmx.Show()
@@ -181,6 +184,7 @@ Partial Public Class Frmpartite
         text = text & Parametri.Fields("indirizzo").Value
         text = text & vbCrLf
         text = text & Parametri.Fields("cap").Value & " " & Parametri.Fields("Città").Value & " " & Parametri.Fields("provincia").Value
+        LocaFont.Dispose()
         LocaFont = New Font("Verdana", 14, FontStyle.Regular)
         Dim size As SizeF
         size = e.Graphics.MeasureString(text, LocaFont)
@@ -197,6 +201,7 @@ Partial Public Class Frmpartite
         area = New RectangleF(XPos, bottom, e.MarginBounds.Width + 150, size.Height)
         RR = New Rectangle(CInt(area.X), CInt(area.Y), CInt(area.Width), CInt(area.Height))
         drawformat.Alignment = StringAlignment.Center
+        LocaFont.Dispose()
         LocaFont = New Font("Verdana", 14, FontStyle.Bold)
         e.Graphics.DrawRectangle(Pens.Black, RR)
         e.Graphics.DrawString(text, LocaFont, Brushes.Black, area, drawformat)
@@ -216,6 +221,7 @@ Partial Public Class Frmpartite
         For Each Contr As Control In TabPage1.Controls
             If TypeOf Contr Is Label Or TypeOf Contr Is TextBox Or TypeOf Contr Is TestoG Or TypeOf Contr Is DateTimePicker Then
                 text = Contr.Text
+                LocaFont.Dispose()
                 LocaFont = New Font("Verdana", 12, FontStyle.Regular)
                 area = New RectangleF(LMargineX + Contr.Location.X * scalfactor, TopY + Contr.Location.Y * scalfactor, Contr.Size.Width * scalfactor, Contr.Size.Height * scalfactor)
                 RR = New Rectangle(CInt(area.X), CInt(area.Y), CInt(area.Width), CInt(area.Height))
@@ -228,6 +234,7 @@ Partial Public Class Frmpartite
             End If
 
         Next
+        LocaFont.Dispose()
         ' Always ends the job after this one page.
         e.HasMorePages = False
         riga = -1
