@@ -42,6 +42,7 @@ Partial Public Class Frmpartite
         End If
 
         frm.Intestazione2.Text = intestazione
+        rs.Close()
 
         intestazione = ""
         intestazione &= Parametri.Fields("Ragione").Value & vbCrLf

@@ -190,6 +190,11 @@ Partial Public Class Frmpartite
         FlagChange = True
         Dim produttore As New ADODB.Recordset
         produttore.Open("select * from produttori where idnum=" & Val(Idproduttore.Text), Conn, 3, 3)
+        If produttore.EOF Then
+            produttore.Close()
+            MsgBox("Produttore non trovato.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         If produttore.Fields("Emissionefattura").Value Then
             If Parametri.Fields("stampaautofatturasansa").Value Then EmissioneFatturaContoProduttoreSansa()
         Else
