@@ -91,6 +91,7 @@ Partial Public Class Frmpartite
             Y = Int((Parametri!InizioCopia2 / 2.54) * 72)
 
         Next
+        nuova.Close()
 
     End Sub
     Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
