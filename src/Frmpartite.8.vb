@@ -85,27 +85,27 @@ Partial Public Class Frmpartite
             MySize = Int(((Parametri.Fields("InizioCopia2").Value / 2.54) * 72))
 
         Next i
+        rsp.Close()
 
     End Sub
 #End Region
 
     ''' <summary>
-    ''' Shows a self-invoice for transferred oil in its own dialog for each copy. Producer,
-    ''' configuration and rates come from the linked Access archive whose path is in Parametri.
+    ''' Shows a self-invoice for transferred oil in its own dialog for each copy. Producer and
+    ''' configuration come from the linked Access archive whose path is in Parametri, the VAT rate
+    ''' from the campaign's progressiv.
     ''' </summary>
     Public Sub EmissioneFatturaContoProduttorecollegata(idnum_collegata As Long)
         Dim cndatargets As ADODB.Connection
         cndatargets = New ADODB.Connection
         cndatargets.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=YOUR_DB_PASSWORD;DBQ=" & Parametri.Fields("archiviocollegato").Value)
-        Dim rsc, rsp, rspar, rsitr, rsangrafica As ADODB.Recordset
+        Dim rsc, rsp, rspar, rsitr As ADODB.Recordset
         rsc = New ADODB.Recordset
         rsp = New ADODB.Recordset
         rspar = New ADODB.Recordset
-        rsangrafica = New ADODB.Recordset
         ' idnum_collegata is a Long, so only a number reaches the query.
         rsc.Open("select * from produttori where idnum=" & idnum_collegata, cndatargets, 3, 3)
         rsp.Open("select * from configurazione", cndatargets, 3, 3)
-        rsangrafica.Open("select * from progressivi", cndatargets, 3, 3)
         Dim q As Short
         Dim rif, stringa1 As String
         Dim importol, ivaolio, ntot As Double
@@ -149,10 +149,10 @@ Partial Public Class Frmpartite
                 .Descrizione2.Text = NullotoVuoto(Parametri.Fields("Descrizioneautofatturacollegata").Value)
                 .Totaleimponibile.Text = VB.Format(ntot, SFormato)
                 .totaleimponibile1.Text = VB.Format(ntot, SFormato)
-                ' VAT uses the rate from the linked archive's progressivi, while 132–135 use
-                ' progressiv. Both must hold the same rate for the price, VAT column and tax to
-                ' agree. Example: 1,200.00 at 10% gives 120.00, so the total is 1,320.00.
-                ivaolio = Arrot(ntot * rsangrafica.Fields("AliquotaIvaOlio").Value / 100, NDec, 0)
+                ' VAT uses the campaign's rate in progressiv, the same rate used for the price and
+                ' VAT column, so they agree. Example: 1,200.00 at 10% gives 120.00, so the total is
+                ' 1,320.00.
+                ivaolio = Arrot(ntot * progressiv.Fields("AliquotaIvaOlio").Value / 100, NDec, 0)
                 .Imposta1.Text = VB.Format(ivaolio, SFormato)
                 .totalefattura.Text = VB.Format(ntot + ivaolio, SFormato)
                 rif = ""
@@ -172,6 +172,9 @@ Partial Public Class Frmpartite
             Fatture.ShowDialog()
             Fatture.Dispose()
         Next q
+        rsc.Close()
+        rsp.Close()
+        cndatargets.Close()
 
     End Sub
 End Class

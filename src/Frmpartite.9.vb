@@ -113,6 +113,10 @@ Partial Public Class Frmpartite
                 RPT.StampaReport()
             End If
         End If
+        Rs_produttorecollegato.Close()
+        Rs_ConfigurazioneCollegato.Close()
+        rs_progressivicollegata.Close()
+        connCollegato.Close()
 
         RPT.Dispose()
 
@@ -182,6 +186,8 @@ Partial Public Class Frmpartite
             Else
                 EmissioneAutofatturaOlioCollegata(idproduttorecollegatas)
             End If
+            Rs_produttorecollegato.Close()
+            connCollegato.Close()
         End If
 
     End Sub
