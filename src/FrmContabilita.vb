@@ -375,6 +375,7 @@ Public Class FrmContabilita
     ''' Setting Id fires Id_TextChanged, which loads the record into the fields.
     ''' </summary>
     Private Sub griglia_CellDoubleClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles griglia.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Me.Id.Text = griglia(0, e.RowIndex).Value
         Me.data.Focus()
     End Sub

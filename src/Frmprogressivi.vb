@@ -160,6 +160,7 @@ Public Class Frmprogressivi
                     Next
                 Next
             End If
+            rs.Close()
         End If
         Lettera.Focus()
     End Sub
@@ -170,6 +171,7 @@ Public Class Frmprogressivi
     Private Sub Griglia_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Griglia.CellDoubleClick
         ' Setting Id.Text fires Id_TextChanged, which loads the record into the fields. Column 0
         ' holds the hidden id.
+        If e.RowIndex < 0 Then Exit Sub
         Id.Text = Griglia.Item(0, e.RowIndex).Value
         Lettera.Focus()
     End Sub
@@ -230,6 +232,7 @@ Public Class Frmprogressivi
             rs.Close()
             ' When no customer matches, no list is shown.
             If riga = -1 Then
+                lFrmLista.Dispose()
                 Exit Sub
             End If
             lFrmLista.ShowDialog()

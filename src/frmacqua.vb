@@ -363,6 +363,7 @@ Public Class Frmacqua
     End Sub
 
     Private Sub griglia_CellDoubleClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles griglia.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Idnum.Text = griglia.Item(0, e.RowIndex).Value
         data.Focus()
 
