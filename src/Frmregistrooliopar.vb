@@ -79,6 +79,7 @@ Public Class Frmregistrooliopar
                 Next
             Next
         End If
+        Rs.Close()
     End Sub
 
     ''' <summary>
@@ -132,13 +133,17 @@ Public Class Frmregistrooliopar
                             If Testo = MyTesto Then
                                 Ctrl2 = ctrl3
                                 If c.Type = 7 Or c.Type = 135 Then
-                                    If IsDate(Ctrl2) Then
-                                        c.Value = Ctrl2
+                                    If IsDate(Ctrl2.Text) Then
+                                        c.Value = Ctrl2.Text
                                     Else
                                         c.Value = DBNull.Value
                                     End If
                                 ElseIf c.Type = 6 Or c.Type = 5 Or c.Type = 4 Or c.Type = 3 Then
                                     c.Value = CdblX(Ctrl2.Text)
+                                ElseIf c.Type = 11 Then
+                                    Dim b As CheckBox
+                                    b = Ctrl2
+                                    c.Value = b.Checked
                                 Else
                                     c.Value = Ctrl2.Text
                                 End If
@@ -230,6 +235,7 @@ Public Class Frmregistrooliopar
                 FrmListaGen.Lista(0, i).Value = Rs.Fields(a).Value
                 Rs.MoveNext()
             Loop
+            Rs.Close()
             ' With no match i stays -1 and the list is not shown.
             If i > -1 Then
                 FrmListaGen.Lista.RowCount = i + 1
@@ -265,6 +271,7 @@ Public Class Frmregistrooliopar
                 FrmListaGen.Lista(0, i).Value = Rs.Fields(a).Value
                 Rs.MoveNext()
             Loop
+            Rs.Close()
             If i > -1 Then
                 FrmListaGen.Lista.RowCount = i + 1
                 FrmListaGen.Show()
