@@ -130,7 +130,7 @@ Public Class Frmsansa
                 griglia(6, riga).Value = .Fields("destinatario1").Value
                 .MoveNext()
             Loop
-
+            .Close()
         End With
         griglia.Visible = True
     End Sub
@@ -188,6 +188,7 @@ Public Class Frmsansa
                         Next
                     Next
                 End If
+                .Close()
             End With
         End If
     End Sub
@@ -215,7 +216,7 @@ Public Class Frmsansa
         PaginaInPunti(sender, e)
         ' row and col keep their values between PrintPage calls, so the next page continues where
         ' this one stopped. row is set to -1 at the last row so that a later print starts over.
-        Static row As Int16 = 0
+        Static row As Int16 = -1
         Static col As Int16 = 0
 
         Dim i As Int16
@@ -253,6 +254,7 @@ Public Class Frmsansa
         fh1.Alignment = StringAlignment.Near
 
         While 1 = 1
+            If griglia.RowCount = 0 Then Exit While
             row += 1
             x = X1
 
@@ -275,22 +277,24 @@ Public Class Frmsansa
 
             TEXTorientation = TEXTorientation + h1
 
+            If row = griglia.RowCount - 1 Then
+                e.HasMorePages = False
+                row = -1
+                Exit While
+            End If
             ' A new page starts once the text is within 100 units of the bottom of the page.
             If TEXTorientation > e.PageBounds.Height - 100 Then
                 e.HasMorePages = True
                 Exit While
 
             End If
-            If row = griglia.RowCount - 1 Then
-                e.HasMorePages = False
-                row = -1
-                Exit While
-            End If
         End While
+        immagine.Dispose()
     End Sub
 
     Private Sub griglia_CellDoubleClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles griglia.CellDoubleClick
         ' Column 0 holds the record id. Setting Idnum triggers the load in Id_TextChanged.
+        If e.RowIndex < 0 Then Exit Sub
         Idnum.Text = griglia.Item(0, e.RowIndex).Value
         Data.Focus()
     End Sub
@@ -399,13 +403,13 @@ Public Class Frmsansa
                 Vlist.Lista.Item(1, riga).Value = Rs(Campo).Value
                 Rs.MoveNext()
             Loop
-
+            Rs.Close()
 
             If riga > -1 Then
                 ' The list is modal and is disposed after it closes.
                 Vlist.ShowDialog()
-                Vlist.Dispose()
             End If
+            Vlist.Dispose()
         End If
     End Sub
 
@@ -444,6 +448,14 @@ Public Class Frmsansa
         ' This uses the same shortened date format as the loaded records: day, month and a
         ' two-digit year.
         Data.Text = Microsoft.VisualBasic.Left(Today(), 6) & Microsoft.VisualBasic.Right(Today(), 2)
+        campagna.Text = Parametri!campagna.Value
+        If CdblX(Vettore.Text) > 0 Then
+            ncopie.Text = Parametri!NCopieDoc.Value + 1
+        Else
+            ncopie.Text = (Parametri!NCopieDoc.Value)
+        End If
+        numbolletta.Text = progressiv!bollasansa.Value + 1
+        dicitura.Text = Parametri!Diciturasansa.Value
     End Sub
 
     Private Sub Id_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -344,17 +344,17 @@ Public Class Frmacqua
             ' Print Cell in New line
             yPos += longStringHeight
 
+            If rows = griglia.RowCount - 1 Then
+                e.HasMorePages = False
+                ' Reset so the next print job starts over.
+                rows = -1
+                Return
+            End If
             ' Check whether next page is required or not
             If yPos > e.PageBounds.Height() - 100 Then
                 ' Stops this page 100 units above the bottom edge and asks for another page,
                 ' resuming from the static row.
                 e.HasMorePages = True
-                Return
-            End If
-            If rows = griglia.RowCount - 1 Then
-                e.HasMorePages = False
-                ' Reset so the next print job starts over.
-                rows = -1
                 Return
             End If
 
@@ -534,6 +534,8 @@ Public Class Frmacqua
     Private Sub NuovoToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoToolStripButton.Click
         puliscicampi(Me)
         Data.Text = Strings.Left(Today, 6) + Strings.Right(Today, 2)
+        numbolletta.Text = progressiv!bollaacqua.Value + 1
+        campagna.Text = Parametri!campagna.Value
     End Sub
 
     Private Sub Id_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

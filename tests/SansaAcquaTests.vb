@@ -36,9 +36,11 @@ Public Class SansaAcquaTests
                                         r.Close()
                                     End Sub)
             f.Show()
+            f.NuovoToolStripButton.PerformClick()
             f.quantità.Text = "12000" : f.destinazione.Text = "1"
             f.Salvabutt.PerformClick()
             Check.Equal("G3 1 12000", g3)
+            Check.Equal(Module1.Parametri!campagna.Value, Archivio.Valore("select campagna from sansa"), "campagna")
             Check.Equal("", f.dest.Text, "destinazione svuotata")
             f.Idnum.Text = CStr(Archivio.Valore("select idnum from sansa"))
             Check.Equal("1", f.numbolletta.Text)
