@@ -14,7 +14,7 @@ Partial Public Class Frmpartite
             rs.Open("select * from anagraficasilos where codice='" & Rp(sender.ROWS(e.RowIndex).CELLS(e.ColumnIndex).VALUE) & "'", Conn, 3, 3)
             ' An unknown silo code leaves TIPO CONTENITORE unchanged.
             If Not rs.BOF Then
-                Giacenza = rs.Fields("capacità").Value - rs.Fields("giacenzainiziale").Value
+                Giacenza = rs.Fields("capacità").Value - Nulloto0(rs.Fields("giacenzainiziale").Value)
                 sender.ROWS(e.RowIndex).CELLS("TIPO CONTENITORE").VALUE = DescrizionetipoOlio(rs.Fields("flagconvenzionale").Value, rs.Fields("Flagbiologico").Value, rs.Fields("flagestrattoafreddo").Value, rs.Fields("origineolive").Value, rs.Fields("contoterzi").Value)
             End If
             rs.Close()
@@ -67,7 +67,7 @@ Partial Public Class Frmpartite
         Do While Not rs.EOF
             ' Quantity starts from the silo's initial stock and adds this campaign's register
             ' movements in three parts.
-            tot = rs.Fields("giacenzainiziale").Value
+            tot = Nulloto0(rs.Fields("giacenzainiziale").Value)
             indice += 1
             grigliasilos.Rows.Add()
             If rs.Fields("flagbiologico").Value Then grigliasilos.Rows(indice).Cells("Tipo").Style.BackColor = Color.Yellow

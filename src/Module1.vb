@@ -162,6 +162,7 @@ Module Module1
         If rs.BOF = False Then
             ' Rejects a producer with neither a VAT number nor a fiscal code.
             If NullotoVuoto(rs.Fields("PartitaIva").Value) = "" And NullotoVuoto(rs.Fields("codicefiscale").Value) = "" Then
+                rs.Close()
                 Return False
             End If
             ' A blank codicenazione marks a domestic producer. Only domestic producers have each
@@ -169,22 +170,28 @@ Module Module1
             ' present in tcomuni.
             If rs.Fields("codicenazione").Value.ToString.Trim = "" Then
                 If CON_CF_PI(NullotoVuoto(rs.Fields("PartitaIva").Value)) = False And NullotoVuoto(rs.Fields("PartitaIva").Value) <> "" Then
+                    rs.Close()
                     Return False
                 End If
                 rs1.Open("select * from tcomuni where  denominazione='" & Rp(rs.Fields("città").Value) & "' and siglaprovincia='" & Rp(rs.Fields("Provincia").Value) & "'", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If rs1.BOF = True Then
+                    rs1.Close()
+                    rs.Close()
                     Return False
                 End If
+                rs1.Close()
                 If NullotoVuoto(rs.Fields("codicefiscale").Value) <> "" And CON_CF_PI(NullotoVuoto(rs.Fields("codicefiscale").Value)) = False Then
+                    rs.Close()
                     Return False
                 End If
             End If
             ' Surname and address are required for every producer, foreign ones included.
             If Trim(rs.Fields("Cognome").Value) = "" Or Trim(rs.Fields("indirizzo").Value) = "" Then
+                rs.Close()
                 Return False
             End If
-            rs.Close()
         End If
+        rs.Close()
         Return True
 
     End Function
@@ -211,6 +218,7 @@ Module Module1
         rsPag.Open("select * from Pagamento  where codice=" & codpag, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         griglia.Rows.Clear()
         If rsPag.BOF = True Then
+            rsPag.Close()
             Exit Sub
         End If
 
@@ -310,6 +318,7 @@ Module Module1
             griglia.Item("nrata", i - 1).Value = i
             griglia.Item("scadenza", i - 1).Value = Format(DataScadenza, ("d"))
         Next
+        rsPag.Close()
 
     End Sub
     ''' <summary>
@@ -449,7 +458,7 @@ Module Module1
             mform.Lista.Item("capacità", aa1).Value = NullotoVuoto(rs1.Fields("capacità").Value)
             ' Stock = initial stock + (loads - unloads) + incoming transfers - outgoing transfers,
             ' all for the campaign in Parametri.
-            giacenza = NullotoVuoto(rs1.Fields("giacenzainiziale").Value)
+            giacenza = Nulloto0(rs1.Fields("giacenzainiziale").Value)
 
             Dim comando2 As String = "select "
             comando2 = comando2 & "sum(oliocarico) as S_oliocarico, "
@@ -573,11 +582,14 @@ Module Module1
         Actquery = "anagraficasilos"
 
         rs1.Open("select * from " & Actquery & " where codice='" & Rp(CodiceSilos) & "'", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-        If rs1.BOF = True Then Return 0
+        If rs1.BOF = True Then
+            rs1.Close()
+            Return 0
+        End If
 
         TotInizialeGenerale = 0
         TotInizialeGenerale = Nulloto0(rs1.Fields("capacità").Value)
-        giacenza = NullotoVuoto(rs1.Fields("giacenzainiziale").Value)
+        giacenza = Nulloto0(rs1.Fields("giacenzainiziale").Value)
 
         Dim comando2 As String = "select "
         comando2 = comando2 & "sum(oliocarico) as S_oliocarico, "
@@ -628,6 +640,7 @@ Module Module1
         rs2.Open(comando2, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         giacenza += Nulloto0(rs2.Fields("s_OlioCarico").Value)
         rs2.Close()
+        rs1.Close()
         If TipoGR = "G" Then
             Return giacenza
         Else
@@ -668,6 +681,7 @@ Module Module1
                 rs.MoveNext()
             End While
         End If
+        rs.Close()
         mform.ShowDialog()
         mform.Dispose()
 
