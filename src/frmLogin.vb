@@ -53,7 +53,11 @@ Public Class frmlogin
     End Sub
 
     Private Sub PasswordLabel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasswordLabel.DoubleClick
-        'Chiude senza fare login(salta il FORMLOGIN)
+        'Chiude il FORMLOGIN solo con password corretta
+        If PasswordTextBox.Text <> Parametri.Fields("passwordentrata").Value Then
+            passwordresponse.Text = "Password errata"
+            Exit Sub
+        End If
         loginresponse = True
         Me.Close()
     End Sub
