@@ -99,6 +99,7 @@ Partial Public Class frmRegistroOlio
                 If Rec.Fields("biologico").Value Then FrmLista.Lista.Item("biologico", Riga).Value = "SI"
                 Rec.MoveNext()
             Loop
+            Rec.Close()
             ' The list opens only when at least one lot was found.
             If Riga > -1 Then
                 FrmLista.ShowDialog()
@@ -134,6 +135,7 @@ Partial Public Class frmRegistroOlio
         Rec.Open("select * from produttori where idnum=" & Val(idproduttore.Text), Conn, 3, 3)
         If Rec.BOF Then
             MsgBox("Produttore obbligatorio", MsgBoxStyle.Critical)
+            Rec.Close()
             idproduttore.Focus()
             Exit Sub
         End If
@@ -162,6 +164,7 @@ Partial Public Class frmRegistroOlio
             If Recr.BOF Then Exit While
             Recr.Close()
         End While
+        Recr.Close()
         Dim NC As Decimal
         Dim Ni As Decimal
         Dim PrezzoUnitario As Double
@@ -231,8 +234,9 @@ Partial Public Class frmRegistroOlio
             Frm.ShowDialog()
             Frm.Dispose()
         Next
+        Rec.Close()
         Dim RecF As New ADODB.Recordset
-        Conn.Execute("DELETE * FROM FATTURE WHERE YEAR(DATA)=" & Year(Giustificativodata.Text) & " AND NUMERO='" & Rp(GiustificativoNumero.Text & progressiv.Fields("carnumautofattolio").Value) & "' and tipo=3")
+        Conn.Execute("DELETE * FROM FATTURE WHERE YEAR(DATA)=" & Year(Giustificativodata.Text) & " AND NUMERO='" & Rp(GiustificativoNumero.Text) & "' and tipo=3")
         RecF.Open("Select * from Fatture", Conn, 3, 3)
         RecF.AddNew()
         RecF.Fields("data").Value = Giustificativodata.Text

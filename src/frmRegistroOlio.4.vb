@@ -18,6 +18,7 @@ Partial Public Class frmRegistroOlio
         If rs.BOF Then
             MsgBox("Produttore obbligatorio", vbCritical)
             idproduttore.Focus()
+            rs.Close()
             Exit Sub
         End If
         rs.Close()
@@ -113,8 +114,9 @@ Partial Public Class frmRegistroOlio
             f.ShowDialog()
             f.Dispose()
         Next
+        rs.Close()
         Dim DocumentoEmesso As New ADODB.Recordset
-        Dim numeroDocumento As String = GiustificativoNumero.Text & progressiv.Fields("carnumautofattolio").Value
+        Dim numeroDocumento As String = GiustificativoNumero.Text
         Dim cmdCancella As New ADODB.Command
         cmdCancella.ActiveConnection = Conn
         ' Any invoice that matches this year, number and type is removed first, so reprinting

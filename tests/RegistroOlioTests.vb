@@ -95,6 +95,19 @@ Public Class RegistroOlioTests
         Check.Equal("1/", Archivio.Valore("select giustificativonumero from registroolio where id=2"), "sulla registrazione")
         Check.Equal(1, Archivio.Valore("select numero from progressivi1 where tipo='IMMEDIATA'"), "progressivo")
         Check.Equal("1|1/", Archivio.Valore("select count(*) & '|' & max(numero) from fatture where tipo=5"), "una riga")
+        ' The self-invoice of the load row, printed twice with a letter after the numbers: one
+        ' fatture row (tipo 3).
+        progressiv.Fields("carnumautofattolio").Value = "/C" : progressiv.Update()
+        For i = 1 To 2
+            Dim f As New frmRegistroOlio
+            f.Show()
+            f.id.Text = "1"
+            Using d As New Dialoghi()
+                f.EmissioneAutofatturaAcquistoOliveToolStripMenuItem.PerformClick()
+            End Using
+            f.Close()
+        Next
+        Check.Equal("1|12", Archivio.Valore("select count(*) & '|' & max(numero) from fatture where tipo=3"), "una autofattura")
     End Sub
 
     ' frmRegistroOlioExport (J21): the file holds the unsent lines, the rows become sent and are
