@@ -26,6 +26,7 @@ Partial Public Class frmRegistroOlio
             RsWork.Open("select * from " & MyTabella & "  where inviata and id=" & CdblX(id.Text), Conn, 3, 3)
             If Not RsWork.BOF Then
                 MsgBox("Registrazione non modificabile perchè già inviata a SIAN", vbCritical)
+                RsWork.Close()
                 Return Ricorda
             End If
             RsWork.Close()
@@ -47,6 +48,7 @@ Partial Public Class frmRegistroOlio
         End If
 
         RsSil.Open("progressivi", Conn, 3, 3)
+        RsSil.Close()
 
 
         If CodiceOperazione.Text = "" Then
@@ -95,6 +97,7 @@ Partial Public Class frmRegistroOlio
                             If Not IsDate(Me.Controls.Item(NomeY).Text) Then
                                 MsgBox("Campo '" & s & "' obbligatorio", vbCritical)
                                 Me.Controls.Item(NomeY).Focus()
+                                RsAnag.Close() : RsWork.Close() : RSx.Close()
                                 Return Ricorda
                             End If
                         ' Zero counts as missing, so a mandatory numeric field can never be saved
@@ -104,6 +107,7 @@ Partial Public Class frmRegistroOlio
 
                                 MsgBox("Campo '" & s & "' obbligatorio", vbCritical)
                                 Me.Controls.Item(NomeY).Focus()
+                                RsAnag.Close() : RsWork.Close() : RSx.Close()
                                 Return Ricorda
                             End If
                         Case adBoolean
@@ -115,6 +119,7 @@ Partial Public Class frmRegistroOlio
                                 If (Me.Controls.Item("ORIGINEOLIVE").Text = "12" Or Me.Controls.Item("ORIGINEOLIVE").Text = "13") And Me.Controls.Item("OLIOSPECIFICO").Text = "" Then
                                     MsgBox("Campo '" & s & "' obbligatorio", vbCritical)
                                     Me.Controls.Item(NomeY).Focus()
+                                    RsAnag.Close() : RsWork.Close() : RSx.Close()
                                     Return Ricorda
                                 End If
                                 Exit Select
@@ -123,6 +128,7 @@ Partial Public Class frmRegistroOlio
                             If Me.Controls.ContainsKey(NomeY) AndAlso Me.Controls.Item(NomeY).Text = "" Then
                                 MsgBox("Campo '" & s & "' obbligatorio", vbCritical)
                                 Me.Controls.Item(NomeY).Focus()
+                                RsAnag.Close() : RsWork.Close() : RSx.Close()
                                 Return Ricorda
                             End If
                     End Select
@@ -142,43 +148,52 @@ Partial Public Class frmRegistroOlio
             If RsAnag.BOF Then
                 MsgBox("Silos non codificato", vbCritical)
                 RecipienteDiStoccaggio.Focus()
+                RsAnag.Close()
                 Return Ricorda
             Else
                 ' The container's category may match either the category before or after the
                 ' operation.
                 If RsAnag!codicecategoriaolio <> CdblX(Categoria.Text) And RsAnag!codicecategoriaolio <> CdblX(categoriadopo.Text) Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (categoria olio)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 ' The biologico and inconversione flags are checked both ways, only while their
                 ' checkbox is visible. Origin olives are always compared.
                 If biologico.Visible And biologico.Checked = True And Not RsAnag.Fields("FLAGBIolOGICO").Value Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (biologico)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 If inconversione.Visible And inconversione.Checked = True And Not RsAnag.Fields("FLAGinconversione").Value Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (in conversione)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 If Origineolive.Text <> RsAnag!origineolive Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (origine olive)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 If biologico.Visible And biologico.Checked = False And RsAnag.Fields("FLAGBIolOGICO").Value Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (biologico)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 If inconversione.Visible And inconversione.Checked = False And RsAnag.Fields("FLAGinconversione").Value Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (in conversione)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 If estrattoafreddo.Visible And RsAnag.Fields("FLAgestrattoafreddo").Value <> estrattoafreddo.Checked Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (estratto a freddo)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
 
                 If Spremituraafreddo.Visible And RsAnag.Fields("FLAGprimaSpremituraafreddo").Value <> Spremituraafreddo.Checked Then
                     MsgBox("Tipo olio contenuto nel recipiente non coerente con l'impostazione della registrazione (spremitura a freddo)", vbExclamation)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
 
@@ -197,16 +212,19 @@ Partial Public Class frmRegistroOlio
             If RsAnag.BOF Then
                 MsgBox("Silos non codificato", vbCritical)
                 RecipienteDiStoccaggioDiDestinazione.Focus()
+                RsAnag.Close()
                 Return Ricorda
             Else
                 ' The destination container is compared with Categoria only. Its three flags are
                 ' compared whether or not the checkboxes are visible.
-                If RsAnag!codicecategoriaolio <> Categoria.Text Then
+                If RsAnag!codicecategoriaolio <> CdblX(Categoria.Text) Then
                     MsgBox("Categoria olio non allineata con il recipiente di stoccaggio", vbCritical)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
                 If RsAnag.Fields("flagprimaSpremituraafreddo").Value <> Spremituraafreddo.Checked Or RsAnag.Fields("flagbiologico").Value <> biologico.Checked Or RsAnag.Fields("flagestrattoafreddo").Value <> estrattoafreddo.Checked Then
                     MsgBox("Il recipiente di stoccaggio non contiene l'olio specificato", vbCritical)
+                    RsAnag.Close()
                     Return Ricorda
                 End If
 
@@ -224,7 +242,7 @@ Partial Public Class frmRegistroOlio
             RsAnag.Close()
         End If
         ' Any value found inside "IC" passes, such as "I" or "C".
-        If InStr("IC", tiporecord.Text) = 0 Then
+        If tiporecord.Text = "" Or InStr("IC", tiporecord.Text) = 0 Then
             MsgBox("Tipo record obbligatoria", vbCritical)
             tiporecord.Focus()
             Return Ricorda
@@ -278,6 +296,7 @@ Partial Public Class frmRegistroOlio
             RsWork.Open("select * from " & MyTabella & "  where definitivo and id=" & CdblX(id.Text), Conn, 3, 3)
             If Not RsWork.BOF Then
                 MsgBox("Registrazione non modificabile perchè già stampata su registro", vbCritical)
+                RsWork.Close()
                 Return Ricorda
             End If
             RsWork.Close()
