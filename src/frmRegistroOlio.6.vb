@@ -87,7 +87,7 @@ Partial Public Class frmRegistroOlio
         ris &= GiustSX(annata.Text, 4) & ";"
         ris &= GiustSX(seriecollarinidal.Text, 10) & ";"
         ris &= GiustSX(seriecollarinial.Text, 10) & ";"
-        ris &= giust(CdblX(capacitaconfezione.Text) * 1000, "0", 13) & ";"
+        ris &= giust(Int(CdblX(capacitaconfezione.Text) * 1000), "0", 13) & ";"
         If IsDate(datacertificato.Text) Then
             ris &= giust(CDate(datacertificato.Text).Day, "0", 2) & giust(CDate(datacertificato.Text).Month, "0", 2) & giust(CDate(datacertificato.Text).Year, "0", 4) & ";" 'Data certificato
         Else
@@ -190,6 +190,7 @@ Partial Public Class frmRegistroOlio
         If Not rs.BOF Then
             reccount = rs!OperazioneNumero
         End If
+        rs.Close()
         OperazioneNumero.Text = reccount + 1
     End Function
 
@@ -283,6 +284,7 @@ Partial Public Class frmRegistroOlio
                 x.Lista.Item(1, riga).Value = rs("paese").Value
                 rs.MoveNext()
             End While
+            rs.Close()
 
             ' The list opens only when at least one country matched.
             If riga > -1 Then
