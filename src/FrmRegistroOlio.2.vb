@@ -381,10 +381,11 @@ Partial Public Class frmRegistroOlio
 
                 rs.MoveNext()
             Loop
+            rs.Close()
             If I > -1 Then
                 f.ShowDialog()
-                f.Dispose()
             End If
+            f.Dispose()
 
         End If
 

@@ -23,6 +23,7 @@ Partial Public Class frmRegistroOlio
     Private Sub Categoria_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Categoria.TextChanged
         ' Codes are compared as numbers, so "1" and "01" both match. A number outside 0–4 leaves
         ' the previous description in place.
+        If Categoria.Text <> "" AndAlso Not IsNumeric(Categoria.Text) Then Exit Sub
         Select Case Categoria.Text
             Case "0", "" : d_categoria.Text = ""
             Case 1 : d_categoria.Text = "Olio di oliva vergine"
@@ -36,6 +37,7 @@ Partial Public Class frmRegistroOlio
     Private Sub categoriadopo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles categoriadopo.TextChanged
         ' This uses the same code table as Categoria and applies it to the category after the
         ' operation.
+        If categoriadopo.Text <> "" AndAlso Not IsNumeric(categoriadopo.Text) Then Exit Sub
         Select Case categoriadopo.Text
             Case "0", "" : d_categoriadopo.Text = ""
             Case 1 : d_categoriadopo.Text = "Olio di oliva vergine"
@@ -52,9 +54,11 @@ Partial Public Class frmRegistroOlio
         ' deleted.
         rs.Open("select * from " & MyTabella & "  where definitivo and id=" & mylibreria.cdblX(id.Text), Conn, 3, 3)
         If Not rs.BOF Then
+            rs.Close()
             MsgBox("Registrazione non eliminabile perchè già stampata su registro", MsgBoxStyle.Critical)
             Exit Sub
         End If
+        rs.Close()
         ' 36 is Yes/No plus the question icon, and 6 is the Yes answer.
         If MsgBox("Attenzione, eliminare la riga corrente?", 36) = 6 Then
             Conn.Execute("delete * from  " & MyTabella & "  where id=" & mylibreria.cdblX(id.Text))
@@ -142,11 +146,12 @@ Partial Public Class frmRegistroOlio
 
             rs.MoveNext()
         End While
+        rs.Close()
         ' The list opens only when at least one row was found.
         If r > -1 Then
             wrkfrmLista.ShowDialog()
-            wrkfrmLista.Dispose()
         End If
+        wrkfrmLista.Dispose()
     End Sub
 
 
@@ -171,6 +176,7 @@ Partial Public Class frmRegistroOlio
 
 
         End If
+        rs.Close()
     End Sub
 
 
