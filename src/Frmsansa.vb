@@ -670,8 +670,13 @@ Public Class Frmsansa
         Dim sep As Integer = 400
         Dim linea As Single
         Dim Intestazione As ADODB.Recordset
+        Dim F8 As New Font("Times new roman", 8)
+        Dim F10 As New Font("Times new roman", 10)
+        Dim F12 As New Font("Times new roman", 12)
+        Dim F14 As New Font("Times new roman", 14)
+        Dim F20 As New Font("Times new roman", 20, FontStyle.Bold)
         ' One 12-point line height is used throughout as the vertical gap between blocks.
-        linea = e.Graphics.MeasureString("A", New Font("Times new roman", 12), 1000).Height
+        linea = e.Graphics.MeasureString("A", F12, 1000).Height
         If Parametri!StampaIntestazione.Value Then
 
             ' Intestazione is only a second reference to Parametri. Setting it to Nothing below
@@ -679,15 +684,15 @@ Public Class Frmsansa
             Intestazione = Parametri
 
             testo = Intestazione!RAGIONE.Value
-            e.Graphics.DrawString(testo, New Font("Times new roman", 20, FontStyle.Bold), Brushes.Black, New PointF(xx, yy1))
-            yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 20, FontStyle.Bold), 1000).Height
+            e.Graphics.DrawString(testo, F20, Brushes.Black, New PointF(xx, yy1))
+            yy1 = yy1 + e.Graphics.MeasureString(testo, F20, 1000).Height
             testo = Intestazione!Indirizzo.Value & vbCrLf
             testo = testo + (Intestazione!Cap.Value & " " & Intestazione!Città.Value & " (" & Intestazione!Provincia.Value & ")" & vbCrLf)
             ' The codice fiscale is printed only when it is not empty.
             testo = testo + ("P.I. " & Intestazione!PartitaIva.Value & IIf(Intestazione!Codicefiscale.Value <> "", " - C.F. " & Intestazione!Codicefiscale.Value, "") & vbCrLf)
             testo = testo + Intestazione!Telefono.Value
-            e.Graphics.DrawString(testo, New Font("Times new roman", 10), Brushes.Black, New PointF(xx, yy1))
-            yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 10), 1000).Height
+            e.Graphics.DrawString(testo, F10, Brushes.Black, New PointF(xx, yy1))
+            yy1 = yy1 + e.Graphics.MeasureString(testo, F10, 1000).Height
 
             Intestazione = Nothing
 
@@ -697,26 +702,26 @@ Public Class Frmsansa
             yy1 = yy1 + 100
         End If
         testo = "Documento di trasporto"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 14), Brushes.Black, New PointF(xx + sep, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 14), 1000).Height
+        e.Graphics.DrawString(testo, F14, Brushes.Black, New PointF(xx + sep, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F14, 1000).Height
 
         testo = "DPR n. 472 del 14/08/96"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 10), Brushes.Black, New PointF(xx + sep, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 10), 1000).Height + linea
+        e.Graphics.DrawString(testo, F10, Brushes.Black, New PointF(xx + sep, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F10, 1000).Height + linea
         ' The delivery-note number is printed with the carnumbollsansa suffix appended.
         testo = "N. " & numbolletta.Text & progressiv!carnumbollsansa.Value & " del " & Data.Text & vbCrLf
-        e.Graphics.DrawString(testo, New Font("Times new roman", 14), Brushes.Black, New PointF(xx + sep, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 14), 1000).Height + linea
+        e.Graphics.DrawString(testo, F14, Brushes.Black, New PointF(xx + sep, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F14, 1000).Height + linea
 
         testo = dest.Text
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
         testo = dest1.Text
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx + sep, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx + sep, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea + linea
 
         testo = "Descrizione dei beni: Sansa vergine d'oliva"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
 
         ' Unchecked, the weight is left blank to be written in at delivery. Checked, the entered
         ' quantity is printed.
@@ -726,43 +731,44 @@ Public Class Frmsansa
             testo = "Peso Kg. " & quantità.Text & vbCrLf & dicitura.Text
         End If
 
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
         testo = "Causale di trasporto: " & vbCrLf & causaletrasporto.Text & vbCrLf & causaletrasporto1.Text
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
         testo = "Aspetto esteriore dei beni: RINFUSA"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
         ' The carrier block appears only when a carrier code is set.
         If CdblX(Vettore.Text) > 0 Then
             testo = "Vettore" & vbCrLf
             testo = testo + vett.Text
-            e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
-            yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+            e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
+            yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
         End If
         testo = "Data e ora di partenza: ______________________________"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
 
         testo = "Firma del conducente"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
         testo = "Firma del destinatario"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx + sep, yy1))
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx + sep, yy1))
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
 
         testo = "_______________________________"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx, yy1))
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx, yy1))
         testo = "_______________________________"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 12), Brushes.Black, New PointF(xx + sep, yy1))
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New PointF(xx + sep, yy1))
 
 
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
-        yy1 = yy1 + e.Graphics.MeasureString(testo, New Font("Times new roman", 12), 1000).Height + linea
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
+        yy1 = yy1 + e.Graphics.MeasureString(testo, F12, 1000).Height + linea
         testo = "Assolve gli obblighi di cui l'art. 62, comma 1, del Decreto Legge 24/01/2012, N. 1, convertito con modificazioni dalla Legge 24/03/2012, n. 27"
-        e.Graphics.DrawString(testo, New Font("Times new roman", 8), Brushes.Black, New PointF(xx, yy1))
+        e.Graphics.DrawString(testo, F8, Brushes.Black, New PointF(xx, yy1))
 
         ' The transport document is always a single page.
+        F8.Dispose() : F10.Dispose() : F12.Dispose() : F14.Dispose() : F20.Dispose()
         e.HasMorePages = False
     End Sub
 

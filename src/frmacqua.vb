@@ -163,6 +163,7 @@ Public Class Frmacqua
         Loop
 
 
+        Rs.Close()
         griglia.Visible = True
 
     End Sub
@@ -245,7 +246,7 @@ Public Class Frmacqua
         PaginaInPunti(sender, e)
 
         ' Static, so the row position survives between the calls made for successive pages.
-        Static rows As Short = 0
+        Static rows As Short = -1
         Static currentCol As Short = 0
         ' Set the left margin and the top margin of the report.
         Dim leftMargin As Integer = 10
@@ -272,6 +273,7 @@ Public Class Frmacqua
 
         ' Load the Image (Company Logo)
         img = Image.FromFile("logo.png")
+        img.Dispose()
 
         ImagePoint = New Point(0, 0)
 
@@ -305,6 +307,11 @@ Public Class Frmacqua
         yPos += longStringHeight
 
         sf.Alignment = StringAlignment.Near
+
+        If griglia.RowCount = 0 Then
+            e.HasMorePages = False
+            Return
+        End If
 
         Do While True
 
@@ -483,11 +490,11 @@ Public Class Frmacqua
 
 
             Loop
-            ' The list is shown modally and disposed only when something was found.
+            ' The list is shown modally only when something was found, and is always disposed.
             If riga > -1 Then
                 lista.ShowDialog()
-                lista.Dispose()
             End If
+            lista.Dispose()
 
 
         End If
@@ -760,8 +767,13 @@ Public Class Frmacqua
         Const nomedoc As String = "Documento di trasporto"
 
 
+        Dim F10 As New System.Drawing.Font("Times new roman", 10)
+        Dim F12 As New System.Drawing.Font("Times new roman", 12)
+        Dim F14 As New System.Drawing.Font("Times new roman", 14)
+        Dim F20 As New System.Drawing.Font("Times new roman", 20, FontStyle.Bold)
+
         ' The height of one 12-point line, used as the extra gap between blocks.
-        Dim Height As Single = e.Graphics.MeasureString("A", New System.Drawing.Font("Times new roman", 12), 1000).Height
+        Dim Height As Single = e.Graphics.MeasureString("A", F12, 1000).Height
 
         ' Without the letterhead, 100 units are left blank in its place.
         If Parametri!StampaIntestazione.Value Then
@@ -769,8 +781,8 @@ Public Class Frmacqua
 
             testo = oggetto!RAGIONE.Value
 
-            e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 20, FontStyle.Bold), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-            marginealto = marginealto + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 20, FontStyle.Bold), 1000).Height
+            e.Graphics.DrawString(testo, F20, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+            marginealto = marginealto + e.Graphics.MeasureString(testo, F20, 1000).Height
 
             testo = oggetto!Indirizzo.Value & vbCrLf
 
@@ -779,8 +791,8 @@ Public Class Frmacqua
             testo += "P.I. " & oggetto!PartitaIva.Value _
                     & IIf(oggetto!Codicefiscale.Value <> "", " - C.F. " & oggetto!Codicefiscale.Value, "") & vbCrLf
             testo += oggetto!Telefono.Value
-            e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 10), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-            marginealto = marginealto + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 10), 1000).Height
+            e.Graphics.DrawString(testo, F10, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+            marginealto = marginealto + e.Graphics.MeasureString(testo, F10, 1000).Height
 
             oggetto = Nothing
 
@@ -793,62 +805,66 @@ Public Class Frmacqua
         '*************************************************************
         testo = nomedoc
         ' The right-hand column starts at marginesx plus larghezza, 50 + 400 = 450.
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 14), Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
-        marginealto = marginealto + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 14), 1000).Height
+        e.Graphics.DrawString(testo, F14, Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
+        marginealto = marginealto + e.Graphics.MeasureString(testo, F14, 1000).Height
 
 
         testo = "DPR n. 472 del 14/08/96"
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 10), Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 10), 1000).Height)
+        e.Graphics.DrawString(testo, F10, Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F10, 1000).Height)
 
 
         ' The printed number is the shown bolletta number followed by the suffix stored with the
         ' counter.
         testo = "N. " & numbolletta.Text & progressiv!carnumbollacqua.Value & " del " & data.Text & vbCrLf
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 14), Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 14), 1000).Height)
+        e.Graphics.DrawString(testo, F14, Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F14, 1000).Height)
 
         testo = dest.Text
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
         testo = dest1.Text
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx + larghezza, marginealto))
 
-        marginealto = marginealto + (Height + Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+        marginealto = marginealto + (Height + Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
         testo = "Causale di trasporto: " & vbCrLf
         testo = testo & Causaletrasporto.Text & vbCrLf
         testo = testo & causaletrasporto1.Text
 
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
 
         testo = "Descrizione dei beni:" & vbCrLf & "LT. " & quantità.Text & " (Litri " & CifreLettere.CalcolaLettere(quantità.Text) & ")" & vbCrLf
         ' Falls back to the fixed wording when the parameter is empty.
         testo = testo + IIf(NullotoVuoto(Parametri!Dicituraacqua.Value) <> "", Parametri!Dicituraacqua.Value, "di acque di vegetazione")
 
 
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
 
         ' The weight repeats the quantity in litres, so one litre is printed as one kilogram.
         testo = "N. colli: 1    Peso kg. " & quantità.Text
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
         ' The carrier block is printed only when a carrier code is set.
         If CdblX(Vettore.Text) > 0 Then
             testo = "Vettore" & vbCrLf
             testo = testo & vett.Text
 
-            e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-            marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+            e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+            marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
         End If
         testo = "Cognome e nome del conducente: ___________________________  Firma: _________________________"
 
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
 
         testo = "Data e ora di partenza: _________________________"
-        e.Graphics.DrawString(testo, New System.Drawing.Font("Times new roman", 12), Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
-        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, New System.Drawing.Font("Times new roman", 12), 1000).Height)
+        e.Graphics.DrawString(testo, F12, Brushes.Black, New System.Drawing.PointF(marginesx, marginealto))
+        marginealto = marginealto + (Height + e.Graphics.MeasureString(testo, F12, 1000).Height)
+        F10.Dispose()
+        F12.Dispose()
+        F14.Dispose()
+        F20.Dispose()
         e.HasMorePages = False
     End Sub
 
