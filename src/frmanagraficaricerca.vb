@@ -43,7 +43,10 @@ Public Class frmanagraficaricerca
         ' The arguments 3, 3 are adOpenStatic and adLockOptimistic.
         Mydb.Open(sqla, Conn, 3, 3)
 
-        If Mydb.BOF Then Exit Sub
+        If Mydb.BOF Then
+            Mydb.Close()
+            Exit Sub
+        End If
 
         ' Starts at -1 so each added row's index equals nriga. This holds only because the grid
         ' was emptied above.
