@@ -61,6 +61,7 @@ Partial Public Class frmfattura
         RS.Close()
 
         'qui apro e chiudo strade
+        Try
         rs3.Open("select * from Partitario", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         RS1.Open("select * from  Fatture1", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         RS2.Open("select * from Fatturedett", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -115,13 +116,20 @@ Partial Public Class frmfattura
             If Not rsnew3.BOF Then
                 rsnew3.Fields("numero").Value = Nfattura.Text
                 rsnew3.Update()
-                rsnew3.Close()
             End If
+            rsnew3.Close()
         End If
 
         ' Runs after the numbering update, whether the invoice was printed or only saved.
         MemFattura()
 
         Me.Close()
+        Finally
+            If rs3.State = ADODB.ObjectStateEnum.adStateOpen Then rs3.Close()
+            If RS1.State = ADODB.ObjectStateEnum.adStateOpen Then RS1.Close()
+            If RS2.State = ADODB.ObjectStateEnum.adStateOpen Then RS2.Close()
+            If rst.State = ADODB.ObjectStateEnum.adStateOpen Then rst.Close()
+            If rsP.State = ADODB.ObjectStateEnum.adStateOpen Then rsP.Close()
+        End Try
     End Sub
 End Class
