@@ -28,7 +28,7 @@ Partial Public Class frmfattura
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         datafattura.Text = Today.ToShortDateString
         dataritiro.Text = Today.ToShortDateString
-        oraritiro.Text = Microsoft.VisualBasic.Left(Today.ToShortTimeString, 5)
+        oraritiro.Text = Microsoft.VisualBasic.Left(Now.ToShortTimeString, 5)
 
         Dim rs As ADODB.Recordset
         rs = New ADODB.Recordset
@@ -48,6 +48,7 @@ Partial Public Class frmfattura
         Else
             Nfattura.Text = 1
         End If
+        rs.Close()
 
         idcausale.Text = 1
         idpagamento.Text = 1
@@ -100,6 +101,7 @@ Partial Public Class frmfattura
                 FrmListaGen.Lista.Item(0, indicelista).Value() = rstemp.Fields(nome_campo).Value
                 rstemp.MoveNext()
             End While
+            rstemp.Close()
             If indicelista > -1 Then
                 ' The grid is trimmed to the rows actually filled. With no match the list window
                 ' is not shown.
