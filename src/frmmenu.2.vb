@@ -17,7 +17,7 @@ Partial Public Class frmmenu
                 Riempigriglia()
                 ' After a new batch the saved position is not restored, and the flag is cleared so
                 ' the next activation restores it again.
-                If Not DaNuovaPartita Then
+                If Not DaNuovaPartita AndAlso riga_corrente >= 0 Then
                     griglia.FirstDisplayedScrollingRowIndex = riga_corrente
                 End If
                 DaNuovaPartita = False
@@ -139,6 +139,7 @@ Partial Public Class frmmenu
         If nulloto0(rs!t) <> 0 Then
             MsgBox("N. " & rs!T & " operazioni di registro da inviare perchè vecchie di 5 giorni (" & rs!d & ")", vbExclamation)
         End If
+        rs.Close()
 
         leggilarghezzaColonne(griglia2)
         Dim risultato As Integer
@@ -157,18 +158,20 @@ Partial Public Class frmmenu
             End If
             FileClose(handle)
             ' For example, a last copy two days ago gives 2, which starts the backup.
-            risultato = DateDiff(DateInterval.Day, CDate(ultima_copia), Today)
+            If Not String.IsNullOrEmpty(ultima_copia) Then
+                risultato = DateDiff(DateInterval.Day, CDate(ultima_copia), Today)
+            End If
         End If
 
         If risultato >= 2 Then
             frmAttendere.ShowDialog()
 
+            ' Today's date is written only when a backup ran.
+            handle = FreeFile()
+            FileOpen(handle, "\copiaole\ultima.txt", OpenMode.Output, OpenAccess.Write, OpenShare.Shared, -1)
+            WriteLine(handle, Today())
+            FileClose(handle)
         End If
-        ' Today's date is written on every start, whether or not a backup ran.
-        handle = FreeFile()
-        FileOpen(handle, "\copiaole\ultima.txt", OpenMode.Output, OpenAccess.Write, OpenShare.Shared, -1)
-        WriteLine(handle, Today())
-        FileClose(handle)
 
     End Sub
 

@@ -29,6 +29,14 @@ Public Class AvvioTests
             m.EsciToolStripMenuItem.PerformClick()
             Check.IsTrue(m.IsDisposed, "Esci chiude")
         End Using
+        ' Started again a day after the last copy, the menu makes none and keeps that copy's date.
+        IO.File.WriteAllText("/copiaole/ultima.txt", "#" & Format(Today.AddDays(-1), "yyyy-MM-dd") & "#" & vbCrLf)
+        copie = IO.Directory.GetFiles("c:/copiaole").Length
+        Using d As New Dialoghi()
+            ApriMenu(d).EsciToolStripMenuItem.PerformClick()
+        End Using
+        Check.Equal(copie, IO.Directory.GetFiles("c:/copiaole").Length, "nessuna copia")
+        Check.Equal(Today.AddDays(-1), CDate(IO.File.ReadAllText("/copiaole/ultima.txt").Trim.Trim("#"c)), "ultima copia il giorno prima")
     End Sub
 
     ' Oltre il limite di prova il load avvisa, mostra frmProtez e chiude il programma (End): in un
