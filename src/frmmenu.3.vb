@@ -102,6 +102,7 @@ Partial Public Class frmmenu
 
                 Rs.MoveNext()
             Loop
+            Rs.Close()
 
 
             ' A totals row with no id is added only while a producer filter is active.
@@ -215,6 +216,8 @@ Partial Public Class frmmenu
         ' Pomace stock is the carried-over giacenzasansa plus produced pomace passed through
         ' Arrot, minus net register unloads. Example: 200 + 350.5 - 100 = 450.5.
         giacenza.Text &= "SANSA: " & progressiv.Fields("giacenzasansa").Value + Arrot(CDbl(Nulloto0(rsf.Fields("sp").Value)), 0.01D, 0) - sanzicaricati
+        rsf.Close()
+        rsacqua.Close()
     End Sub
     ''' <summary>
     ''' Paints the background as a horizontal gradient from white at the left edge to blue at the
@@ -230,6 +233,7 @@ Partial Public Class frmmenu
                                                      Color.Blue)
 
         g.FillRectangle(linearBrush, ClientRectangle)
+        linearBrush.Dispose()
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
