@@ -50,11 +50,11 @@ Partial Public Class frmmenu
 
         rs2 = New ADODB.Recordset
         rs2.Open("select * from articoli where id=1", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' If article id 1 is missing, mylistino stays 0 and every customer price below is computed
-        ' from 0.
+        ' If article id 1 is missing, the update stops and no customer price is changed.
         trovato = Not rs2.BOF
         If trovato Then mylistino = rs2.Fields("Prezzo1").Value
         rs2.Close()
+        If Not trovato Then Exit Sub
 
         ' The "where true" filter selects every customer.
         mysql = "select * from clienti where true "
