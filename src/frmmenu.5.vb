@@ -90,6 +90,7 @@ Partial Public Class frmmenu
         Conn.Execute("alter table produttori add column [email] text(50) null")
         Conn.Execute("alter table produttori add column [codicesoggettosian] integer")
         Conn.Execute("alter table produttori add column [NrSilosAssegnato] text(50) null")
+        Conn.Execute("create table RegistroOlio ( id autoincrement CONSTRAINT id PRIMARY KEY, idpartita long, operazioneNumero integer, OperazioneData datetime, GiustificativoNumero text(50) null, GiustificativoData datetime, CodiceOperazione text(50) null, IdProduttore long, FornitoreDestinatario text(200) null, CodiceFiscale text(50) null, OliveCarico integer, OliveScarico integer, RecipienteDiStoccaggio text(50) null, RecipienteDiStoccaggioDiDestinazione text(50) null, oliocarico integer, olioscarico integer, lotto text(50) null, SfusoCarico integer, SfusoScarico integer, ConfezionatoCarico integer, ConfezionatoScarico integer, Perdite integer, Noteregistro text(255) null)")
         Conn.Execute("alter table registroolio add column [oliospecifico] text(50)")
 
         ' Each add followed by an alter of the same column gives the same type either way. A new
@@ -318,7 +319,7 @@ Partial Public Class frmmenu
 
             myr = dbr.CreateRelation("partitafattura", "partite", "fatture", 4096)
             myr.Fields.Append(myr.CreateField("idnum"))
-            myr.Fields("idnum.ForeignName").Value = "idpartita"
+            myr.Fields("idnum").ForeignName = "idpartita"
             dbr.Relations.Append(myr)
 
         End If
@@ -357,6 +358,7 @@ Partial Public Class frmmenu
         Conn.Execute("alter table RegistroOlio add column inviata bit ")
         Conn.Execute("alter table RegistroOlio add column numerorecord integer")
         Conn.Execute("alter table RegistroOlio add column nomefile text(100) null ")
+        Conn.Execute("create table RegistroOliCodici ( id autoincrement CONSTRAINT id PRIMARY KEY, codice text(40) null, descrizione text(255) null)")
         Conn.Execute("alter table RegistroOliCodici add column campiobbligatori text(255) null ")
         Conn.Execute("alter table RegistroOliCodici add column categoriaolio integer ")
         Conn.Execute("alter table RegistroOlio add column idproduttore long")
@@ -409,9 +411,8 @@ Partial Public Class frmmenu
         Conn.Execute("alter table produttori  add column partitaiva text(50) null")
         Conn.Execute("alter table produttori  add column noteinfattura text(255)")
 
-        ' On an archive without RegistroOlio, the earlier ALTER TABLE RegistroOlio statements have
-        ' already failed before this creates the table. A new table therefore has only the columns
-        ' listed here plus those added after this point.
+        ' RegistroOlio is already created before its first ALTER TABLE above, so this statement
+        ' fails and is skipped.
         Conn.Execute("create table RegistroOlio ( id autoincrement CONSTRAINT id PRIMARY KEY, idpartita long, operazioneNumero integer, OperazioneData datetime, GiustificativoNumero text(50) null, GiustificativoData datetime, CodiceOperazione text(50) null, IdProduttore long, FornitoreDestinatario text(200) null, CodiceFiscale text(50) null, OliveCarico integer, OliveScarico integer, RecipienteDiStoccaggio text(50) null, RecipienteDiStoccaggioDiDestinazione text(50) null, oliocarico integer, olioscarico integer, lotto text(50) null, SfusoCarico integer, SfusoScarico integer, ConfezionatoCarico integer, ConfezionatoScarico integer, Perdite integer, Noteregistro text(255) null)")
 
         Conn.Execute("ALTER TABLE RegistroOlio add COLUMN definitivo bit ")
@@ -438,8 +439,8 @@ Partial Public Class frmmenu
 
         Conn.Execute("delete from registroolicampi where descrizione='Tipo record inviato'")
 
-        ' The columns added to RegistroOliCodici earlier reach only an archive that already had
-        ' the table. A table created here has only id, codice and descrizione.
+        ' RegistroOliCodici is already created before its columns are added above, so this
+        ' statement fails and is skipped.
         Conn.Execute("create table RegistroOliCodici ( id autoincrement CONSTRAINT id PRIMARY KEY, codice text(40) null, descrizione text(255) null)")
 
 
