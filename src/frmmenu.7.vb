@@ -78,7 +78,9 @@ Partial Public Class frmmenu
     Private Sub WC_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles myWebClient.DownloadProgressChanged
         ProgressBar1.Value = e.ProgressPercentage
 
-        If e.ProgressPercentage = 100 Then
+    End Sub
+    Private Sub WC_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebClient.DownloadFileCompleted
+        If e.Error Is Nothing AndAlso Not e.Cancelled Then
             Cursor = Cursors.Default
             Dim nome As String = Reflection.Assembly.GetEntryAssembly.GetName.Name & ".exe"
             'Spostamento file da aratmp a programma
@@ -95,6 +97,9 @@ Partial Public Class frmmenu
             Process.Start(My.Application.Info.DirectoryPath & "\aggiorna.cmd", tmp)
             End
 
+        Else
+            Cursor = Cursors.Default
+            MsgBox("Download dell'aggiornamento non riuscito", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
         End If
     End Sub
 
@@ -178,17 +183,18 @@ Partial Public Class frmmenu
             Parametri("campagna").Value = Today.Year
             Parametri.Update()
 
+            Dim rsi As New Recordset
+            rsi.Open("select * from progressivi where campagna='" & Today.Year - 1 & "'", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+            While Not rsi.EOF
+
+                rsi("campagna").Value = Today.Year
+                rsi.Update()
+                rsi.MoveNext()
+
+            End While
+            rsi.Close()
+
         End If
-
-        Dim rsi As New Recordset
-        rsi.Open("select * from progressivi where campagna='" & Today.Year - 1 & "'", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-        If Not rsi.BOF Then
-
-            rsi("campagna").Value = Today.Year
-            rsi.Update()
-
-        End If
-        rsi.Close()
 
 
         If MsgBox("Azzerare i progressivi?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
