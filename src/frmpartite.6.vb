@@ -26,6 +26,7 @@ Partial Public Class Frmpartite
             Loop
         End If
         If NonInviare.Checked = True Then
+            ricproduttori.Close()
             Exit Sub
         End If
         Dim report As New frmfatturamodulo
@@ -149,6 +150,7 @@ Partial Public Class Frmpartite
             End If
         End If
         report.Dispose()
+        ricproduttori.Close()
 
     End Sub
 
@@ -182,6 +184,7 @@ Partial Public Class Frmpartite
                 End If
             Loop
         End If
+        ricproduttori.Close()
 
         If CdblX(oliodepositatomolenda.Text) <> 0 Then
             EmissioneFatturaMolenda()
