@@ -89,6 +89,7 @@ Proximo:
             Next
 
         End If
+        Rec.Close()
     End Sub
     ''' <summary>
     ''' Runs on every close, including Escape and "Salva e chiudi", so any way of closing the form
@@ -116,6 +117,7 @@ Proximo:
             ff.ShowDialog()
             ff.Dispose()
             If loginresponse = False Then
+                Rec.Close()
                 Exit Sub
             End If
 
@@ -177,6 +179,8 @@ Proximo:
                                     Or campo.Type = DataTypeEnum.adSingle _
                                     Or campo.Type = DataTypeEnum.adInteger Then
                                         campo.Value = CdblX(ctl2.Text)
+                                    ElseIf campo.Type = DataTypeEnum.adBoolean Then
+                                        campo.Value = CType(ctl2, CheckBox).Checked
                                     Else
                                         campo.Value = ctl2.Text
                                     End If
@@ -341,6 +345,7 @@ Proximo:
             Next
 
         End If
+        Rec.Close()
         ' The copy loop also fills the Campagna control from the previous season's "campagna"
         ' field. Restoring it here keeps the save tied to the current season's row; without it,
         ' closing would overwrite the previous season's row.
