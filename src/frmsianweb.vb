@@ -88,8 +88,8 @@ Public Class frmsianweb
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        ' New Uri throws on a relative or malformed address.
-        WebBrowser1.Navigate(New Uri(url.Text))
+        ' The string overload lets the browser interpret addresses without a scheme.
+        WebBrowser1.Navigate(url.Text)
 
     End Sub
 End Class
