@@ -185,7 +185,7 @@ Partial Public Class frmfattura
         Dim Tot As Decimal
 
 
-        Dim ada_lle_iml_article, rs1, rs2 As New ADODB.Recordset
+        Dim rsvendite, rs1, rs2 As New ADODB.Recordset
         Dim indicemax As Integer
         Dim salvacodiceIva As Integer
         Dim _prezzo As Decimal
@@ -193,7 +193,7 @@ Partial Public Class frmfattura
         Dim riga As Decimal
 
 
-        ada_lle_iml_article.Open("select * from Vendite where tipo=1 and cassan=" & cassan & " and sottocassan=" & SottoCassaN & " order by id", Conn, 3, 3)
+        rsvendite.Open("select * from Vendite where tipo=1 and cassan=" & cassan & " and sottocassan=" & SottoCassaN & " order by id", Conn, 3, 3)
 
         indicemax = 0
         Totale = 0 : totalens = 0 : i = 1
@@ -203,21 +203,21 @@ Partial Public Class frmfattura
             i = i + 1
         Loop Until i > 10
         NIva = 0
-        With ada_lle_iml_article
+        With rsvendite
             ' With no sale lines the routine returns before the grid is rebuilt, so rows and
             ' totals from a previous run stay.
             If .BOF Then
                 .Close()
                 Exit Sub
             End If
-            While Not ada_lle_iml_article.EOF
+            While Not rsvendite.EOF
                 ' rs1 is closed at the end of each pass because an open ADODB recordset cannot be
                 ' opened again.
-                rs1.Open("select * from magazzinoanagrafica where id=" & Nulloto0(ada_lle_iml_article.Fields("idarticolo").Value), Conn, 3, 3)
+                rs1.Open("select * from magazzinoanagrafica where id=" & Nulloto0(rsvendite.Fields("idarticolo").Value), Conn, 3, 3)
 
-                salvacodiceIva = Nulloto0(ada_lle_iml_article.Fields("CodiceIva").Value)
+                salvacodiceIva = Nulloto0(rsvendite.Fields("CodiceIva").Value)
 
-                _prezzo = ada_lle_iml_article.Fields("prezzo").Value
+                _prezzo = rsvendite.Fields("prezzo").Value
                 ' Zero-priced lines skip the VAT code lookup and use rate 0.
                 If _prezzo <> 0 Then
                     salvaaliquota = CercaCodiceIva(salvacodiceIva)
@@ -228,9 +228,9 @@ Partial Public Class frmfattura
                 ' example, 12.20 at 22% gives 10.00.
                 netta = _prezzo / (1 + salvaaliquota / 100)
                 ' A quantity of zero is treated as one unit.
-                If ada_lle_iml_article.Fields("Quantita").Value <> 0 Then
-                    impivariga = ada_lle_iml_article.Fields("Quantita").Value * _prezzo / (1 + salvaaliquota / 100)
-                    impivanotas = ada_lle_iml_article.Fields("Quantita").Value * _prezzo / (1 + salvaaliquota / 100)
+                If rsvendite.Fields("Quantita").Value <> 0 Then
+                    impivariga = rsvendite.Fields("Quantita").Value * _prezzo / (1 + salvaaliquota / 100)
+                    impivanotas = rsvendite.Fields("Quantita").Value * _prezzo / (1 + salvaaliquota / 100)
 
                 Else
                     impivariga = _prezzo / (1 + salvaaliquota / 100)
@@ -241,7 +241,7 @@ Partial Public Class frmfattura
                 ' Lines with no taxable amount do not create a VAT group.
                 If impivariga <> 0 Then
                     For i = 1 To NIva
-                        If ada_lle_iml_article.Fields("CodiceIva").Value = IvaIva(i) Then
+                        If rsvendite.Fields("CodiceIva").Value = IvaIva(i) Then
                             ImpIva(i) = ImpIva(i) + impivariga
                             GoTo primavolta
                         End If
@@ -253,17 +253,17 @@ Partial Public Class frmfattura
                     ImpIva(i) = impivariga
 primavolta:
                 End If
-                rigsc = Arrot(ada_lle_iml_article.Fields("prezzo").Value, NDec, 0)
-                riga = Arrot(ada_lle_iml_article.Fields("Quantita").Value * rigsc, NDec, 0)
+                rigsc = Arrot(rsvendite.Fields("prezzo").Value, NDec, 0)
+                riga = Arrot(rsvendite.Fields("Quantita").Value * rigsc, NDec, 0)
 
                 Tot = Tot + riga
                 rs1.Close()
-                ada_lle_iml_article.MoveNext()
+                rsvendite.MoveNext()
             End While
 
             'calcolo imposta e imponibile per aliquota a portare a tot.Fattura
         End With
-        ada_lle_iml_article.Close()
+        rsvendite.Close()
 
         grigliaiva.Rows.Clear()
         For i = 1 To NIva
