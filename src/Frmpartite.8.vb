@@ -96,16 +96,16 @@ Partial Public Class Frmpartite
     ''' from the campaign's progressiv.
     ''' </summary>
     Public Sub EmissioneFatturaContoProduttorecollegata(idnum_collegata As Long)
-        Dim cndatargets As ADODB.Connection
-        cndatargets = New ADODB.Connection
-        cndatargets.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=YOUR_DB_PASSWORD;DBQ=" & Parametri.Fields("archiviocollegato").Value)
+        Dim connCollegato As ADODB.Connection
+        connCollegato = New ADODB.Connection
+        connCollegato.Open("DRIVER={Microsoft Access Driver (*.mdb)};PWD=YOUR_DB_PASSWORD;DBQ=" & Parametri.Fields("archiviocollegato").Value)
         Dim rsc, rsp, rspar, rsitr As ADODB.Recordset
         rsc = New ADODB.Recordset
         rsp = New ADODB.Recordset
         rspar = New ADODB.Recordset
         ' idnum_collegata is a Long, so only a number reaches the query.
-        rsc.Open("select * from produttori where idnum=" & idnum_collegata, cndatargets, 3, 3)
-        rsp.Open("select * from configurazione", cndatargets, 3, 3)
+        rsc.Open("select * from produttori where idnum=" & idnum_collegata, connCollegato, 3, 3)
+        rsp.Open("select * from configurazione", connCollegato, 3, 3)
         Dim q As Short
         Dim rif, stringa1 As String
         Dim importol, ivaolio, ntot As Double
@@ -174,7 +174,7 @@ Partial Public Class Frmpartite
         Next q
         rsc.Close()
         rsp.Close()
-        cndatargets.Close()
+        connCollegato.Close()
 
     End Sub
 End Class
