@@ -3,7 +3,7 @@ Public Class frmAnagraficaElenco
     Private Sub btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ok.Click
 
         Dim ris As New ADODB.Recordset
-        Dim rsruoto As New ADODB.Recordset
+        Dim rspartite As New ADODB.Recordset
         Dim stringasql As String
         Dim I As Integer
         Dim ElencoForm As FrmElenco
@@ -65,14 +65,14 @@ Public Class frmAnagraficaElenco
                 If Not chk_trefasi.Checked Then
                     stringasql = stringasql & " and duefasi"
                 End If
-                rsruoto.Open(stringasql, Conn, 3, 3, )
+                rspartite.Open(stringasql, Conn, 3, 3, )
                 If conmolitura.Checked Then
                     ' A sum over no matching lots comes back as Null and counts as 0, so a grower
                     ' with no lots of the chosen types this season is left out.
-                    If Nulloto0(rsruoto.Fields("oliveentr").Value) = 0 Then
-                        ' Jumping here skips the row and the totals, but still closes rsruoto,
+                    If Nulloto0(rspartite.Fields("oliveentr").Value) = 0 Then
+                        ' Jumping here skips the row and the totals, but still closes rspartite,
                         ' which must be closed before it is opened again for the next grower.
-                        GoTo avanticdapanciut
+                        GoTo prossimo
                     End If
                 End If
                 I = I + 1
@@ -86,15 +86,15 @@ Public Class frmAnagraficaElenco
                 .Item(6, I).Value = ris.Fields("Provincia").Value
                 ' A Null fiscal code becomes empty, so the VAT number still shows after the space.
                 .Item(7, I).Value = NullotoVuoto(ris.Fields("codicefiscale").Value) & " " & ris.Fields("partitaiva").Value
-                .Item(9, I).Value = Nulloto0(rsruoto.Fields("oliveentr").Value)
-                .Item(10, I).Value = Nulloto0(rsruoto.Fields("olioprod").Value)
+                .Item(9, I).Value = Nulloto0(rspartite.Fields("oliveentr").Value)
+                .Item(10, I).Value = Nulloto0(rspartite.Fields("olioprod").Value)
                 .Item(11, I).Value = ris.Fields("codicesoggettosian").Value
 
-                tot_oliveentr = tot_oliveentr + Nulloto0(rsruoto.Fields("oliveentr").Value)
-                tot_olioprod = tot_olioprod + Nulloto0(rsruoto.Fields("olioprod").Value)
+                tot_oliveentr = tot_oliveentr + Nulloto0(rspartite.Fields("oliveentr").Value)
+                tot_olioprod = tot_olioprod + Nulloto0(rspartite.Fields("olioprod").Value)
 
-avanticdapanciut:
-                rsruoto.Close()
+prossimo:
+                rspartite.Close()
                 ris.MoveNext()
             Loop
             ' An empty row separates the growers from the totals row.
