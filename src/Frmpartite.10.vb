@@ -284,8 +284,8 @@ Partial Public Class Frmpartite
     Private Sub Individuasilos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim SQL As String
         Dim rs As ADODB.Recordset = New ADODB.RecordsetClass
-        Dim riemjpito1, riempito2, riempito3 As Boolean
-        riemjpito1 = False
+        Dim riempito1, riempito2, riempito3 As Boolean
+        riempito1 = False
         riempito2 = False
         riempito3 = False
         SQL = ""
@@ -299,7 +299,7 @@ Partial Public Class Frmpartite
         rs.Open(SQL, Conn, 3, 3)
         While Not rs.EOF
 
-            If Not riemjpito1 Then
+            If Not riempito1 Then
                 ' A causale starting with "T4" needs a contoterzi silo and any other causale needs
                 ' a non-contoterzi one. A skipped silo is not tried for the later slots either.
                 If Strings.Left(causale.Text, 2) = "T4" And Not rs.Fields("contoterzi").Value Then
@@ -317,18 +317,18 @@ Partial Public Class Frmpartite
                 ' oliodepositato1 fires its TextChanged, which recomputes oliodepositato.
                 If GiacenzaResiduoSilos("R", rs.Fields("codice").Value, CdblX(idnum.Text)) >= CdblX(oliodepositato.Text) Then
                     contenitore.Text = rs.Fields("codice").Value
-                    riemjpito1 = True
+                    riempito1 = True
 
                 Else
                     contenitore.Text = rs.Fields("codice").Value
                     oliodepositato1.Text = Math.Abs(GiacenzaResiduoSilos("R", rs.Fields("codice").Value, CdblX(idnum.Text)) - CdblX(oliodepositato.Text))
-                    riemjpito1 = True
+                    riempito1 = True
                 End If
             End If
 
             ' Runs on the same row just chosen for the first slot, so one silo can take both slots
             ' when its residual, less what the first slot already puts there, still fits.
-            If riemjpito1 And Not riempito2 Then
+            If riempito1 And Not riempito2 Then
                 If Strings.Left(causale1.Text, 2) = "T4" And Not rs.Fields("contoterzi").Value Then
                     GoTo prox
                 End If
@@ -340,7 +340,7 @@ Partial Public Class Frmpartite
                     riempito2 = True
                 End If
             End If
-            If riemjpito1 And riempito2 And Not riempito3 Then
+            If riempito1 And riempito2 And Not riempito3 Then
                 ' The milling slot never uses a contoterzi silo, whatever the causale.
                 If rs.Fields("contoterzi").Value Then GoTo prox
                 ' Subtracts whatever this batch already puts in the same silo through the first
@@ -350,7 +350,7 @@ Partial Public Class Frmpartite
                     riempito3 = True
                 End If
             End If
-            If riemjpito1 And riempito2 And riempito3 Then
+            If riempito1 And riempito2 And riempito3 Then
                 GoTo fine
             End If
 prox:
