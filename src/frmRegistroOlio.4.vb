@@ -31,15 +31,15 @@ Partial Public Class frmRegistroOlio
         ' already has a number keeps it and does not consume another.
         If CdblX(GiustificativoNumero.Text) = 0 Then
             '            carica numero e lettera contatore
-            Dim daconr As String
-            daconr = ""
+            Dim letteracontatore As String
+            letteracontatore = ""
             Dim numerocontatore As String
             numerocontatore = ""
             '-------------------------------------------------------------
             Dim ProgressiviContatori As New ADODB.Recordset
             ProgressiviContatori.Open("select * from Progressivi1 WHERE TIPO='IMMEDIATA'", Conn, 3, 3)
             If Not ProgressiviContatori.BOF Then
-                daconr = ProgressiviContatori.Fields("LETTERA").Value
+                letteracontatore = ProgressiviContatori.Fields("LETTERA").Value
                 numerocontatore = Nulloto0(ProgressiviContatori.Fields("numero").Value) + 1
             Else
                 numerocontatore = 1
@@ -51,7 +51,7 @@ Partial Public Class frmRegistroOlio
             ProgressiviContatori.Close()
             ' The number is shown as counter, slash, letter; for example, a stored 11 with letter
             ' A gives 12/A.
-            GiustificativoNumero.Text = numerocontatore & "/" & daconr
+            GiustificativoNumero.Text = numerocontatore & "/" & letteracontatore
         End If
         ' qui va leggere 2 volte la stessa cosa
         rs.Open("select * from produttori where idnum=" & Val(idproduttore.Text), Conn, 3, 3)
