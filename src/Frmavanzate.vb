@@ -88,18 +88,16 @@ Public Class FrmAvanzate
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         'Importa una tabella da altro archivio
-        Dim sgran As String
         Dim archivio As String
 
         If tabellaimport.Text = "" Then Exit Sub
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         archivio = OpenFileDialog1.FileName
         If archivio = "" Then Exit Sub
-        sgran = archivio
 
         Try
             ' The source is read first, so a missing table or a different password leaves the local table in place.
-            Conn.Execute("select top 1 * from [;database=" & sgran & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
+            Conn.Execute("select top 1 * from [;database=" & archivio & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
             Exit Sub
@@ -113,7 +111,7 @@ Public Class FrmAvanzate
         End Try
         ' The source archive must hold a table with the same name and open with the same password.
         Try
-            Conn.Execute("select * into " & tabellaimport.Text & " from [;database=" & sgran & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
+            Conn.Execute("select * into " & tabellaimport.Text & " from [;database=" & archivio & ";pwd=DB_PASSWORD]." & tabellaimport.Text & "")
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
             Exit Sub
