@@ -20,14 +20,14 @@ Public Class Frmsansafattura
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim Riga As Integer = 0
-        Dim Aprog As ADODB.Recordset
+        Dim rssansa As ADODB.Recordset
         Dim QQ As String
-        Dim Ntr As Decimal
-        Dim Fontstampa As Font
-        Dim Som_cassa As Decimal
         Dim Imponibile As Decimal
-        Dim Saltoieva As Integer = 10
-        Som_cassa = 0
+        Dim Fontstampa As Font
+        Dim totkgsansa As Decimal
+        Dim Imposta As Decimal
+        Dim marginesx As Integer = 10
+        totkgsansa = 0
         ' All print coordinates below are in points.
         e.Graphics.PageUnit = GraphicsUnit.Point
         '**************'********************************************************************************
@@ -36,32 +36,32 @@ Public Class Frmsansafattura
         If Parametri.Fields("StampaIntestazione").Value Then
             With Parametri
                 Fontstampa = New Font("Times new roman", 20, FontStyle.Bold)
-                AllineaPrnCR(e, .Fields("Ragione").Value, Fontstampa, Brushes.Black, Saltoieva, Riga)
+                AllineaPrnCR(e, .Fields("Ragione").Value, Fontstampa, Brushes.Black, marginesx, Riga)
                 Fontstampa = New Font("Times new roman", 14, FontStyle.Regular)
-                AllineaPrnCR(e, .Fields("indirizzo").Value, Fontstampa, Brushes.Black, Saltoieva, Riga)
-                AllineaPrn(e, .Fields("Cap").Value & " " & .Fields("città").Value & " (" & .Fields("Provincia").Value & ")", Fontstampa, Brushes.Black, Saltoieva, Riga)
-                AllineaPrnCR(e, "Fattura n. " & nfattura.Text, Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
-                AllineaPrn(e, "P.I. " & .Fields("PartitaIva").Value, Fontstampa, Brushes.Black, Saltoieva, Riga)
-                AllineaPrnCR(e, RTrim(Parametri.Fields("città").Value) & " li " & datafattura.Text, Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
+                AllineaPrnCR(e, .Fields("indirizzo").Value, Fontstampa, Brushes.Black, marginesx, Riga)
+                AllineaPrn(e, .Fields("Cap").Value & " " & .Fields("città").Value & " (" & .Fields("Provincia").Value & ")", Fontstampa, Brushes.Black, marginesx, Riga)
+                AllineaPrnCR(e, "Fattura n. " & nfattura.Text, Fontstampa, Brushes.Black, marginesx + 300, Riga)
+                AllineaPrn(e, "P.I. " & .Fields("PartitaIva").Value, Fontstampa, Brushes.Black, marginesx, Riga)
+                AllineaPrnCR(e, RTrim(Parametri.Fields("città").Value) & " li " & datafattura.Text, Fontstampa, Brushes.Black, marginesx + 300, Riga)
             End With
         Else
             Fontstampa = New Font("Times new roman", 14, FontStyle.Regular)
             ' The two blank rows keep the invoice number and date on the same rows they take when
             ' the company header is printed.
-            AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
-            AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
-            AllineaPrnCR(e, "Fattura n. " & nfattura.Text, Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
-            AllineaPrnCR(e, RTrim(Parametri.Fields("città").Value) & " li " & datafattura.Text, Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
+            AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, marginesx + 300, Riga)
+            AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, marginesx + 300, Riga)
+            AllineaPrnCR(e, "Fattura n. " & nfattura.Text, Fontstampa, Brushes.Black, marginesx + 300, Riga)
+            AllineaPrnCR(e, RTrim(Parametri.Fields("città").Value) & " li " & datafattura.Text, Fontstampa, Brushes.Black, marginesx + 300, Riga)
         End If
 
         Fontstampa = New Font("Times new roman", 14, FontStyle.Regular)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
-        AllineaPrnCR(e, "Spett.le", Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
-        AllineaPrnCR(e, dest.Text, Fontstampa, Brushes.Black, Saltoieva + 300, Riga)
-        AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, Saltoieva, Riga)
+        AllineaPrnCR(e, "Spett.le", Fontstampa, Brushes.Black, marginesx + 300, Riga)
+        AllineaPrnCR(e, dest.Text, Fontstampa, Brushes.Black, marginesx + 300, Riga)
+        AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, marginesx, Riga)
 
 
-        Aprog = New ADODB.Recordset
+        rssansa = New ADODB.Recordset
         Dim mioarry(4) As String
         mioarry(0) = "Select * from sansa  where data>=datevalue('"
         ' Quotes are doubled so a quote typed in the date cannot end the SQL literal early.
@@ -77,48 +77,48 @@ Public Class Frmsansafattura
         End If
         QQ = QQ & " order by data"
 
-        Aprog.Open(QQ, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        rssansa.Open(QQ, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Dim Appoggio As String = "Rif. bolle sansa:" & vbNewLine
-        While Not Aprog.EOF
+        While Not rssansa.EOF
             ' The suffix from carnumbollsansa is appended to every note number.
-            Appoggio += "N. " & Aprog.Fields("numbolletta").Value & progressiv.Fields("carnumbollsansa").Value & " del " & Aprog.Fields("Data").Value & " Kg. " & Aprog.Fields("Quantità").Value
-            Som_cassa = Som_cassa + Aprog.Fields("Quantità").Value
-            Aprog.MoveNext()
+            Appoggio += "N. " & rssansa.Fields("numbolletta").Value & progressiv.Fields("carnumbollsansa").Value & " del " & rssansa.Fields("Data").Value & " Kg. " & rssansa.Fields("Quantità").Value
+            totkgsansa = totkgsansa + rssansa.Fields("Quantità").Value
+            rssansa.MoveNext()
             ' The separator is added only when another note follows, so the list has no trailing
             ' comma.
-            If Not Aprog.EOF Then Appoggio = Appoggio & ", "
+            If Not rssansa.EOF Then Appoggio = Appoggio & ", "
         End While
-        Aprog.Close()
+        rssansa.Close()
 
         Fontstampa = New Font("Times new roman", 12, FontStyle.Regular)
-        AllineaPrnPar(e, Appoggio, Fontstampa, Brushes.Black, Saltoieva, Riga, Saltoieva + 500, 0)
+        AllineaPrnPar(e, Appoggio, Fontstampa, Brushes.Black, marginesx, Riga, marginesx + 500, 0)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
 
 
         Fontstampa = New Font("Times new roman", 14, FontStyle.Regular)
 
-        Giustprn(e, "Totale sansa Kg. " & Som_cassa & " a €. " & Format(CdblX(prezzosansa.Text), "#,##0.###0") & "  €. ", Fontstampa, Brushes.Black, Saltoieva + 400, Riga)
+        Giustprn(e, "Totale sansa Kg. " & totkgsansa & " a €. " & Format(CdblX(prezzosansa.Text), "#,##0.###0") & "  €. ", Fontstampa, Brushes.Black, marginesx + 400, Riga)
         ' Amount is kilograms times unit price, e.g. 1,250 kg × 0.08 = 100.00.
-        Ntr = Convert.ToDouble(Som_cassa) * (CdblX(prezzosansa.Text))
-        Giustprn(e, Format(Ntr, SFormato), Fontstampa, Brushes.Black, Saltoieva + 500, Riga)
+        Imponibile = Convert.ToDouble(totkgsansa) * (CdblX(prezzosansa.Text))
+        Giustprn(e, Format(Imponibile, SFormato), Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
         ' The tax is amount × rate / 100, passed through Arrot with a 0.01 step, e.g. 100.00 × 22
         ' / 100 = 22.00.
-        Imponibile = Arrot(((Ntr * progressiv.Fields("AliquotaFatturaSansa").Value) / 100), 0.01D, 0)
-        Giustprn(e, "Imponibile €. ", Fontstampa, Brushes.Black, Saltoieva + 400, Riga)
-        Giustprn(e, Format(Ntr, SFormato), Fontstampa, Brushes.Black, Saltoieva + 500, Riga)
+        Imposta = Arrot(((Imponibile * progressiv.Fields("AliquotaFatturaSansa").Value) / 100), 0.01D, 0)
+        Giustprn(e, "Imponibile €. ", Fontstampa, Brushes.Black, marginesx + 400, Riga)
+        Giustprn(e, Format(Imponibile, SFormato), Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
-        Giustprn(e, "Iva al " & Aliquotaiva & "%  €. ", Fontstampa, Brushes.Black, Saltoieva + 400, Riga)
-        Giustprn(e, Format(Imponibile, SFormato), Fontstampa, Brushes.Black, Saltoieva + 500, Riga)
+        Giustprn(e, "Iva al " & Aliquotaiva & "%  €. ", Fontstampa, Brushes.Black, marginesx + 400, Riga)
+        Giustprn(e, Format(Imposta, SFormato), Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
-        Giustprn(e, "---------------------", Fontstampa, Brushes.Black, Saltoieva + 500, Riga)
+        Giustprn(e, "---------------------", Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
-        Giustprn(e, "Totale €. ", Fontstampa, Brushes.Black, Saltoieva + 400, Riga)
-        Giustprn(e, Format((Ntr + Imponibile), SFormato), Fontstampa, Brushes.Black, Saltoieva + 500, Riga)
+        Giustprn(e, "Totale €. ", Fontstampa, Brushes.Black, marginesx + 400, Riga)
+        Giustprn(e, Format((Imponibile + Imposta), SFormato), Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
-        Giustprn(e, "---------------------", Fontstampa, Brushes.Black, Saltoieva + 500, Riga)
+        Giustprn(e, "---------------------", Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
         ' Any earlier type-4 invoice with the same number in the same year is deleted first. Each
         ' printed copy runs this handler, so the record is rewritten per copy but only one
@@ -131,9 +131,9 @@ Public Class Frmsansafattura
         Records.Fields("Numero").Value = nfattura.Text
         Records.Fields("IDcliente").Value = Val(TXTdestinazione.Text)
         Records.Fields("Tipo").Value = 4
-        Records.Fields("Quantità").Value = Som_cassa
-        Records.Fields("Imponibile").Value = Ntr
-        Records.Fields("Imposta").Value = Imponibile
+        Records.Fields("Quantità").Value = totkgsansa
+        Records.Fields("Imponibile").Value = Imponibile
+        Records.Fields("Imposta").Value = Imposta
         Records.Fields("Aliquota").Value = Aliquotaiva
 
         Records.Update()
