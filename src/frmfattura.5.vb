@@ -44,7 +44,7 @@ Partial Public Class frmfattura
         Dim qtaprist As String
         Dim temporaneo As Single
         Dim tpaginaX As Integer
-        Dim Scorrimento As Single
+        Dim aliquotariga As Single
         Dim StampaGrafica As Boolean
         Dim imp1 As Single
         Dim sz As SizeF
@@ -242,10 +242,10 @@ Partial Public Class frmfattura
             Ndoc = rs.Fields("id").Value
 
             ' VAT rate in percent, kept at 22 when the row's codiceiva has no match in codiceiva.
-            Scorrimento = 22
+            aliquotariga = 22
 
             RSA.Open("select * from codiceiva where codice=" & Nulloto0(rs.Fields("codiceiva").Value), Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-            If Not RSA.BOF Then Scorrimento = RSA.Fields("aliquota").Value
+            If Not RSA.BOF Then aliquotariga = RSA.Fields("aliquota").Value
             RSA.Close()
 
 
@@ -283,7 +283,7 @@ Partial Public Class frmfattura
 
             ' The stored price includes VAT. For example, 12.20 at 22% gives a net price of 12.20
             ' / 1.22 = 10.00.
-            Timponibile = rs.Fields("prezzo").Value / (1 + Scorrimento / 100)
+            Timponibile = rs.Fields("prezzo").Value / (1 + aliquotariga / 100)
 
             Timporto = temporaneo * Timponibile ''unitario
             y = rs.Fields("UM").Value
@@ -309,8 +309,8 @@ Partial Public Class frmfattura
                     Giustprn(e, Format(Timponibile, SFormatoP), New Drawing.Font("arial", Dammi(154).car, FontStyle.Regular), Brushes.Black, Dammi(154).x * s, f)
                     Giustprn(e, Format(Timporto, SFormatoP), New Drawing.Font("arial", Dammi(156).car, FontStyle.Regular), Brushes.Black, Dammi(156).x * s, f)
                 Else
-                    Giustprn(e, Format(CSng(Timponibile) / (1 + (Scorrimento) / 100), SFormatoP), New Drawing.Font("arial", Dammi(154).car, FontStyle.Regular), Brushes.Black, Dammi(154).x * s, f)
-                    Giustprn(e, Format(CSng(Timporto) / (1 + (Scorrimento) / 100), SFormatoP), New Drawing.Font("arial", Dammi(156).car, FontStyle.Regular), Brushes.Black, Dammi(156).x * s, f)
+                    Giustprn(e, Format(CSng(Timponibile) / (1 + (aliquotariga) / 100), SFormatoP), New Drawing.Font("arial", Dammi(154).car, FontStyle.Regular), Brushes.Black, Dammi(154).x * s, f)
+                    Giustprn(e, Format(CSng(Timporto) / (1 + (aliquotariga) / 100), SFormatoP), New Drawing.Font("arial", Dammi(156).car, FontStyle.Regular), Brushes.Black, Dammi(156).x * s, f)
 
                 End If
 
