@@ -53,7 +53,7 @@ Partial Public Class Frmpartite
         Dim comboBoxColumnII As New DataGridViewComboBoxColumn
         Dim comboBoxColumn As New DataGridViewComboBoxColumn
 
-        Dim Ritirato As New ADODB.Recordset
+        Dim rssilos As New ADODB.Recordset
         'Imposta le colonne della datagrid e scarica gli oli dai prossimi
         comboBoxColumnII.Name = "codice"
         comboBoxColumnII.HeaderText = "Codice"
@@ -71,12 +71,12 @@ Partial Public Class Frmpartite
         comboBoxColumn.HeaderText = "Contenitore"
         comboBoxColumn.Items.Clear()
         'Popola la casella combinata della seconda colonna.
-        Ritirato.Open("Select * from anagraficasilos order by codice", Conn, 3, 3)
-        While Ritirato.EOF = False
-            comboBoxColumn.Items.Add(Ritirato.Fields("codice").Value)
-            Ritirato.MoveNext()
+        rssilos.Open("Select * from anagraficasilos order by codice", Conn, 3, 3)
+        While rssilos.EOF = False
+            comboBoxColumn.Items.Add(rssilos.Fields("codice").Value)
+            rssilos.MoveNext()
         End While
-        Ritirato.Close()
+        rssilos.Close()
 
         grigliabilancioolio.ReadOnly = False
         ' Clearing rows and columns first lets repeated calls rebuild the grid instead of
