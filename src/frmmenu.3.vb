@@ -207,7 +207,7 @@ Partial Public Class frmmenu
         ' The register's pomace movement is taken as unloaded minus loaded.
         rsolio.Open("select sum(sansascarico-sansacarico) as t from registroolio where campagna='" & Rp(Parametri("Campagna").Value) & "'", Conn, 3, 3)
 
-        Dim sanzicaricati As Long = CLng(Nulloto0(rsolio.Fields("t").Value))
+        Dim sansascaricata As Long = CLng(Nulloto0(rsolio.Fields("t").Value))
         rsolio.Close()
 
         ' The subtraction runs before the & concatenation. Water stock is the water produced in
@@ -215,7 +215,7 @@ Partial Public Class frmmenu
         giacenza.Text = "Giacenza ACQUA: " & Nulloto0(rsf.Fields("ap").Value) - Nulloto0(rsacqua.Fields("T").Value) & vbCrLf
         ' Pomace stock is the carried-over giacenzasansa plus produced pomace passed through
         ' Arrot, minus net register unloads. Example: 200 + 350.5 - 100 = 450.5.
-        giacenza.Text &= "SANSA: " & progressiv.Fields("giacenzasansa").Value + Arrot(CDbl(Nulloto0(rsf.Fields("sp").Value)), 0.01D, 0) - sanzicaricati
+        giacenza.Text &= "SANSA: " & progressiv.Fields("giacenzasansa").Value + Arrot(Nulloto0(rsf.Fields("sp").Value), 0.01D, 0) - sansascaricata
         rsf.Close()
         rsacqua.Close()
     End Sub
