@@ -199,9 +199,9 @@ Partial Public Class frmmenu
 
         If MsgBox("Azzerare i progressivi?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
 
-            Dim rra As New frmprogressivi1()
-            rra.ShowDialog()
-            rra.Dispose()
+            Dim frm As New frmprogressivi1()
+            frm.ShowDialog()
+            frm.Dispose()
 
         End If
 
