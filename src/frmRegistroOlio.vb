@@ -3,10 +3,9 @@ Partial Public Class frmRegistroOlio
     Inherits System.Windows.Forms.Form
 
     Private Sub frmRegistroOlio_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Keys 120 and 123 are F9 and F12, and both save. Key 27 is Escape, which closes the form
-        ' without saving.
-        If e.KeyCode = 120 Or e.KeyCode = 123 Then btn_salva_Click(btn_salva, e)
-        If e.KeyCode = 27 Then
+        ' F9 and F12 both save. Escape closes the form without saving.
+        If e.KeyCode = Keys.F9 Or e.KeyCode = Keys.F12 Then btn_salva_Click(btn_salva, e)
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
@@ -59,8 +58,7 @@ Partial Public Class frmRegistroOlio
             Exit Sub
         End If
         rs.Close()
-        ' 36 is Yes/No plus the question icon, and 6 is the Yes answer.
-        If MsgBox("Attenzione, eliminare la riga corrente?", 36) = 6 Then
+        If MsgBox("Attenzione, eliminare la riga corrente?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             Conn.Execute("delete * from  " & MyTabella & "  where id=" & mylibreria.cdblX(id.Text))
             ' The form closes because the entry it showed no longer exists.
             Me.Close()
@@ -202,8 +200,8 @@ Partial Public Class frmRegistroOlio
     End Sub
 
     Private Sub Conferionatocarico_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Confezionatocarico.KeyDown
-        ' F8, key 119, converts the quantity in place.
-        If e.KeyCode = 119 Then
+        ' F8 converts the quantity in place.
+        If e.KeyCode = Keys.F8 Then
             ' The quantity is divided by 0.916, so 91.6 becomes 100. The result goes through Arrot
             ' with 0.01. A zero or unreadable value is left as it is.
             If mylibreria.cdblX(Me.ActiveControl.Text) <> 0 Then Me.ActiveControl.Text = mylibreria.Arrot(mylibreria.CdblX(Me.ActiveControl.Text) / 0.916, 0.01D, 0)
@@ -215,7 +213,7 @@ Partial Public Class frmRegistroOlio
     End Sub
 
     Private Sub confezionatoscarico_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles confezionatoscarico.KeyDown
-        If e.KeyCode = 119 Then
+        If e.KeyCode = Keys.F8 Then
             ' This is the same F8 conversion as for Confezionatocarico.
             If mylibreria.cdblX(Me.ActiveControl.Text) <> 0 Then Me.ActiveControl.Text = mylibreria.Arrot(mylibreria.CdblX(Me.ActiveControl.Text) / 0.916, 0.01D, 0)
         End If

@@ -139,8 +139,8 @@ Public Class frmanagraficaricerca
     End Sub
 
     Private Sub frmanagraficaricerca_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' 27 is Escape. KeyPreview lets the form see it even when a child control has focus.
-        If e.KeyCode = 27 Then Me.Close()
+        ' KeyPreview lets the form see Escape even when a child control has focus.
+        If e.KeyCode = Keys.Escape Then Me.Close()
 
     End Sub
 
