@@ -219,7 +219,7 @@ Public Class FrmConfezionamento
             If Not CdblX(Me.ActiveControl.Text) = 0 Then
                 ' F8 turns the typed kilograms back into litres by dividing by 0.916, in steps of
                 ' 0.01: 91.6 gives 100. Zero or empty is left alone.
-                Me.ActiveControl.Text = Arrot(CdblX(Me.ActiveControl.Text) / 0.916, New Decimal(0.01), 0)
+                Me.ActiveControl.Text = Arrot(CdblX(Me.ActiveControl.Text) / ConvKgLt, New Decimal(0.01), 0)
             End If
         End If
     End Sub
@@ -230,7 +230,7 @@ Public Class FrmConfezionamento
                 ' Fills the bulk weight only while it is still empty or zero, so a weight typed by
                 ' hand is never overwritten. Litres times 0.916 gives kilograms, cut down to three
                 ' decimals: 100 L gives 91.6 kg.
-                Olioscarico.Text = Int(CdblX(Confezionatocarico.Text) * 0.916 * 1000) / 1000
+                Olioscarico.Text = Int(CdblX(Confezionatocarico.Text) * ConvKgLt * 1000) / 1000
             End If
         End If
     End Sub

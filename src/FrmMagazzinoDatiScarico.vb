@@ -103,6 +103,6 @@ Public Class FrmMagazzinoDatiScarico
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Each click divides the quantity now in the box by 0.916 again, so 9.16 becomes 10.
-        Me.quantità.Text = Arrot(CdblX(Me.quantità.Text) / 0.916, 0.01D, 0)
+        Me.quantità.Text = Arrot(CdblX(Me.quantità.Text) / ConvKgLt, 0.01D, 0)
     End Sub
 End Class

@@ -106,7 +106,7 @@ Partial Public Class frmRegistroOlio
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) = 0 Then
             Else
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * 0.916, 0.01, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * ConvKgLt, 0.01, 0)
             End If
         End If
     End Sub
@@ -117,7 +117,7 @@ Partial Public Class frmRegistroOlio
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) = 0 Then
             Else
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * 0.916, 0.01, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * ConvKgLt, 0.01, 0)
             End If
         End If
     End Sub
@@ -145,7 +145,7 @@ Partial Public Class frmRegistroOlio
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) = 0 Then
             Else
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * 0.916, 0.01, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * ConvKgLt, 0.01, 0)
             End If
         End If
     End Sub

@@ -204,7 +204,7 @@ Partial Public Class frmRegistroOlio
         If e.KeyCode = Keys.F8 Then
             ' The quantity is divided by 0.916, so 91.6 becomes 100. The result goes through Arrot
             ' with 0.01. A zero or unreadable value is left as it is.
-            If mylibreria.cdblX(Me.ActiveControl.Text) <> 0 Then Me.ActiveControl.Text = mylibreria.Arrot(mylibreria.CdblX(Me.ActiveControl.Text) / 0.916, 0.01D, 0)
+            If mylibreria.cdblX(Me.ActiveControl.Text) <> 0 Then Me.ActiveControl.Text = mylibreria.Arrot(mylibreria.CdblX(Me.ActiveControl.Text) / ConvKgLt, 0.01D, 0)
         End If
     End Sub
 
@@ -215,7 +215,7 @@ Partial Public Class frmRegistroOlio
     Private Sub confezionatoscarico_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles confezionatoscarico.KeyDown
         If e.KeyCode = Keys.F8 Then
             ' This is the same F8 conversion as for Confezionatocarico.
-            If mylibreria.cdblX(Me.ActiveControl.Text) <> 0 Then Me.ActiveControl.Text = mylibreria.Arrot(mylibreria.CdblX(Me.ActiveControl.Text) / 0.916, 0.01D, 0)
+            If mylibreria.cdblX(Me.ActiveControl.Text) <> 0 Then Me.ActiveControl.Text = mylibreria.Arrot(mylibreria.CdblX(Me.ActiveControl.Text) / ConvKgLt, 0.01D, 0)
         End If
     End Sub
 

@@ -376,7 +376,7 @@ Public Class frmRegistroOlioelenco
     Private Sub Conferionatocarico_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) <> 0 Then
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) / 0.916, 0.01D, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) / ConvKgLt, 0.01D, 0)
             End If
 
         End If
@@ -389,7 +389,7 @@ Public Class frmRegistroOlioelenco
     Private Sub confezionatoscarico_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) <> 0 Then
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) / 0.916, 0.01D, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) / ConvKgLt, 0.01D, 0)
             End If
 
         End If
@@ -584,7 +584,7 @@ Public Class frmRegistroOlioelenco
     Private Sub Oliocarico_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) <> 0 Then
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * 0.916, 0.01D, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * ConvKgLt, 0.01D, 0)
             End If
         End If
     End Sub
@@ -596,7 +596,7 @@ Public Class frmRegistroOlioelenco
     Private Sub Olioscarico_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) <> 0 Then
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * 0.916, 0.01D, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * ConvKgLt, 0.01D, 0)
             End If
         End If
     End Sub
@@ -618,7 +618,7 @@ Public Class frmRegistroOlioelenco
     Private Sub perdita_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.F8 Then
             If CdblX(ActiveControl.Text) <> 0 Then
-                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * 0.916, 0.01D, 0)
+                ActiveControl.Text = Arrot(CdblX(ActiveControl.Text) * ConvKgLt, 0.01D, 0)
             End If
         End If
 
