@@ -265,7 +265,7 @@ Public Class FrmAnagrafica
 
                         ' A date column takes the text only when IsDate accepts it. Any other
                         ' text, including an empty box, is stored as Null.
-                        If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = 135 Then
+                        If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = ADODB.DataTypeEnum.adDBTimeStamp Then
                             If IsDate(ctl.Text) Then
                                 Field.Value = ctl.Text
                             Else
@@ -300,7 +300,7 @@ Public Class FrmAnagrafica
                             For Each c1 As Control In ctl.Controls
                                 sb = UCase(c1.Name)
                                 If sa = sb Then
-                                    If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = 135 Then
+                                    If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = ADODB.DataTypeEnum.adDBTimeStamp Then
                                         If IsDate(c1.Text) Then
                                             Field.Value = c1.Text
                                         Else
@@ -329,7 +329,7 @@ Public Class FrmAnagrafica
                                         For Each c2 In c1.Controls
                                             sb = UCase(c2.Name)
                                             If sa = sb Then
-                                                If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = 135 Then
+                                                If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = ADODB.DataTypeEnum.adDBTimeStamp Then
                                                     If IsDate(c2.text) Then
                                                         Field.Value = c2.Text
                                                     Else
@@ -358,7 +358,7 @@ Public Class FrmAnagrafica
                                                     For Each c3 In c2.Controls
                                                         sb = UCase(c3.Name)
                                                         If sa = sb Then
-                                                            If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = 135 Then
+                                                            If Field.Type = ADODB.DataTypeEnum.adDate Or Field.Type = ADODB.DataTypeEnum.adDBTimeStamp Then
                                                                 If IsDate(c3.text) Then
                                                                     Field.Value = c3.Text
                                                                 Else

@@ -96,7 +96,7 @@ Public Class FrmRegistroolioCodici
             For Each ctrl As Control In Me.Controls
                 Nome2 = UCase(ctrl.Name)
                 If Nome = Nome2 Then
-                    If ifield.Type = ADODB.DataTypeEnum.adDate Or ifield.Type = 135 Then
+                    If ifield.Type = ADODB.DataTypeEnum.adDate Or ifield.Type = ADODB.DataTypeEnum.adDBTimeStamp Then
                         If IsDate(ctrl.Text) Then
                             ifield.Value = ctrl.Text
                         Else
@@ -260,7 +260,7 @@ Public Class FrmRegistroolioCodici
                 If Nome = Nome2 Then
                     ' 135 is adDBTimeStamp. Text that is not a valid date is stored as NULL rather
                     ' than rejected.
-                    If ifield.Type = ADODB.DataTypeEnum.adDate Or ifield.Type = 135 Then
+                    If ifield.Type = ADODB.DataTypeEnum.adDate Or ifield.Type = ADODB.DataTypeEnum.adDBTimeStamp Then
                         If IsDate(ctrl.Text) Then
                             ifield.Value = ctrl.Text
                         Else

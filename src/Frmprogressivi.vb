@@ -107,9 +107,9 @@ Public Class Frmprogressivi
                             Else
                                 fld.Value = DBNull.Value
                             End If
-                        ElseIf fld.Type = 6 Or fld.Type = 5 Or fld.Type = 4 Or fld.Type = 3 Or fld.Type = 2 Then
+                        ElseIf fld.Type = ADODB.DataTypeEnum.adCurrency Or fld.Type = ADODB.DataTypeEnum.adDouble Or fld.Type = ADODB.DataTypeEnum.adSingle Or fld.Type = ADODB.DataTypeEnum.adInteger Or fld.Type = ADODB.DataTypeEnum.adSmallInt Then
                             fld.Value = CdblX(controllo.Text)
-                        ElseIf fld.Type = 11 Then 'boolean
+                        ElseIf fld.Type = ADODB.DataTypeEnum.adBoolean Then
                             Dim chk As CheckBox
                             chk = controllo
                             fld.Value = chk.Checked
@@ -276,9 +276,9 @@ Public Class Frmprogressivi
                             Else
                                 fld.Value = DBNull.Value
                             End If
-                        ElseIf fld.Type = 6 Or fld.Type = 5 Or fld.Type = 4 Or fld.Type = 3 Or fld.Type = 2 Then
+                        ElseIf fld.Type = ADODB.DataTypeEnum.adCurrency Or fld.Type = ADODB.DataTypeEnum.adDouble Or fld.Type = ADODB.DataTypeEnum.adSingle Or fld.Type = ADODB.DataTypeEnum.adInteger Or fld.Type = ADODB.DataTypeEnum.adSmallInt Then
                             fld.Value = CdblX(controllo.Text)
-                        ElseIf fld.Type = 11 Then 'boolean
+                        ElseIf fld.Type = ADODB.DataTypeEnum.adBoolean Then
                             Dim chk As CheckBox
                             chk = controllo
                             fld.Value = chk.Checked

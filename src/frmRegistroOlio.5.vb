@@ -326,18 +326,18 @@ Partial Public Class frmRegistroOlio
                 NomeY = UCase(ctr.Name)
                 If NomeX = NomeY Then
                     ' 135 is adDBTimeStamp. A text that is not a date is stored as Null.
-                    If X.Type = adDate Or X.Type = 135 Then
+                    If X.Type = adDate Or X.Type = adDBTimeStamp Then
                         If IsDate(ctr.Text) Then
                             X.Value = ctr.Text
                         Else
                             X.Value = DBNull.Value
                         End If
-                    ElseIf X.Type = adCurrency Or X.Type = 5 Or X.Type = 4 Or X.Type = adInteger Then
+                    ElseIf X.Type = adCurrency Or X.Type = adDouble Or X.Type = adSingle Or X.Type = adInteger Then
                         X.Value = CdblX(ctr.Text)
                     Else
                         ' 11 is adBoolean. A top-level control bound to a boolean column must be a
                         ' RadioButton or CheckBox, or the cast throws.
-                        If X.Type = 11 Then
+                        If X.Type = adBoolean Then
                             If TypeOf ctr Is RadioButton Then
                                 Dim rr As RadioButton = ctr
                                 X.Value = rr.Checked
@@ -355,13 +355,13 @@ Partial Public Class frmRegistroOlio
                     For Each ctr2 In ctr.Controls
                         NomeY = UCase(ctr2.Name)
                         If NomeX = NomeY Then
-                            If X.Type = adDate Or X.Type = 135 Then
+                            If X.Type = adDate Or X.Type = adDBTimeStamp Then
                                 If IsDate(ctr2.Text) Then
                                     X.Value = ctr2.Text
                                 Else
                                     X.Value = DBNull.Value
                                 End If
-                            ElseIf X.Type = adCurrency Or X.Type = 5 Or X.Type = 4 Or X.Type = adInteger Then
+                            ElseIf X.Type = adCurrency Or X.Type = adDouble Or X.Type = adSingle Or X.Type = adInteger Then
                                 X.Value = CdblX(ctr2.Text)
                             Else
                                 X.Value = ctr2.Text
