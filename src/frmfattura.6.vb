@@ -86,7 +86,7 @@ Partial Public Class frmfattura
             rstemp = New Recordset
             ' This is a prefix search on the focused field's current text. Quotes are doubled so
             ' the text stays inside the SQL literal.
-            rstemp.Open("select distinct " & nome_campo & " from " & nome_tabella & " where " & nome_campo & " like '" & Replace(ActControl.Text, "'", "''") & "%' order by " & nome_campo, Conn, 3, 3)
+            rstemp.Open("select distinct " & nome_campo & " from " & nome_tabella & " where " & nome_campo & " like '" & Replace(ActControl.Text, "'", "''") & "%' order by " & nome_campo, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             FrmListaGen.Text = "Elenco voci"
             FrmListaGen.Lista.ColumnCount = 1
             ' Rows must exist before Item(0, indicelista) can be written, so 10000 is the most

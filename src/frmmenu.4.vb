@@ -81,7 +81,7 @@ Partial Public Class frmmenu
         'larghezzacolonne
         On Error Resume Next
         Conn.Execute("create table larghezzacolonne (Id autoincrement CONSTRAINT id PRIMARY KEY,codice long,descrizione text (255) null)")
-        Parametri.Open("select * from parametri", Conn, 3, 3)
+        Parametri.Open("select * from parametri", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Cursor = Cursors.Default
         MsgBox("Operazione completata", MsgBoxStyle.Information)
