@@ -114,9 +114,9 @@ Partial Public Class frmfattura
         ' In the discount total, a value ending in % is a percentage of Totale, and any other
         ' value is taken as an amount.
         If Strings.Right(Sconto.Text, 1) = "%" Then
-            totalesconto.Text = CStr(Format(Arrot(CDbl(Totale) * CdblX(Replace(Sconto.Text, "%", "")) / 100, NDec, -1) + CDbl(totalens - Totale), SFormato))
+            totalesconto.Text = Format(Arrot(CDbl(Totale) * CdblX(Replace(Sconto.Text, "%", "")) / 100, NDec, -1) + CDbl(totalens - Totale), SFormato)
         Else
-            totalesconto.Text = CStr(Format(CdblX(Sconto.Text) + CDbl(totalens - Totale), SFormato))
+            totalesconto.Text = Format(CdblX(Sconto.Text) + CDbl(totalens - Totale), SFormato)
         End If
 
         Dim valorespese As Decimal
@@ -293,9 +293,9 @@ primavolta:
         Totale = totalens - diffe
         totalemerce.Text = Format(totalens + diffe, SFormato)
         If Strings.Right(Sconto.Text, 1) = "%" Then
-            totalesconto.Text = CStr(Format(Arrot(CDbl(Totale) * CdblX(Sconto.Text) / 100, NDec, -1) + CDbl(totalens - Totale), SFormato))
+            totalesconto.Text = Format(Arrot(CDbl(Totale) * CdblX(Sconto.Text) / 100, NDec, -1) + CDbl(totalens - Totale), SFormato)
         Else
-            totalesconto.Text = CStr(Format(CdblX(Sconto.Text) + CDbl(totalens - Totale), SFormato))
+            totalesconto.Text = Format(CdblX(Sconto.Text) + CDbl(totalens - Totale), SFormato)
         End If
     End Sub
 

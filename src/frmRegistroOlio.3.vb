@@ -193,7 +193,7 @@ Partial Public Class frmRegistroOlio
                 varappo = varappo & Rec.Fields("cap").Value & " " & RTrim(Rec.Fields("città").Value) & " (" & Rec.Fields("provincia").Value & ")"
                 .clientedenominazione.Text = varappo
                 .Partitaiva.Text = "P.I./C.F. " & RTrim(NullotoVuoto(Rec.Fields("codicefiscale").Value)) & " " & RTrim(Rec.Fields("PartitaIva").Value)
-                .CodCliente.Text = CStr(idproduttore.Text)
+                .CodCliente.Text = idproduttore.Text
                 .Notetestata.Text = ""
                 .descrizione1.Text = "Olio extra-vergine d'oliva di origine italiana"
                 .Um1.Text = "KG"

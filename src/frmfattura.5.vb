@@ -131,7 +131,7 @@ Partial Public Class frmfattura
 
             If Val(voce8(0)) = 999 Then
                 y = (voce8(4))
-                Posizione = New PointF((Val(CType(voce8(1), String)) + DammiX) * s, (Val(CType(voce8(2), String)) + DammiY) * s)
+                Posizione = New PointF((Val(voce8(1)) + DammiX) * s, (Val(voce8(2)) + DammiY) * s)
 
                 sf.Alignment = StringAlignment.Near ' allinea alla cella
                 wf = New Font("Curier New", CSng(voce8(3)), FontStyle.Regular)

@@ -369,7 +369,7 @@ Public Class frmfatturamodulo
             ' after all copies.
             clsr.SavePDF(sv.ReportViewer1, My.Application.Info.DirectoryPath & "\fatturacorrente.pdf")
         Finally
-            If clsr IsNot Nothing Then DirectCast(clsr, IDisposable).Dispose()
+            If clsr IsNot Nothing Then clsr.Dispose()
         End Try
 
         sv.Dispose()
