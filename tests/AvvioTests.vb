@@ -1,4 +1,4 @@
-' J1-J3 come li unisce Module1.Main: login, controllo della chiave, load del menu (contatore di
+' Come li unisce Module1.Main: login, controllo della chiave, load del menu (contatore di
 ' prova, griglia, grafico, calendario, copia di avvio), griglia home, uscita, pagina SIAN da argomento.
 Imports Oleificio
 

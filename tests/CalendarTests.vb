@@ -1,4 +1,4 @@
-' J37 as frmmenu joins it: the day planner DayView1, frmchiamate2 opened by its double-click, the
+' As frmmenu joins it: the day planner DayView1, frmchiamate2 opened by its double-click, the
 ' move by drag written to chiamatehome, the daily and filtered work plans.
 Imports System.Reflection
 Imports Oleificio

@@ -24,7 +24,7 @@ Public Class CondivisiTests
     End Sub
 
     ' Come "Stampa griglia home": DuplicaGriglia riempie l'elenco, che stampa sulla stampante PDF, va
-    ' in anteprima e copia negli appunti. Stampa segue "Orientamento" (J17, J30, J14): l'ultima
+    ' in anteprima e copia negli appunti. Stampa segue "Orientamento": l'ultima
     ' colonna, oltre la larghezza di una pagina verticale, sta su quella orizzontale.
     <Test>
     Public Sub ElencoStampaAnteprimaCopia()

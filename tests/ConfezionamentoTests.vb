@@ -1,4 +1,4 @@
-' J22 confezionamento conto terzi (FrmConfezionamento); J23 dal menu: codici soggetto SIAN da
+' Confezionamento conto terzi (FrmConfezionamento); dal menu: codici soggetto SIAN da
 ' Excel, registrazioni e anagrafiche "non inviate", totali da un CSV del SIAN.
 Imports System.Reflection
 Imports ClosedXML.Excel

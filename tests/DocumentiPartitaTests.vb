@@ -1,4 +1,4 @@
-' J7-J10: the documents of a saved lot (Frmpartite), their numbers from progressivi, what they
+' The documents of a saved lot (Frmpartite), their numbers from progressivi, what they
 ' record in fatture and on the lot, and what their printed page shows.
 Imports System.Reflection
 Imports Oleificio
@@ -63,7 +63,7 @@ Public Class DocumentiPartitaTests
         Next
     End Sub
 
-    ' J7 loading note, then the milling invoice: number after progressivi.fattura, fatture row
+    ' Loading note, then the milling invoice: number after progressivi.fattura, fatture row
     ' tipo 1, number on the lot; a reprint keeps number and row; the next lot takes the next
     ' number, paid in oil (molenda).
     <Test>
@@ -98,7 +98,7 @@ Public Class DocumentiPartitaTests
         h.Dispose()
     End Sub
 
-    ' J7 self-invoices of the mill for pomace (fatture tipo 4) and deposited oil (tipo 3); the
+    ' Self-invoices of the mill for pomace (fatture tipo 4) and deposited oil (tipo 3); the
     ' producer who invoices himself gets his own number and no row.
     <Test>
     Public Sub AutofattureSansaEOlio()
@@ -127,7 +127,7 @@ Public Class DocumentiPartitaTests
         f.Dispose()
     End Sub
 
-    ' J7 transport notes: oil and pomace given back share ddtnumolio; the water note is numbered
+    ' Transport notes: oil and pomace given back share ddtnumolio; the water note is numbered
     ' and recorded in acqua as frmacqua's, and printing it again reuses it.
     <Test>
     Public Sub DDTRestituzioni()
@@ -157,7 +157,7 @@ Public Class DocumentiPartitaTests
         g.Dispose()
     End Sub
 
-    ' J7 receipts on the shared counter progressivi.ricevuta, and the producer's declaration, as
+    ' Receipts on the shared counter progressivi.ricevuta, and the producer's declaration, as
     ' the PDF printer writes them.
     <Test>
     Public Sub RicevuteEDichiarazione()
@@ -184,7 +184,7 @@ Public Class DocumentiPartitaTests
         f.Dispose()
     End Sub
 
-    ' J7 the olive self-invoice through FrmPartitaAutofatturaOlive, numbered from
+    ' The olive self-invoice through FrmPartitaAutofatturaOlive, numbered from
     ' progressivi.autofatturanumolive and kept on the lot.
     <Test>
     Public Sub AutofatturaOlive()
@@ -201,7 +201,7 @@ Public Class DocumentiPartitaTests
         f.Dispose()
     End Sub
 
-    ' J8 attachments: copied into docum\ with the lot's number in front, listed, deleted; none
+    ' Attachments: copied into docum\ with the lot's number in front, listed, deleted; none
     ' for a lot not saved.
     <Test>
     Public Sub Allegati()
@@ -233,7 +233,7 @@ Public Class DocumentiPartitaTests
         f.Dispose()
     End Sub
 
-    ' J9 the linked archive: the oil self-invoice numbered from its progressivi, taxed at the oil
+    ' The linked archive: the oil self-invoice numbered from its progressivi, taxed at the oil
     ' rate (not the pomace one) with its VAT summary row, then its register row and counter
     ' written there.
     <Test>
@@ -263,7 +263,7 @@ Public Class DocumentiPartitaTests
         f.Dispose()
     End Sub
 
-    ' J10: documents printed on a new lot, which is then saved; "Ritampa fatture" and "Ristampa
+    ' Documents printed on a new lot, which is then saved; "Ritampa fatture" and "Ristampa
     ' DDT olio" on the home grid print them again with the same numbers and one invoice row.
     <Test>
     Public Sub RistampeDallaHome()

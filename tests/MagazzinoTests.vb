@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Oleificio
 
 Public Class MagazzinoTests
-    ' Two articles made with frmMagazzinoAnagrafica (J28); a producer, a 3-instalment term and the
+    ' Two articles made with frmMagazzinoAnagrafica; a producer, a 3-instalment term and the
     ' document layout beside the archive.
     Private Shared Sub Articoli()
         IO.File.Copy(My.Application.Info.DirectoryPath & "/Parammod.bia", Archivio.Nuovo() & "/Parammod.bia")
@@ -56,7 +56,7 @@ Public Class MagazzinoTests
         Return c
     End Function
 
-    ' J29: totals of a two-line cart; the unload (with a DDT typed) writes storico, moves stock and
+    ' Totals of a two-line cart; the unload (with a DDT typed) writes storico, moves stock and
     ' empties vendite; a following unload without document has no document type in storico.
     <Test>
     Public Sub CarrelloTotaliEScarico()
@@ -84,7 +84,7 @@ Public Class MagazzinoTests
         c.Close()
     End Sub
 
-    ' J29: MemFattura writes header, lines and three instalments (CalcoloScadenze) and hands the
+    ' MemFattura writes header, lines and three instalments (CalcoloScadenze) and hands the
     ' number back to the cart; net 40,00 + 10,00, VAT 8,80 + 1,00.
     <Test>
     Public Sub MemFatturaRigheERate()
@@ -102,7 +102,7 @@ Public Class MagazzinoTests
         c.Close()
     End Sub
 
-    ' J31 edit lines (FrmElenco, Flag 520, from a double click in the archive): each cell edited is
+    ' Edit lines (FrmElenco, Flag 520, from a double click in the archive): each cell edited is
     ' written to its own line, twice on the same line too; a new line takes its id at once.
     <Test>
     Public Sub ArchivioModificaRighe()
@@ -129,7 +129,7 @@ Public Class MagazzinoTests
         r.Close()
     End Sub
 
-    ' J31/J32: a document with discount "10%" is saved with it; the archive lists it; a reprint
+    ' A document with discount "10%" is saved with it; the archive lists it; a reprint
     ' (printed through PrintPage) keeps its number, lines, discount, net and instalments; the
     ' register shows it.
     <Test>

@@ -21,8 +21,8 @@ Public Class PartiteTests
         Return f
     End Function
 
-    ' J4/J5: salvata con il numero successivo a progressivi.partita, riaperta dall'id come fa la
-    ' griglia della home, modificata e risalvata resta la stessa partita. J6: i kg di olive
+    ' Salvata con il numero successivo a progressivi.partita, riaperta dall'id come fa la
+    ' griglia della home, modificata e risalvata resta la stessa partita. I kg di olive
     ' cambiati ricalcolano resa, sansa e acqua; l'olio ritirato digitato rifà il bilancio olio.
     <Test>
     Public Sub NuovaSalvataERiaperta()
@@ -73,7 +73,7 @@ Public Class PartiteTests
         f.Close()
     End Sub
 
-    ' J6: molitura (prezzo x kg, sconto, iva), resa, molenda, olio ritirato e depositato col suo
+    ' Molitura (prezzo x kg, sconto, iva), resa, molenda, olio ritirato e depositato col suo
     ' importo, sansa e acqua a 3 e a 2 fasi.
     <Test>
     Public Sub Calcoli()
@@ -114,7 +114,7 @@ Public Class PartiteTests
         f.Close()
     End Sub
 
-    ' J5 btn_elimina: la partita e le sue righe del registro olio spariscono, l'altra partita resta.
+    ' btn_elimina: la partita e le sue righe del registro olio spariscono, l'altra partita resta.
     <Test>
     Public Sub EliminaPartitaERegistro()
         Prepara()

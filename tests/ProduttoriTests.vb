@@ -1,4 +1,4 @@
-' Producers (J13-J15): the card FrmAnagrafica with its search, list print and tax-code calculator
+' Producers: the card FrmAnagrafica with its search, list print and tax-code calculator
 ' FormCF_genera, and Module1.CheckProduttore.
 Imports System.Reflection
 Imports Oleificio
@@ -12,7 +12,7 @@ Public Class ProduttoriTests
         Return f
     End Function
 
-    ' J13/J15: a card filled with the code from the calculator ("Calcolo", then "<") and saved,
+    ' A card filled with the code from the calculator ("Calcolo", then "<") and saved,
     ' found by the search (DaDoveVieni 1) and opened with the same fields.
     <Test>
     Public Sub SchedaSalvataERilettaDallaRicerca()
@@ -161,7 +161,7 @@ Public Class ProduttoriTests
         Check.Equal("5:   1000 0  650 120/5:Giacenza    380 /", righe)
     End Sub
 
-    ' J14 frmAnagraficaElenco: members only, first all of them, then only those with lots this
+    ' frmAnagraficaElenco: members only, first all of them, then only those with lots this
     ' season (conmolitura), with the season's totals; then "Non soci" alone lists no member.
     <Test>
     Public Sub ElencoAnagraficaSociConMolitura()

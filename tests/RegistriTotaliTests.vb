@@ -30,7 +30,7 @@ Public Class RegistriTotaliTests
         Return righe
     End Function
 
-    ' J11: the register, list A, list B and the milling sheet show the lots with their sums.
+    ' The register, list A, list B and the milling sheet show the lots with their sums.
     <Test>
     Public Sub RegistriConSomme()
         Partite()
@@ -88,7 +88,7 @@ Public Class RegistriTotaliTests
         f.Close()
     End Sub
 
-    ' J12: the season totals add up the lots in the dates chosen; Stampa copies them to FrmElenco.
+    ' The season totals add up the lots in the dates chosen; Stampa copies them to FrmElenco.
     <Test>
     Public Sub TotaliStagione()
         Partite()

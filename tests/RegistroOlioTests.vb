@@ -2,7 +2,7 @@ Imports Oleificio
 
 Public Class RegistroOlioTests
     ' A silo S1 (extra vergine, Italia, convenzionale, 10 kg iniziali), a producer with SIAN code;
-    ' a load A1 of 100,5 kg and an unload S1 of 30 kg saved through frmRegistroOlio (J16).
+    ' a load A1 of 100,5 kg and an unload S1 of 30 kg saved through frmRegistroOlio.
     Private Shared Sub Registra()
         Archivio.Nuovo()
         Conn.Execute("insert into anagraficasilos (codice, capacità, giacenzainiziale, codicecategoriaolio, origineolive, flagconvenzionale) values ('S1', 1000, 10, 2, 1, true)")
@@ -55,7 +55,7 @@ Public Class RegistroOlioTests
         f.Close()
     End Sub
 
-    ' Frmregistrooliopar (J20): loads configurazione on opening, saves it on closing and the SIAN
+    ' Frmregistrooliopar: loads configurazione on opening, saves it on closing and the SIAN
     ' lines read the new CUAA through Parametri.
     <Test>
     Public Sub ParametriSianCaricaESalva()
@@ -74,7 +74,7 @@ Public Class RegistroOlioTests
         Check.Equal("RSSMRA80A01H501U", Parametri.Fields("cuaa").Value, "salvato")
     End Sub
 
-    ' J18: the sales invoice of the unload row, its number cleared, takes the next one ("1/", no
+    ' The sales invoice of the unload row, its number cleared, takes the next one ("1/", no
     ' letter); printed again from the saved row, it keeps it and its one fatture row (tipo 5).
     <Test>
     Public Sub FatturaVenditaOlioRistampa()
@@ -110,7 +110,7 @@ Public Class RegistroOlioTests
         Check.Equal("1|12", Archivio.Valore("select count(*) & '|' & max(numero) from fatture where tipo=3"), "una autofattura")
     End Sub
 
-    ' frmRegistroOlioExport (J21): the file holds the unsent lines, the rows become sent and are
+    ' frmRegistroOlioExport: the file holds the unsent lines, the rows become sent and are
     ' refused for change; a second export finds nothing.
     <Test>
     Public Sub ExportScriveESegnaInviate()

@@ -62,7 +62,7 @@ Public Class SansaAcquaTests
         Check.Equal(3, CInt(Archivio.Valore("select count(*) from destinazione")), "nessuna riga 100 vuota")
     End Sub
 
-    ' J26: fattura sulla stampante PDF; le quattro righe dell'indirizzo del cliente stanno sopra
+    ' Fattura sulla stampante PDF; le quattro righe dell'indirizzo del cliente stanno sopra
     ' l'elenco delle bolle, non sovrastampate.
     <Test> Public Sub FatturaSansaSommaIMovimentiDelMese()
         Archivio.Nuovo()

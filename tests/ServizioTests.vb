@@ -1,4 +1,4 @@
-' J39, J42, J44 as the Servizio menu joins them: the archive sent to the FTP site and a library file
+' As the Servizio menu joins them: the archive sent to the FTP site and a library file
 ' fetched from it, the season change behind the day-and-month password, the advanced console.
 Imports Oleificio
 
@@ -145,7 +145,7 @@ Public Class ServizioTests
         Check.Equal(2, Archivio.Valore("select count(*) from comandisql"), "registrate")
         Check.Equal("update produttori set cognome='D''Amico' where idnum=7", Archivio.Valore("select descrizione from comandisql where descrizione like '%Amico%'"), "registrata")
     End Sub
-    ' "Copia di sicurezza interna" (J38) copies the archive into c:\copiaole each time it is chosen,
+    ' "Copia di sicurezza interna" copies the archive into c:\copiaole each time it is chosen,
     ' also twice in one session.
     <Test>
     Public Sub CopiaDiSicurezzaDueVolte()

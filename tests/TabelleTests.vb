@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Oleificio
 
 Public Class TabelleTests
-    ' Tabelle > Parametri and the campaign counters (J33, J34), behind "ole": the form loads the
+    ' Tabelle > Parametri and the campaign counters, behind "ole": the form loads the
     ' row when it is activated and writes it back on closing.
     Private Shared Sub DaMenu(voce As Func(Of frmmenu, ToolStripMenuItem), nomeForm As String, campo As Func(Of Form, TextBox), cambia As Action(Of Form))
         Using d As New Dialoghi()
@@ -86,7 +86,7 @@ Public Class TabelleTests
         Check.Equal(Nothing, Archivio.Valore("select idcomune from tcomuni where denominazione='Bari'"))
     End Sub
 
-    ' J35: a town typed cell after cell into the grid's new row is one town with all its values.
+    ' A town typed cell after cell into the grid's new row is one town with all its values.
     <Test> Public Sub ComuneNuovoDallaRigaNuova()
         Archivio.Nuovo()
         Dim prima = CLng(Archivio.Valore("select count(*) from tcomuni"))
