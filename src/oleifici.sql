@@ -300,7 +300,7 @@ INSERT INTO registroolicampi (codice, descrizione, nomecampo) VALUES ('1', 'Nume
   ('33', 'Data certificato', 'datacertificato'), ('34', 'Numero certificato', 'numerocertificato'),
   ('35', 'Olio conto terzi', 'contoterzi'), ('36', 'In conversione', 'inconversione');
 
--- SIAN operation codes the code names; id 17 is C0 (Frmpartite.3).
+-- SIAN operation codes the code names; id 17 is C0 (Frmpartite.EstrattoConto).
 INSERT INTO registroolicodici (id, codice, descrizione, categoriaolio, campiobbligatori) VALUES
   (1, 'A1', 'Acquisto olio sfuso', 2, '1;2;3;7;9;11;12;19;21;22;23'),
   (2, 'C4', 'Carico olio sfuso da molitura olive proprie', 3, '1;2;7;9;11;12;19;21;22;23'),
