@@ -3,7 +3,7 @@
 -- Declared types, read as Access's through stubs/ADODB: INTEGER PRIMARY KEY (autonumber), INT (Long),
 -- SINGLE, DOUBLE, CURRENCY, DATETIME (kept as 'yyyy-MM-dd HH:mm:ss'), BIT (yes/no, true = -1),
 -- TEXT and LONGTEXT (memo). Text compares without case, as in Jet. Numbers and flags default
--- to 0 and texts to '', as "Elimina null" (frmmenu.6) leaves them.
+-- to 0 and texts to '', as "Elimina null" (frmmenu.VociMenu) leaves them.
 CREATE TABLE configurazione (
   ragione TEXT COLLATE NOCASE DEFAULT '', indirizzo TEXT COLLATE NOCASE DEFAULT '', cap TEXT COLLATE NOCASE DEFAULT '',
   città TEXT COLLATE NOCASE DEFAULT '', provincia TEXT COLLATE NOCASE DEFAULT '',

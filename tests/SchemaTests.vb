@@ -1,5 +1,5 @@
 ' Tests of the archive's schema and seed (src/oleifici.sql) through the ADODB stand-in: the start's
-' reads, the columns the code names, and frmmenu.5's "Adegua tabelle" on a fresh archive.
+' reads, the columns the code names, and frmmenu.AdeguaTabelle's "Adegua tabelle" on a fresh archive.
 Imports Oleificio
 
 Public Class SchemaTests
@@ -73,7 +73,7 @@ Public Class SchemaTests
         Next
     End Sub
 
-    ' frmmenu.5's "Adegua tabelle" on a fresh archive with importoleificio beside it, in a child process
+    ' frmmenu.AdeguaTabelle's "Adegua tabelle" on a fresh archive with importoleificio beside it, in a child process
     ' (it ends with End): the missing reference table is copied in, data, columns and relation kept;
     ' then "Compatta database".
     <Test>

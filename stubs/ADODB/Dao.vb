@@ -1,5 +1,5 @@
 ' Stands in for the DAO members the program uses: DBEngine.OpenDatabase, Database.TableDefs (the
-' table names), Database.Close, the Relation built by frmmenu.5 and DataTypeEnum.dbBoolean, over the SQLite file.
+' table names), Database.Close, the Relation built by frmmenu.AdeguaTabelle and DataTypeEnum.dbBoolean, over the SQLite file.
 
 Namespace DAO
     Public Enum DataTypeEnum

@@ -1,4 +1,0 @@
-Partial Class frmmenu
-    Inherits System.Windows.Forms.Form
-
-End Class
