@@ -280,7 +280,7 @@ INSERT INTO progressivi1 (tipo, prezzo, aliquota) VALUES ('IMMEDIATA', 0, 22), (
   ('FATTURASANSA', 0.03, 22);
 
 -- Field codes of registroolicodici.campiobbligatori; nomecampo is a registroolio column and a control of frmRegistroOlio.
--- 13 and 25 tell the two S1 codes apart (frmfattura.Memorizza); 19 and 20 count only for origin 12 or 13 (frmRegistroOlio.5).
+-- 13 and 25 tell the two S1 codes apart (frmfattura.Memorizza); 19 and 20 count only for origin 12 or 13 (frmRegistroOlio.Memorizza).
 INSERT INTO registroolicampi (codice, descrizione, nomecampo) VALUES ('1', 'Numero documento', 'GiustificativoNumero'),
   ('2', 'Data documento', 'Giustificativodata'), ('3', 'Fornitore / destinatario', 'idproduttore'),
   ('4', 'Paese estero', 'paeseestero'), ('5', 'Olive carico kg', 'Olivecarico'), ('6', 'Olive scarico kg', 'Olivescarico'),

@@ -1,4 +1,0 @@
-Partial Class frmRegistroOlio
-    Inherits System.Windows.Forms.Form
-
-End Class
