@@ -103,8 +103,10 @@ Public Class Dialoghi
     Public ReadOnly Risposte As New Queue(Of MsgBoxResult)
     Private ReadOnly azioni As New List(Of KeyValuePair(Of String, Action(Of Form)))
     Private ReadOnly visti As New HashSet(Of Form)
+    Private ReadOnly attese As New Dictionary(Of Form, Integer)
     Private WithEvents orologio As New Timer With {.Interval = 50}
     Private Shared ReadOnly tipoMsg As Type = GetType(Form).Assembly.GetTypes().First(Function(t) t.Name = "MessageBoxForm")
+    Private Shared ReadOnly attivo As FieldInfo = GetType(Form).GetField("is_active", BindingFlags.NonPublic Or BindingFlags.Instance)
 
     Public Sub New(ParamArray risposte() As MsgBoxResult)
         For Each r In risposte
@@ -136,9 +138,16 @@ Public Class Dialoghi
                 f.DialogResult = CType(r, DialogResult)
             Else
                 ' Mono ignores Close on a form while another modal form is the active one, as it is
-                ' until the window manager activates the dialog just shown: wait for that.
+                ' until the window manager activates the dialog just shown: wait for that. The form's
+                ' own Activated handler, which may load it, is awaited too (Mono sets is_active just
+                ' before it runs; ActiveForm comes from X earlier), for at most two seconds where the
+                ' window manager activates no window.
                 Dim attiva = Form.ActiveForm
                 If attiva IsNot Nothing AndAlso attiva IsNot f AndAlso attiva.Modal Then Continue For
+                If Not CBool(attivo.GetValue(f)) Then
+                    attese(f) = If(attese.ContainsKey(f), attese(f), 0) + 1
+                    If attese(f) < 40 Then Continue For
+                End If
                 For Each a In azioni.Where(Function(x) f.GetType().Name = x.Key).ToList()
                     visti.Add(f)
                     f.BeginInvoke(a.Value, f)
