@@ -50,11 +50,7 @@ Public Class ConfezionamentoTests
         Dim m = ApriMenu(d)
         ' In una cartella con immagini il thread delle miniature di Mono può bloccare il clic.
         If file IsNot Nothing Then m.OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(file)
-        d.Su("DialogForm", Sub(x)
-                               Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m.OpenFileDialog1)
-                               CType(campo("fileNameComboBox"), ComboBox).Text = file
-                               CType(campo("openSaveButton"), Button).PerformClick()
-                           End Sub)
+        d.Scegli(m.OpenFileDialog1, file)
         Return m
     End Function
 

@@ -1,6 +1,5 @@
 ' The documents of a saved lot (Frmpartite), their numbers from progressivi, what they
 ' record in fatture and on the lot, and what their printed page shows.
-Imports System.Reflection
 Imports Oleificio
 
 Public Class DocumentiPartitaTests
@@ -210,11 +209,7 @@ Public Class DocumentiPartitaTests
         IO.File.WriteAllText(file, "acidità 0,3")
         f.TabControl1.SelectedTab = f.TabPage3
         Using d As New Dialoghi()
-            d.Su("DialogForm", Sub(x)
-                                   Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.OpenFileDialog1)
-                                   CType(campo("fileNameComboBox"), ComboBox).Text = file
-                                   CType(campo("openSaveButton"), Button).PerformClick()
-                               End Sub)
+            d.Scegli(f.OpenFileDialog1, file)
             f.Button9.PerformClick()
         End Using
         Check.Equal("00001_analisi.txt", f.File1.Items(0), "elenco")

@@ -121,11 +121,7 @@ Public Class ServizioTests
                                                                     a.ListBox2.SelectedItem = "produttori"
                                                                     a.Button2.PerformClick()
                                                                     a.OpenFileDialog1.InitialDirectory = dir
-                                                                    d.Su("DialogForm", Sub(x)
-                                                                                           Dim campo = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(a.OpenFileDialog1)
-                                                                                           CType(campo("fileNameComboBox"), ComboBox).Text = dir & "/altro.mmd"
-                                                                                           CType(campo("openSaveButton"), Button).PerformClick()
-                                                                                       End Sub)
+                                                                    d.Scegli(a.OpenFileDialog1, dir & "/altro.mmd")
                                                                     a.tabellaimport.Text = "comandisql"
                                                                     ' An error it lets through would stop here in Mono's exception dialog.
                                                                     Try

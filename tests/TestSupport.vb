@@ -120,6 +120,15 @@ Public Class Dialoghi
         azioni.Add(New KeyValuePair(Of String, Action(Of Form))(nomeTipo, a))
     End Sub
 
+    ''' <summary>Answers the file dialog that dialogo opens (Mono's DialogForm) with file.</summary>
+    Public Sub Scegli(dialogo As FileDialog, file As String)
+        Su("DialogForm", Sub(x)
+                             Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialogo)
+                             CType(campo("fileNameComboBox"), ComboBox).Text = file
+                             CType(campo("openSaveButton"), Button).PerformClick()
+                         End Sub)
+    End Sub
+
     Private Sub orologio_Tick(sender As Object, e As EventArgs) Handles orologio.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If visti.Contains(f) OrElse Not f.Visible Then Continue For
