@@ -41,13 +41,14 @@ Partial Public Class frmRegistroOlio
             If Not ProgressiviContatori.BOF Then
                 letteracontatore = ProgressiviContatori.Fields("LETTERA").Value
                 numerocontatore = Nulloto0(ProgressiviContatori.Fields("numero").Value) + 1
+                ' The new counter is stored before any copy is printed, so the number is used up
+                ' even if printing goes no further.
+                ProgressiviContatori.Fields("NUMERO").Value = numerocontatore
+                ProgressiviContatori.Update()
             Else
+                ' Without a counter row, the entry is numbered 1 and no counter is stored.
                 numerocontatore = 1
             End If
-            ' The new counter is stored before any copy is printed, so the number is used up even
-            ' if printing goes no further.
-            ProgressiviContatori.Fields("NUMERO").Value = numerocontatore
-            ProgressiviContatori.Update()
             ProgressiviContatori.Close()
             ' The number is shown as counter, slash, letter; for example, a stored 11 with letter
             ' A gives 12/A.

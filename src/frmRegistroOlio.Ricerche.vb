@@ -84,7 +84,7 @@ Partial Public Class frmRegistroOlio
             If Not rs.BOF Then
                 If codicesoggettosian.Text = "" Then
                     MsgBox("Codice soggetto SIAN assente", MsgBoxStyle.Critical)
-                    okproduttore.Text = "OK"
+                    okproduttore.Text = "KO"
                     idproduttore.Focus()
                     Exit Sub
                 End If
@@ -124,15 +124,13 @@ Partial Public Class frmRegistroOlio
                     codicefiscale.Text = NullotoVuoto(rs.Fields("partitaiva").Value)
                 End If
 
-                ' Statoditta must hold at least two characters. Only values starting with "IT" get
-                ' the town and tax-code checks.
-                If rs.Fields("Statoditta").Value.ToString.Substring(0, 2) = "IT" Then
+                ' Only values of Statoditta starting with "IT" get the town and tax-code checks.
+                If Microsoft.VisualBasic.Left(rs.Fields("Statoditta").Value.ToString, 2) = "IT" Then
                     ' The town must match tcomuni.denominazione exactly. Rp is applied to the
                     ' value before it goes inside the quotes.
                     rs1.Open("select * from tcomuni where denominazione='" & Rp(rs.Fields("città").Value) & "'", Conn, 3, 3)
 
-                    ' A missing town returns early with okproduttore at KO, before the tax code is
-                    ' checked.
+                    ' A missing town, or a wrong tax code, returns early with okproduttore at KO.
                     If rs1.BOF Then
                         MsgBox("Città inesistente in tabella Istat. Obbligatorio per registro olio", MsgBoxStyle.Critical)
                         fornitoredestinatario.Focus()
@@ -142,7 +140,7 @@ Partial Public Class frmRegistroOlio
                     Else
                         If codicefiscale.Text = "" Or CON_CF_PI(codicefiscale.Text) = False Then
                             MsgBox("Codice fiscale errato", MsgBoxStyle.Critical)
-                            okproduttore.Text = "OK"
+                            okproduttore.Text = "KO"
                             idproduttore.Focus()
                             Exit Sub
                         End If

@@ -485,7 +485,7 @@ Public Class frmRegistroOlioelenco
                 fornitoredestinatario.Text = rs.Fields("Cognome").Value & " " & rs.Fields("Nome").Value
                 ' Only producers whose Statoditta starts with "IT" are checked against tcomuni by
                 ' the name in città.
-                If rs.Fields("Statoditta").Value.ToString.Substring(0, 2) = "IT" Then
+                If Microsoft.VisualBasic.Left(rs.Fields("Statoditta").Value.ToString, 2) = "IT" Then
 
                     rs1.Open("select * from tcomuni where denominazione='" & Rp(rs.Fields("città").Value) & "'", Conn, ADODB.CursorTypeEnum.adOpenStatic, 3)
 

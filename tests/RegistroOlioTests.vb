@@ -74,6 +74,24 @@ Public Class RegistroOlioTests
         Check.Equal("RSSMRA80A01H501U", Parametri.Fields("cuaa").Value, "salvato")
     End Sub
 
+    ' The producer looked up by id: an Italian one with a wrong tax code and no SIAN code stays KO
+    ' after both messages; one with no country skips the Italian checks.
+    <Test>
+    Public Sub ProduttoreControlli()
+        Archivio.Nuovo()
+        Conn.Execute("insert into produttori (idnum, cognome, nome, codicefiscale, città, statoditta, codicesoggettosian) values (1, 'Rossi', 'Mario', 'XX', 'Cefalù', 'IT', null), (2, 'Bianchi', 'Anna', '01234567897', '', '', 5)")
+        Dim f As New frmRegistroOlio
+        f.Show()
+        Using d As New Dialoghi()
+            f.idproduttore.Text = "1"
+            f.GetType().GetMethod("idproduttore_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.idproduttore, EventArgs.Empty})
+            Check.Equal("Codice fiscale errato|Codice soggetto SIAN assente|KO", String.Join("|", d.Messaggi.Distinct()) & "|" & f.okproduttore.Text, "codice fiscale errato")
+            f.idproduttore.Text = "2"
+            Check.Equal("Bianchi Anna|OK", f.fornitoredestinatario.Text & "|" & f.okproduttore.Text, "senza stato")
+        End Using
+        f.Close()
+    End Sub
+
     ' The sales invoice of the unload row, its number cleared, takes the next one ("1/", no
     ' letter); printed again from the saved row, it keeps it and its one fatture row (tipo 5).
     <Test>
@@ -95,6 +113,17 @@ Public Class RegistroOlioTests
         Check.Equal("1/", Archivio.Valore("select giustificativonumero from registroolio where id=2"), "sulla registrazione")
         Check.Equal(1, Archivio.Valore("select numero from progressivi1 where tipo='IMMEDIATA'"), "progressivo")
         Check.Equal("1|1/", Archivio.Valore("select count(*) & '|' & max(numero) from fatture where tipo=5"), "una riga")
+        ' Without the IMMEDIATA counter row the entry is numbered 1 and printed all the same.
+        Conn.Execute("delete from progressivi1 where tipo='IMMEDIATA'")
+        Dim g As New frmRegistroOlio
+        g.Show()
+        g.id.Text = "2"
+        g.GiustificativoNumero.Text = ""
+        Using d As New Dialoghi()
+            g.EmissioneFatturaVenditaOlioToolStripMenuItem.PerformClick()
+            Check.Equal("Stampa completata|1/", String.Join("|", d.Messaggi) & "|" & g.GiustificativoNumero.Text, "senza progressivo")
+        End Using
+        g.Close()
         ' The self-invoice of the load row, printed twice with a letter after the numbers: one
         ' fatture row (tipo 3).
         progressiv.Fields("carnumautofattolio").Value = "/C" : progressiv.Update()
