@@ -238,7 +238,8 @@ Public Class FrmElenco
     Private Sub griglia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles griglia.KeyDown
         If e.KeyCode = Keys.Insert Then
             If Flag = 520 Then
-                If Not IsNothing(griglia.CurrentRow) Then
+                ' As with Delete, rows with id 0 have no record to move.
+                If Not IsNothing(griglia.CurrentRow) AndAlso CdblX(griglia.CurrentRow.Cells("id").Value) <> 0 Then
                     Dim voce As String
                     voce = "fatturedett"
                     Dim Id As Long = 0

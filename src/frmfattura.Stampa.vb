@@ -306,11 +306,11 @@ Partial Public Class frmfattura
                 ' With k = 4 the pattern is "#,##0.###0".
                 SFormatoP = "#,##0." + StrDup(k - 1, "#") + "0"
                 If Prezziivainclusa.Checked = True Then
+                    Giustprn(e, Format(rs.Fields("prezzo").Value, SFormatoP), New Drawing.Font("arial", Dammi(154).car, FontStyle.Regular), Brushes.Black, Dammi(154).x * s, f)
+                    Giustprn(e, Format(temporaneo * rs.Fields("prezzo").Value, SFormatoP), New Drawing.Font("arial", Dammi(156).car, FontStyle.Regular), Brushes.Black, Dammi(156).x * s, f)
+                Else
                     Giustprn(e, Format(Timponibile, SFormatoP), New Drawing.Font("arial", Dammi(154).car, FontStyle.Regular), Brushes.Black, Dammi(154).x * s, f)
                     Giustprn(e, Format(Timporto, SFormatoP), New Drawing.Font("arial", Dammi(156).car, FontStyle.Regular), Brushes.Black, Dammi(156).x * s, f)
-                Else
-                    Giustprn(e, Format(CSng(Timponibile) / (1 + (aliquotariga) / 100), SFormatoP), New Drawing.Font("arial", Dammi(154).car, FontStyle.Regular), Brushes.Black, Dammi(154).x * s, f)
-                    Giustprn(e, Format(CSng(Timporto) / (1 + (aliquotariga) / 100), SFormatoP), New Drawing.Font("arial", Dammi(156).car, FontStyle.Regular), Brushes.Black, Dammi(156).x * s, f)
 
                 End If
 

@@ -103,7 +103,8 @@ Public Class MagazzinoTests
     End Sub
 
     ' Edit lines (FrmElenco, Flag 520, from a double click in the archive): each cell edited is
-    ' written to its own line, twice on the same line too; a new line takes its id at once.
+    ' written to its own line, twice on the same line too; a new line takes its id at once; Insert
+    ' on the empty row moves no line.
     <Test>
     Public Sub ArchivioModificaRighe()
         Archivio.Nuovo()
@@ -114,23 +115,31 @@ Public Class MagazzinoTests
         r.Show()
         r.dalladata.Text = "01/01/2025"
         r.ok.PerformClick()
+        Dim inserisci As String = ""
         Using d As New Dialoghi()
             d.Su("FrmElenco", Sub(f)
                                   Dim g = DirectCast(f, FrmElenco).griglia
                                   For Each c In {({"descrizione", "0", "Olio extravergine"}), ({"Quantita", "0", "3"}), ({"descrizione", "1", "Tappo"}), ({"Quantita", "1", "5"})}
                                       Digita(g, c(0), CInt(c(1)), c(2))
                                   Next
+                                  g.CurrentCell = g.Item("descrizione", g.RowCount - 1)
+                                  Try
+                                      f.GetType().GetMethod("griglia_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {g, New KeyEventArgs(Keys.Insert)})
+                                  Catch ex As TargetInvocationException
+                                      inserisci = ex.InnerException.Message
+                                  End Try
                                   f.Close()
                               End Sub)
             GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.griglia, New Object() {New DataGridViewCellEventArgs(1, 0)})
         End Using
         Check.Equal("1 Olio extravergine 3.0|2 Sapone 1.0", Archivio.Valore("select idfattura & ' ' & descrizione & ' ' & quantita from fatturedett where id=1") & "|" & Archivio.Valore("select idfattura & ' ' & descrizione & ' ' & quantita from fatturedett where id=2"), "righe")
         Check.Equal("1|1|Tappo|5.0", Archivio.Valore("select count(*) & '|' & max(idfattura) & '|' & max(descrizione) & '|' & max(quantita) from fatturedett where id>2"), "riga nuova")
+        Check.Equal("", inserisci, "Insert sulla riga vuota")
         r.Close()
     End Sub
 
     ' A document with discount "10%" is saved with it; the archive lists it; a reprint
-    ' (printed through PrintPage) keeps its number, lines, discount, net and instalments; the
+    ' (printed on the PDF printer) keeps its number, lines, discount, net and instalments; the
     ' register shows it.
     <Test>
     Public Sub ArchivioRistampaERegistro()
@@ -147,10 +156,12 @@ Public Class MagazzinoTests
             d.Su("frmfattura", Sub(f)
                                    Dim ff = DirectCast(f, frmfattura)
                                    letto = ff.Nfattura.Text & "|" & ff.datafattura.Text & "|" & CdblX(ff.nettodapagare.Text)
-                                   ff.PrintDocument1.PrintController = New Printing.PreviewPrintController
                                    ff.BeginInvoke(New Action(AddressOf ff.btn_stampa.PerformClick))
                                End Sub)
+            Dim inizio = Now
             r.Button3.PerformClick()
+            ' Prices with VAT, as stored, under "Prezzi iva inclusa" (checked by default).
+            Check.IsTrue(Text.RegularExpressions.Regex.IsMatch(PdfStampato(inizio, "Sapone"), "24,4000 +48,8000"), "prezzi iva inclusa")
             Check.IsTrue(d.Messaggi(0).StartsWith("Numero documento non consecutivo"), d.Messaggi(0))
         End Using
         Check.Equal("1|15/01/2025|53,82", letto, "documento riletto")
