@@ -104,9 +104,9 @@ Public Class Frmsansafattura
         Giustprn(e, Format(Imponibile, SFormato), Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)
-        ' The tax is amount × rate / 100, passed through Arrot with a 0.01 step, e.g. 100.00 × 22
-        ' / 100 = 22.00.
-        Imposta = Arrot(((Imponibile * progressiv.Fields("AliquotaFatturaSansa").Value) / 100), 0.01D, 0)
+        ' The tax is amount × the printed rate / 100, passed through Arrot with a 0.01 step, e.g.
+        ' 100.00 × 22 / 100 = 22.00.
+        Imposta = Arrot(((Imponibile * Aliquotaiva) / 100), 0.01D, 0)
         Giustprn(e, "Imponibile €. ", Fontstampa, Brushes.Black, marginesx + 400, Riga)
         Giustprn(e, Format(Imponibile, SFormato), Fontstampa, Brushes.Black, marginesx + 500, Riga)
         AllineaPrnCR(e, " ", Fontstampa, Brushes.Black, 0, Riga)

@@ -70,6 +70,8 @@ Public Class SansaAcquaTests
             Module1.Conn.Execute("insert into sansa (data, numbolletta, quantità, destinazione) values ('" & m.Split("|"c)(0) & "', 1, " & m.Split("|"c)(1) & ", 1)")
         Next
         Module1.Conn.Execute("insert into produttori (idnum, cognome, nome, indirizzo, cap, città, provincia, codicefiscale) values (5, 'Rossi', 'Mario', 'Via Roma 1', '70121', 'Bari', 'BA', 'RSSMRA80A01A662X')")
+        ' The invoice's own rate (10%) differs from the campaign's pomace rate (22%).
+        Module1.Conn.Execute("update progressivi1 set aliquota=10 where tipo='FATTURASANSA'")
         Dim inizio = Now
         Using d As New Dialoghi(), f As New Frmsansafattura
             f.Show()
@@ -84,7 +86,7 @@ Public Class SansaAcquaTests
         Check.IsTrue(riga("Rossi Mario") >= 0 AndAlso riga("Rossi Mario") < riga("70121 Bari (BA)") AndAlso riga("70121 Bari (BA)") < riga("P.I. RSSMRA80A01A662X") AndAlso riga("P.I. RSSMRA80A01A662X") < riga("Rif. bolle sansa") AndAlso riga("Rif. bolle sansa") < riga("Kg. 1000"), "indirizzo sopra le bolle: " & String.Join(vbLf, righe))
         Check.Equal(1500.0, CDbl(Archivio.Valore("select quantità from fatture where tipo=4 and numero='1'")))
         Check.Equal(45D, CDec(Archivio.Valore("select imponibile from fatture")))
-        Check.Equal(9.9D, CDec(Archivio.Valore("select imposta from fatture")))
+        Check.Equal("4.5|10.0", Archivio.Valore("select imposta & '|' & aliquota from fatture"))
         Check.Equal(1, CInt(Archivio.Valore("select numero from progressivi1 where tipo='FATTURASANSA'")))
     End Sub
 End Class
