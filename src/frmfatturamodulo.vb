@@ -195,8 +195,8 @@ Public Class frmfatturamodulo
                             carattere = gridV.DefaultCellStyle.Font
                             e.Graphics.DrawRectangle(Pens.Black, ControlTextRect)
                             e.Graphics.DrawString(NullotoVuoto(gridV.Item(oColumn, oRow).Value), carattere, Brushes.Black, ControlTextRectF, TextFormat)
+                            xH = xH + (CInt(gridV.Columns(oColumn).Width) * ControlSize)
                         End If
-                        xH = xH + (CInt(gridV.Columns(oColumn).Width) * ControlSize)
 
                     Next
                     ' Every data row advances by the header height, not by the row's own Height.

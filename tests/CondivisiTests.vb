@@ -55,8 +55,8 @@ Public Class CondivisiTests
         f.Close()
     End Sub
 
-    ' frmfatturamodulo mostrata stampa i valori ricevuti; StampaReport li scrive in fatturacorrente.pdf
-    ' tramite Frmreport e StampaReportdemo.
+    ' frmfatturamodulo mostrata stampa i valori ricevuti, sotto le intestazioni anche con una colonna
+    ' nascosta; StampaReport li scrive in fatturacorrente.pdf tramite Frmreport e StampaReportdemo.
     <Test>
     Public Sub FatturaModuloStampaEReport()
         Archivio.Nuovo()
@@ -70,9 +70,14 @@ Public Class CondivisiTests
             f.griglia.Rows.Add(0, "", "Molitura olive", "KG", "1250", "0,10", "", "125,00", "4")
             f.grigliaiva.Rows.Add(0, "4", "125,00", "4", "5,00")
             If stampa Then
+                f.griglia.Columns("id").Visible = False
                 Dim inizio = Now
                 f.ShowDialog()
                 Dim testo = PdfStampato(inizio, "F-4711")
+                ' With the id column hidden, the values stand under their headers.
+                Dim righe = testo.Split(CChar(vbLf))
+                Dim colonna = Function(t As String) righe.First(Function(r) r.Contains(t)).IndexOf(t)
+                Check.IsTrue(Math.Abs(colonna("descrizione") - colonna("Molitura olive")) <= 2, "colonna nascosta: " & testo)
                 For Each v In {"Frantoio Rossi", "Molitura olive", "5,00"}
                     Check.IsTrue(testo.Contains(v), "stampa " & v)
                 Next
