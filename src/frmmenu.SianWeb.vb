@@ -12,7 +12,9 @@ Partial Public Class frmmenu
         Dim carico As Single = 0
         Dim scarico As Single = 0
         For Each item In arr
-            Dim lista() = item.Split(",")
+            ' Commas inside quotes belong to the amount ("1.250,5"); a line without columns 9 and 10 adds nothing.
+            Dim lista() = System.Text.RegularExpressions.Regex.Split(item, ",(?=(?:[^""]*""[^""]*"")*[^""]*$)")
+            If lista.Length < 10 Then Continue For
             carico = carico + CdblX(lista(8).Replace("""", "").Replace(".", "").Replace(",", "."))
             scarico = scarico + CdblX(lista(9).Replace("""", "").Replace(".", "").Replace(",", "."))
         Next

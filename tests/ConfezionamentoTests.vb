@@ -77,15 +77,16 @@ Public Class ConfezionamentoTests
         Check.Equal("1001 -1|1002 -1|0 0", Archivio.Valore("select group_concat(codicesoggettosian & ' ' & inviata, '|') from produttori"), "codici e inviata")
     End Sub
 
-    ' SIAN CSV: colonne 9 e 10 (carico, scarico) sommate, con il punto delle migliaia.
+    ' SIAN CSV: colonne 9 e 10 (carico, scarico) sommate, con il punto delle migliaia e la virgola
+    ' dei decimali fra virgolette; una riga vuota non conta.
     <Test>
     Public Sub CaricoOliveDaCsv()
         Dim file = IO.Path.Combine(Archivio.Nuovo(), "giacenze.csv")
-        IO.File.WriteAllLines(file, {"a,b,c,d,e,f,g,h,Carico,Scarico", "1,2,3,4,5,6,7,8,""1.250"",""0""", "1,2,3,4,5,6,7,8,""2.000"",""300""", "1,2,3,4,5,6,7,8,"""",""1.000"""})
+        IO.File.WriteAllLines(file, {"a,b,c,d,e,f,g,h,Carico,Scarico", "1,2,3,4,5,6,7,8,""1.250"",""0""", "1,2,3,4,5,6,7,8,""2.000"",""300""", "1,2,3,4,5,6,7,8,"""",""1.000""", "", "1,2,3,4,5,6,7,8,""1.000,5"",""0"""})
         Using d As New Dialoghi()
             Dim m = Menu(d, file)
             m.ToolStripMenuItem27.PerformClick()
-            Check.Equal("Carico: 3250" & vbCrLf & "Scarico: 1300" & vbCrLf & "-------------------" & vbCrLf & "Giacenza: 1950", d.Messaggi.Last)
+            Check.Equal("Carico: 4250,5" & vbCrLf & "Scarico: 1300" & vbCrLf & "-------------------" & vbCrLf & "Giacenza: 2950,5", d.Messaggi.Last)
             m.Dispose()
         End Using
     End Sub
