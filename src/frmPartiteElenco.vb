@@ -468,7 +468,7 @@ Public Class frmPartiteElenco
                 End If
                 imposta = Arrot(imponibile * CdblX(aliquota) / 100, 0.01, 0)
                 importo = imponibile + imposta
-                idnum = rs.Fields("idnum").Value
+                idnum = rs.Fields("idnumpartite").Value
                 ' The batch row is updated before the invoice record. If no invoice record exists,
                 ' the batch still keeps the new amounts.
                 rs.Fields("importo").Value = importo
