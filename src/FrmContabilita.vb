@@ -298,8 +298,8 @@ Public Class FrmContabilita
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Static, so the position carries over between PrintPage calls and each new page continues
-        ' from the last row printed.
-        Static intRowIndex As Short
+        ' from the last row printed. It starts at -1 because the loop increments before reading.
+        Static intRowIndex As Short = -1
         Static intColIndex As Short
 
         Dim MyU As Integer = 10
@@ -337,6 +337,11 @@ Public Class FrmContabilita
         sf.Alignment = StringAlignment.Near
         While (1)
             intRowIndex = intRowIndex + 1
+            ' An empty grid, or a page that ended on the last row, has no row left to print.
+            If intRowIndex >= griglia.RowCount Then
+                intRowIndex = -1
+                Exit Sub
+            End If
             intCurXPos = MyU
             For intColIndex = 0 To griglia.ColumnCount - 1
                 Dim rect As New RectangleF(intCurXPos, intCurYPos, griglia.Columns(intColIndex).Width, intLineHeight)

@@ -121,9 +121,10 @@ Public Class FrmElenco
         End While
     End Sub
     Private Sub StampaToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StampaToolStripButton.Click
-        ' A new PrinterSettings points at the system default printer, so this prints there
-        ' whatever CMBSTAMPANTI shows, in the orientation chosen as the preview does.
+        ' A new PrinterSettings, pointed at the printer CMBSTAMPANTI shows, in the orientation
+        ' chosen, as the preview does.
         Dim Ncopie As New Printing.PrinterSettings
+        Ncopie.PrinterName = CMBSTAMPANTI.Text
         PrintDocument1.PrinterSettings = Ncopie
         PrintDocument1.DefaultPageSettings.Landscape = UCase(Orientamento.Text) <> "VERTICALE"
         PrintDocument1.Print()

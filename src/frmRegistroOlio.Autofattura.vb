@@ -43,7 +43,7 @@ Partial Public Class frmRegistroOlio
             Next
             ' Codes are separated by semicolons and trimmed. A code with no registroolicampi row,
             ' or whose nomecampo is not a control on the form, is skipped.
-            CamposBlg = Split(Rec.Fields("campiobbligatori").Value, ";")
+            CamposBlg = Split(NullotoVuoto(Rec.Fields("campiobbligatori").Value), ";")
             For Each NCampo In CamposBlg
                 NomeCampo = ""
                 DatoCampo = ""

@@ -75,7 +75,7 @@ Partial Public Class frmRegistroOlio
         If Not RsWork.BOF Then
             ' campiobbligatori holds field codes separated by semicolons. Codes 19 and 20 apply
             ' only when the matching origin is 12 or 13.
-            For Each NomeX In Split(RsWork!campiobbligatori, ";")
+            For Each NomeX In Split(NullotoVuoto(RsWork!campiobbligatori), ";")
                 s = ""
                 NomeY = ""
                 NomeX = NomeX.Trim

@@ -319,7 +319,7 @@ Partial Public Class frmRegistroOlio
             Next
             ' campiobbligatori is a semicolon-separated list of field codes. For example, "A;B"
             ' causes two lookups in registroolicampi, each giving a control name to show.
-            Dim vct() As String = Split(rs.Fields("campiobbligatori").Value, ";")
+            Dim vct() As String = Split(NullotoVuoto(rs.Fields("campiobbligatori").Value), ";")
             For Each ct In vct
                 Dim nomec As String = ""
                 Dim idc As String = ""

@@ -794,10 +794,9 @@ Public Class frmRegistroOlioelenco
                 s = s & " or RecipienteDiStoccaggioDiDestinazione ='" & Rp(filtrorecipiente.Text) & "'"
                 s = s & ")"
             End If
-            ' Here the producer box is matched as a prefix of the FornitoreDestinatario text. The
-            ' main grid instead compares it numerically with idproduttore.
+            ' The producer box holds an idnum, compared with idproduttore as in the main grid.
             If filtroproduttore.Text <> "" Then
-                s = s & " and FornitoreDestinatario like '" & Rp(filtroproduttore.Text) & "%'"
+                s = s & " and idproduttore = " & CdblX(filtroproduttore.Text)
 
             End If
             If filtrolotto.Text <> "" Then
@@ -946,7 +945,7 @@ Public Class frmRegistroOlioelenco
                 s = s & ")"
             End If
             If filtroproduttore.Text <> "" Then
-                s = s & " and FornitoreDestinatario like '" & Rp(filtroproduttore.Text) & "%'"
+                s = s & " and idproduttore = " & CdblX(filtroproduttore.Text)
 
             End If
             If filtrolotto.Text <> "" Then

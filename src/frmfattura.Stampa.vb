@@ -112,9 +112,9 @@ Partial Public Class frmfattura
                     ' Field 6 equal to 1 fills the box light grey. A shorter record, or any other
                     ' value, draws only the outline with pen width field 3.
                     If voce8.Length > 6 AndAlso Val(voce8(6)) = 1 Then
-                        e.Graphics.FillRectangle(Brushes.LightGray, New Rectangle((CSng(voce8(1)) + DammiX) * s, (CSng(voce8(2)) + DammiY) * s, (CSng(voce8(4)) + DammiX - CSng(voce8(1)) + DammiX) * s, (CSng(voce8(5)) + DammiY - CSng(voce8(2)) + DammiY) * s))
+                        e.Graphics.FillRectangle(Brushes.LightGray, New Rectangle((CSng(voce8(1)) + DammiX) * s, (CSng(voce8(2)) + DammiY) * s, (CSng(voce8(4)) - CSng(voce8(1))) * s, (CSng(voce8(5)) - CSng(voce8(2))) * s))
                     Else
-                        e.Graphics.DrawRectangle(New Pen(Brushes.Black, voce8(3)), New Rectangle((CSng(voce8(1)) + DammiX) * s, (CSng(voce8(2)) + DammiY) * s, (CSng(voce8(4)) + DammiX - CSng(voce8(1)) + DammiX) * s, (CSng(voce8(5)) + DammiY - CSng(voce8(2)) + DammiY) * s))
+                        e.Graphics.DrawRectangle(New Pen(Brushes.Black, voce8(3)), New Rectangle((CSng(voce8(1)) + DammiX) * s, (CSng(voce8(2)) + DammiY) * s, (CSng(voce8(4)) - CSng(voce8(1))) * s, (CSng(voce8(5)) - CSng(voce8(2))) * s))
                     End If
                 End If
             End If
@@ -188,7 +188,7 @@ Partial Public Class frmfattura
                 End Select
 
                 wf = New Font("Curier New", CSng(voce8(3)), FontStyle.Regular)
-                e.Graphics.DrawString(voce8(7), wf, Brushes.Black, New RectangleF((Val(voce8(1)) + DammiX) * s, (Val(voce8(2)) + DammiY) * s, (CSng(voce8(4)) - CSng(voce8(1)) + DammiX) * s, (CSng(voce8(5)) - CSng(voce8(2)) + DammiY) * s), sf)
+                e.Graphics.DrawString(voce8(7), wf, Brushes.Black, New RectangleF((Val(voce8(1)) + DammiX) * s, (Val(voce8(2)) + DammiY) * s, (CSng(voce8(4)) - CSng(voce8(1))) * s, (CSng(voce8(5)) - CSng(voce8(2))) * s), sf)
 
             End If
 

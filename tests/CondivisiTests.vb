@@ -29,6 +29,8 @@ Public Class CondivisiTests
     <Test>
     Public Sub ElencoStampaAnteprimaCopia()
         Archivio.Nuovo()
+        ' Una seconda stampante, che scarta i lavori, da scegliere nell'elenco.
+        Process.Start("lpadmin", "-p Nulla -E -v file:/dev/null").WaitForExit()
         Dim g As New DataGridView
         g.Columns.Add("campo", "Campo")
         g.Columns.Add("valore", "Valore")
@@ -47,6 +49,13 @@ Public Class CondivisiTests
             Dim testo = PdfStampato(inizio, "Leccino 1250")
             Check.IsTrue(testo.Contains("Elenco campi - pag. 1") AndAlso testo.Contains("Valore"), "stampa: " & testo)
             Check.IsTrue(testo.Contains("Ultima colonna"), "stampa orizzontale: " & testo)
+            ' Stampa va alla stampante scelta nell'elenco.
+            Dim stampante As String = ""
+            AddHandler f.PrintDocument1.PrintPage, Sub(s, e) stampante = DirectCast(s, Printing.PrintDocument).PrinterSettings.PrinterName
+            f.CMBSTAMPANTI.SelectedItem = "Nulla"
+            f.StampaToolStripButton.PerformClick()
+            Process.Start("lpadmin", "-x Nulla").WaitForExit()
+            Check.Equal("Nulla", stampante, "stampante scelta")
             f.ToolStripButton1.PerformClick()
             f.ToolStripButton2.PerformClick()
             Check.IsTrue(Clipboard.GetText().Contains("Leccino 1250"), "appunti")

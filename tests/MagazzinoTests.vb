@@ -151,6 +151,10 @@ Public Class MagazzinoTests
         r.ok.PerformClick()
         Check.Equal("1|Rossi Mario|53,82", r.griglia.Item("NUMDOC", 0).Value & "|" & r.griglia.Item("CLIENTE", 0).Value & "|" & r.griglia.Item("NETTODAPAGARE", 0).Value, "elenco")
         r.griglia.CurrentCell = r.griglia.Item(1, 0)
+        ' The layout moved 10 mm left (code 5): the grey band from 12 to 198 mm keeps its width,
+        ' so it still crosses x 176 mm (pixel 499 at 72 dpi) between y 110 and 130 mm.
+        Dim modello = PercorsoArchivio & "/Parammod.bia"
+        IO.File.WriteAllText(modello, IO.File.ReadAllText(modello).Replace(vbLf & "5;0;", vbLf & "5;-10;"))
         Dim letto As String = ""
         Using d As New Dialoghi()
             d.Su("frmfattura", Sub(f)
@@ -162,6 +166,13 @@ Public Class MagazzinoTests
             r.Button3.PerformClick()
             ' Prices with VAT, as stored, under "Prezzi iva inclusa" (checked by default).
             Check.IsTrue(Text.RegularExpressions.Regex.IsMatch(PdfStampato(inizio, "Sapone"), "24,4000 +48,8000"), "prezzi iva inclusa")
+            Dim pdf = New IO.DirectoryInfo(CartellaPdf).GetFiles("*.pdf").OrderBy(Function(x) x.LastWriteTime).Last().FullName
+            Dim png = IO.Path.Combine(PercorsoArchivio, "pagina")
+            Process.Start("pdftoppm", "-r 72 -png -singlefile """ & pdf & """ """ & png & """").WaitForExit()
+            Using b As New Drawing.Bitmap(png & ".png")
+                Dim grigi = Enumerable.Range(312, 57).Count(Function(y) b.GetPixel(499, y).ToArgb() = Drawing.Color.LightGray.ToArgb())
+                Check.IsTrue(grigi > 5, "fascia grigia a 176 mm: " & grigi)
+            End Using
             Check.IsTrue(d.Messaggi(0).StartsWith("Numero documento non consecutivo"), d.Messaggi(0))
         End Using
         Check.Equal("1|15/01/2025|53,82", letto, "documento riletto")

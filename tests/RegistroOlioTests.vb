@@ -40,6 +40,44 @@ Public Class RegistroOlioTests
         Check.Equal("0000000002|5/A       |S1        |0000000000000|0000000030000", s(2) & "|" & s(4) & "|" & s(6) & "|" & s(22) & "|" & s(23), "scarico")
         Check.Equal("I", c(c.Length - 2), "tipo record")
         Check.Equal("", s(s.Length - 1), "chiude con ;")
+        ' A code whose required fields are null shows no optional field and saves.
+        Conn.Execute("insert into registroolicodici (id, codice, descrizione, categoriaolio, campiobbligatori) values (90, 'X9', 'Prova', 2, null)")
+        Dim f As New frmRegistroOlio
+        f.Show()
+        f.idcodiceoperazione.Text = "90"
+        Check.IsFalse(f.Oliocarico.Visible, "campi nascosti")
+        f.OperazioneData.Text = Today.ToShortDateString
+        Using d As New Dialoghi()
+            f.btn_salva_Click(Nothing, Nothing)
+        End Using
+        f.Close()
+        Check.Equal("X9", Archivio.Valore("select codiceoperazione from registroolio where id=3"), "salvata")
+    End Sub
+
+    ' The organic purchase (A1) and sales (S1) registers filtered by producer id show only that
+    ' producer's rows (row 0 stays empty).
+    <Test>
+    Public Sub RegistriBiologiciPerProduttore()
+        Archivio.Nuovo()
+        Conn.Execute("insert into produttori (idnum, cognome, nome, statoditta) values (7, 'Rossi', 'Mario', ''), (8, 'Bianchi', 'Anna', '')")
+        Conn.Execute("insert into registroolio (codiceoperazione, idproduttore, fornitoredestinatario) values ('A1', 7, 'Rossi Mario'), ('A1', 8, 'Bianchi Anna'), ('S1', 7, 'Rossi Mario'), ('S1', 8, 'Bianchi Anna')")
+        Conn.Execute("update registroolio set biologico=true, campagna=(select campagna from configurazione)")
+        Dim f As New frmRegistroOlioelenco
+        f.Show()
+        f.filtroproduttore.Text = "7"
+        Dim righe As New List(Of String)
+        Using d As New Dialoghi()
+            d.Su("FrmElenco", Sub(el)
+                                  For r = 1 To DirectCast(el, FrmElenco).griglia.RowCount - 1
+                                      righe.Add(el.Text & " " & DirectCast(el, FrmElenco).griglia.Item("ragione sociale", r).Value)
+                                  Next
+                                  el.Close()
+                              End Sub)
+            f.Button2.PerformClick()
+            f.Button3.PerformClick()
+        End Using
+        f.Close()
+        Check.Equal("Registro acquisti Rossi Mario|Registro vendite Rossi Mario", String.Join("|", righe))
     End Sub
 
     ' frmregistroolioTotali: initial stock plus loads less unloads (GiacenzaResiduoSilos).

@@ -103,8 +103,14 @@ Public Class TabelleTests
 
     <Test> Public Sub MovimentiDiCassaSalvatiETrovatiConITotali()
         Archivio.Nuovo()
+        ' Printing the grid: empty here, from its first row on in a form opened with rows.
+        Dim stampa = GetType(FrmContabilita).GetMethod("StampaToolStripButton_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
         Using f As New FrmContabilita
             f.Show()
+            Using d As New Dialoghi()
+                stampa.Invoke(f, {Nothing, EventArgs.Empty})
+                Check.Equal(0, d.Messaggi.Count, "griglia vuota: " & String.Join("|", d.Messaggi))
+            End Using
             f.data.Value = #3/10/2024# : f.conto.Text = "OLIO" : f.clifor.Text = "ROSSI" : f.Entrata.Text = "150,50"
             f.SalvaToolStripButton.PerformClick()
             f.data.Value = #3/12/2024# : f.conto.Text = "GASOLIO" : f.Uscita.Text = "40"
@@ -112,6 +118,12 @@ Public Class TabelleTests
             ' The grid of the last entries shows each entry's own amounts only.
             Dim righe = f.griglia.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(4).Value & "|" & r.Cells(5).Value)
             Check.Equal("GASOLIO |40,00;OLIO 150,50|", String.Join(";", righe), "ultimi movimenti")
+        End Using
+        Using f As New FrmContabilita
+            f.Show()
+            Dim inizio = Now
+            stampa.Invoke(f, {Nothing, EventArgs.Empty})
+            Check.IsFalse(PdfStampato(inizio, "12/03") = "", "stampata la prima riga (12/03)")
         End Using
         Dim aperto As String = Nothing
         Using d As New Dialoghi(), r As New frmcontabilitaRic
